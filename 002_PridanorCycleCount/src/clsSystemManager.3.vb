@@ -1,0 +1,560 @@
+Imports RenleTro
+Imports RenleTro.Threading
+Imports RenleTro.MicroIO
+Imports RenleTro.GalaxyTrack.Pridanor.Core
+Imports RenleTro.Logger
+Imports RenleTro.RFID.Impinj
+Imports WestWind.Utilities
+Imports GalaxyTrack.Pridanor.Gen5
+Imports GalaxyTrack.Pridanor.TagStructure
+
+Partial Public Class clsSystemManager
+    Inherits ThreadManager
+
+
+    Private X7M0VMwK2x As SysState
+    Private ENR0QQXAOT As SysState
+
+    Private sAB0EUZTSw As StateChangeRequest
+    Private d7Q0drYT0s As EventError
+
+
+    Private hDZ00yDaET As Boolean
+    Private Lil0sEDNrj As Boolean
+    Private bg60X6tunc As Boolean
+    Private W3I0cHknI3 As Boolean
+    Private YUv0t0WVJj As Boolean
+
+#Region "Controls"
+
+#End Region
+
+#Region "Event Queues"
+    Private mG10m2VVwu As Utility.BlockingQueue(Of SysEvent)
+    Private Gsc0LRXuOb As Utility.BlockingQueue(Of SysEvent)
+#End Region
+
+
+
+    Private Sub Handle_State(ByVal c As SysEvent)
+        ' In an instance method, a Static local gives one lock object per instance, kept across
+        ' calls.
+        Static syncState As Object = New Object()
+
+        Try
+            ' While a state change is pending, normal dispatch is skipped. Only connection and
+            ' reader status events are acted on, and the rest are just reported through
+            ' EventProcessed.
+            If sAB0EUZTSw Is Nothing Then
+                ' The last error is reset per event, but only when no state change is pending.
+                d7Q0drYT0s = Nothing
+
+                SyncLock syncState
+                    ' c is dereferenced without a check in this branch. A Nothing event ends in
+                    ' the Catch below and is only logged.
+                    Select Case X7M0VMwK2x
+                        Case SysState.Startup
+                            Select Case c.EventCode
+                                Case SysEventCode.IOStatusChanged
+                                    RaiseEvent mIOCtrlConnectionStatusChanged(Me, mIOCtrl_isConnected)
+
+                                Case SysEventCode.Reader1_RFIDConnectionStatusChanged
+
+                                    Handle_mRFIDCtrl1ConnectionStatusChange(mRFIDCtrl1_isConnected)
+                                Case SysEventCode.Reader1_RFIDStatusChanged
+                                    RFIDCtrlState1 = CType(c.Data, LLRPControl.CtrlState)
+                                    Handle_mRFIDCtrl1ReaderStatusChange(RFIDCtrlState1)
+
+                                Case SysEventCode.Reader2_RFIDConnectionStatusChanged
+
+                                    Handle_mRFIDCtrl2ConnectionStatusChange(mRFIDCtrl2_isConnected)
+                                Case SysEventCode.Reader2_RFIDStatusChanged
+                                    RFIDCtrlState2 = CType(c.Data, LLRPControl.CtrlState)
+                                    Handle_mRFIDCtrl2ReaderStatusChange(RFIDCtrlState2)
+
+                                Case SysEventCode.Reader3_RFIDConnectionStatusChanged
+
+                                    Handle_mRFIDCtrl3ConnectionStatusChange(mRFIDCtrl3_isConnected)
+                                Case SysEventCode.Reader3_RFIDStatusChanged
+                                    RFIDCtrlState3 = CType(c.Data, LLRPControl.CtrlState)
+                                    Handle_mRFIDCtrl3ReaderStatusChange(RFIDCtrlState3)
+
+                                Case SysEventCode.CoreAuthenticationChanged
+                                    Handle_mCoreCtrlAuthenticationChange(YUv0t0WVJj)
+                                Case SysEventCode.CoreConnectionChanged
+                                Case SysEventCode.Reader1_TagRead
+
+                                Case SysEventCode.Reader1_ReaderSettingsChanged
+
+                                Case SysEventCode.Reader2_StartupTimerExpired
+                                Case SysEventCode.Reader3_TagRead
+
+                                Case SysEventCode.Reader3_ReaderSettingsChanged
+                                Case SysEventCode.Finished
+                            End Select
+
+                            ' This is evaluated after every Startup event, whatever its code. It
+                            ' can move to Idle before the input and product-present handling
+                            ' below, and that handling still runs for this event.
+                            Handle_State_CheckStartup()
+
+                            Select Case c.EventCode
+                                Case SysEventCode.InputChanged
+                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+
+                                Case SysEventCode.ProductPresentChanged
+                                    Dim data As ProdPresentSensorState
+                                    data = c.Data
+
+                                    RaiseEvent ProductPresentChanged(Me, data)
+
+                            End Select
+                        Case SysState.Idle
+                            Select Case c.EventCode
+                                Case SysEventCode.InputChanged
+                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+
+                                Case SysEventCode.DataLoaded
+                                    Dim CycleCountLocation As String
+                                    CycleCountLocation = c.Data.ToString
+                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+
+                                Case SysEventCode.ProductPresentChanged
+                                    Dim data As ProdPresentSensorState
+                                    data = c.Data
+
+                                    RaiseEvent ProductPresentChanged(Me, data)
+
+                            End Select
+                        Case SysState.OpenCycleCount
+                            Select Case c.EventCode
+                                Case SysEventCode.IOStatusChanged
+                                Case SysEventCode.SysEventFailed
+
+                                Case SysEventCode.InputChanged
+                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+
+                                Case SysEventCode.DataLoaded
+                                    Dim CycleCountLocation As String
+                                    CycleCountLocation = c.Data.ToString
+                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+
+                                Case SysEventCode.ProductPresentChanged
+                                    Dim data As ProdPresentSensorState
+                                    data = c.Data
+
+                                    RaiseEvent ProductPresentChanged(Me, data)
+                                Case SysEventCode.ProcessManualSync
+                                    Handle_State_OpenCycleCount_ManualSync()
+                            End Select
+                        Case SysState.LookForLocation
+
+                            Select Case c.EventCode
+                                Case SysEventCode.InputChanged
+                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+                                Case SysEventCode.LocationRead
+                                    Dim location As BayTag96 = CType(c.Data, BayTag96)
+                                    Handle_State_LookForLocation_LocationRead(location)
+                                Case SysEventCode.ProductPresentChanged
+                                    Dim data As ProdPresentSensorState
+                                    data = c.Data
+                                    RaiseEvent ProductPresentChanged(Me, data)
+                                Case SysEventCode.ProcessManualSync
+                                    Handle_State_OpenCycleCount_ManualSync()
+                                Case SysEventCode.PauseChanged
+                                    ' The flag bg60X6tunc decides whether pause is applied or
+                                    ' lifted. EventProcessed follows in both cases.
+                                    If bg60X6tunc Then
+                                        Handle_State_CycleCounting_PauseEnabled()
+
+                                    Else
+                                        Handle_State_CycleCounting_PauseDisabled()
+                                    End If
+                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                            End Select
+                        Case SysState.CycleCounting
+
+                            Select Case c.EventCode
+                                Case SysEventCode.IOStatusChanged
+                                Case SysEventCode.SysEventFailed
+                                Case SysEventCode.DataLoaded
+
+                                Case SysEventCode.LocationChanged
+
+                                Case SysEventCode.PalletRead
+
+                                Case SysEventCode.LocationRead
+                                    Dim Location As BayTag96 = CType(c.Data, BayTag96)
+                                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ReceivedLocationRead, Location.Aisle, Location.Bay)
+                                    ' A location read during counting goes through the same
+                                    ' handler as in LookForLocation.
+                                    Handle_State_LookForLocation_LocationRead(Location)
+
+                                Case SysEventCode.InputChanged
+                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+                                Case SysEventCode.ProductPresentChanged
+                                    Dim data As ProdPresentSensorState
+                                    data = c.Data
+                                    RaiseEvent ProductPresentChanged(Me, data)
+                                Case SysEventCode.CycleCntDetl_Upsert
+                                    Dim data As LicensePlateData
+
+
+                                    data = c.Data
+                                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ReceivedLicensePlateData, data.LPTag.LicensePlate, data.Antenna.ToString, data.RSSI.ToString)
+                                    Handle_CycleCount_LicensePlateRead(data)
+
+                                Case SysEventCode.ProcessEndOfAisle
+                                    Handle_CycleCount_ProcessEndOfAisle()
+                                Case SysEventCode.ProcessManualSync
+                                    Handle_State_OpenCycleCount_ManualSync()
+                                Case SysEventCode.PauseChanged
+                                    If bg60X6tunc Then
+                                        Handle_State_CycleCounting_PauseEnabled()
+
+                                    Else
+                                        Handle_State_CycleCounting_PauseDisabled()
+                                    End If
+                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                            End Select
+
+                        Case SysState.Finished
+                            Select Case c.EventCode
+
+                                Case SysEventCode.Finished
+
+                                    ' EventProcessed is raised before the cycle count is closed,
+                                    ' so listeners see the Finished state first.
+                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                                    HandleCloseCycleCount()
+
+                            End Select
+                        Case SysState.Paused
+
+                        Case SysState.Failed
+                        Case SysState.Fault
+                        Case SysState.ReaderFault
+                    End Select
+                End SyncLock
+
+            Else
+
+                ' Only this branch tolerates a Nothing event.
+                If Not c Is Nothing Then
+
+                    Select Case c.EventCode
+                        Case SysEventCode.IOStatusChanged
+                            ' This reads the controller's live IsConnected, where the Startup
+                            ' branch passes the cached mIOCtrl_isConnected.
+                            RaiseEvent mIOCtrlConnectionStatusChanged(Me, mIOCtrl.IsConnected)
+
+                        Case SysEventCode.CoreAuthenticationChanged
+                            Handle_mCoreCtrlAuthenticationChange(YUv0t0WVJj)
+
+                        Case SysEventCode.Reader1_RFIDStatusChanged
+                            ' Unlike the Startup branch, reader states are passed on here without
+                            ' being stored in RFIDCtrlState1 to 3.
+                            Handle_mRFIDCtrl1ReaderStatusChange(CType(c.Data, LLRPControl.CtrlState))
+                        Case SysEventCode.Reader1_RFIDConnectionStatusChanged
+
+                            Handle_mRFIDCtrl1ConnectionStatusChange(mRFIDCtrl1_isConnected)
+                        Case SysEventCode.Reader2_RFIDStatusChanged
+                            Handle_mRFIDCtrl2ReaderStatusChange(CType(c.Data, LLRPControl.CtrlState))
+
+                        Case SysEventCode.Reader3_RFIDStatusChanged
+                            Handle_mRFIDCtrl3ReaderStatusChange(CType(c.Data, LLRPControl.CtrlState))
+
+                    End Select
+
+                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                End If
+            End If
+
+            ' A state change requested while this event was handled is applied only after
+            ' dispatch, so the entry and exit actions never run in the middle of a Select. If an
+            ' exception is thrown earlier, the request stays pending and is applied after the next
+            ' event.
+            If Not sAB0EUZTSw Is Nothing Then
+                Handle_ChangeState(sAB0EUZTSw.F5ScrbXMmU())
+                ' A request queued during the Handle_ChangeState call above, such as the switch to
+                ' Idle when leaving Paused, is discarded here.
+                sAB0EUZTSw = Nothing
+            End If
+
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_State:\n%0", ex.Message & vbCrLf & ex.ToString)
+        End Try
+
+
+    End Sub
+
+
+    Private Sub Handle_State_CheckStartup()
+        Try
+            ' Only reader 1, the I/O controller and the flag passed to the core authentication
+            ' handler are required. Readers 2 and 3 do not hold back start-up. And does not
+            ' short-circuit, so all three operands are read.
+            If YUv0t0WVJj And mRFIDCtrl1_isConnected And mIOCtrl_isConnected Then
+                hDZ00yDaET = True
+                Lil0sEDNrj = True
+                Handle_ChangeState(SysState.Idle)
+
+            Else
+                Lil0sEDNrj = False
+            End If
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Exception, "Error in Handle_State_CheckStartup:\n%0", (ex.Message & vbCrLf & ex.ToString))
+        End Try
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Only one request is held at a time, so a second call before Handle_State applies it
+    ''' overwrites the first.
+    ''' </summary>
+    Private Sub Async_ChangeState(ByVal c As SysState)
+        sAB0EUZTSw = New StateChangeRequest(c)
+    End Sub
+
+    ''' <summary>
+    ''' Holds only the latest error. Handle_State clears it at the start of each event when no state
+    ''' change is pending.
+    ''' </summary>
+    Private Sub Handle_Error(ByVal cMsg As String, ByVal ParamArray Params() As Object)
+        d7Q0drYT0s = New EventError(cMsg, Params)
+    End Sub
+
+    ''' <summary>
+    ''' The steps run in this order: exit actions of the old state, record the previous state,
+    ''' switch, then entry actions. Entry actions therefore see both the new state and the previous
+    ''' one.
+    ''' </summary>
+    Private Sub Handle_ChangeState(ByVal c As SysState)
+
+        Try
+
+            Handle_StateEnded()
+            ENR0QQXAOT = X7M0VMwK2x
+
+            X7M0VMwK2x = c
+            Handle_StateStarted()
+
+            RaiseEvent StateChanged(Me, ENR0QQXAOT, X7M0VMwK2x)
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_ChangeState:\n%0", ex)
+        End Try
+
+
+    End Sub
+
+    Private Sub Handle_StateStarted()
+        ' When AppVariable.EnableStateEvents is True, this returns before any entry action runs,
+        ' including the logging, reader enabling and queued SystemReady.
+        If AppVariable.EnableStateEvents = True Then Exit Sub
+
+        Dim iOut As Short
+
+        Try
+
+
+            Select Case X7M0VMwK2x
+
+                Case SysState.Startup
+                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_Startup)
+                Case SysState.LookForLocation
+                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_LookForLocation)
+                    RaiseEvent SysMgrSendMessage(Me, "LLRP Server Awaiting Connection")
+
+                    mRFIDCtrl1.EnableRead(LLRPControl.CtrlEventId.EnableRead)
+                Case SysState.OpenCycleCount
+                    ' Reader 1 is enabled only when mIOCtrl_AllProdAbsent returns True. Otherwise
+                    ' the operator gets the OpenCycleExcept message and reads are not enabled
+                    ' here.
+                    If mIOCtrl_AllProdAbsent() Then
+                        Dim cProdPres As ProdPresentSensorState
+
+                        ' iOut runs from 0 to cAntCount - 1, and only sensors reporting presence
+                        ' are raised.
+                        For iOut = 0 To ProductPresent.cAntCount - 1
+                            If ProductPresent.cProductPresent(iOut) Then
+
+                                cProdPres = New ProdPresentSensorState(iOut, ProductPresent.cProductPresent(iOut))
+                                RaiseEvent ProductPresentChanged(Me, cProdPres)
+
+                            End If
+                        Next
+
+
+                        mRFIDCtrl1.EnableRead(LLRPControl.CtrlEventId.EnableRead)
+
+                    Else
+                        RaiseEvent SysMgrSendMessage(Me, My.Resources.msgSystemManager_OpenCycleExcept)
+
+                    End If
+                Case SysState.CycleCounting
+                    ' These entry actions run only when no bay tag is current. Re-entering with a
+                    ' tag already set does nothing.
+                    If mCurrBayTag Is Nothing Then
+                        Dim cProdPres As ProdPresentSensorState
+                        For iOut = 0 To ProductPresent.cAntCount - 1
+                            If ProductPresent.cProductPresent(iOut) Then
+
+                                cProdPres = New ProdPresentSensorState(iOut, ProductPresent.cProductPresent(iOut))
+                                RaiseEvent ProductPresentChanged(Me, cProdPres)
+
+                            End If
+                        Next
+                        RaiseEvent SysMgrSendMessage(Me, My.Resources.msgSystemManager_InitCracolin)
+                    End If
+                Case SysState.Idle
+                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_Idle)
+                    Dim cProdPres As ProdPresentSensorState
+
+                    ' Current sensor states are re-raised on entry so listeners resync. A
+                    ' cAntCount of zero raises nothing.
+                    For iOut = 0 To ProductPresent.cAntCount - 1
+                        If ProductPresent.cProductPresent(iOut) Then
+                            cProdPres = New ProdPresentSensorState(iOut, ProductPresent.cProductPresent(iOut))
+                            RaiseEvent ProductPresentChanged(Me, cProdPres)
+                        End If
+                    Next
+                    ' SystemReady goes through the queue, so it is handled after the current event
+                    ' rather than inside this state change.
+                    EnqueueEvent(New SysEvent(SysEventCode.SystemReady, Nothing))
+                Case SysState.Failed
+                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_Failed)
+                Case SysState.Fault
+                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_Fault)
+                Case SysState.Paused
+                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_Paused)
+                Case SysState.Finished
+                    AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_Finished)
+
+                    ' Entering Finished processes the end of the aisle at once. The Finished event
+                    ' then closes the cycle count from Handle_State.
+                    Handle_CycleCount_ProcessEndOfAisle()
+
+            End Select
+
+            RaiseEvent StateChanged(Me, ENR0QQXAOT, X7M0VMwK2x)
+
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_StateStarted():\n%0", ex)
+        End Try
+    End Sub
+
+    Private Sub Handle_StateEnded()
+
+        Try
+            AppLogger.LogMsg(LogLevel.Information, "%0 State has ended", X7M0VMwK2x.ToString)
+            Select Case X7M0VMwK2x
+
+                ' Leaving Paused queues a further change to Idle, which Handle_State applies once
+                ' the current event is finished.
+                Case SysState.Paused
+                    Async_ChangeState(SysState.Idle)
+                Case SysState.Startup
+                Case SysState.Idle
+                Case SysState.OpenCycleCount
+                Case SysState.LookForLocation
+                Case SysState.CycleCounting
+                Case SysState.UpdateCore
+                Case SysState.Finished
+                Case SysState.Failed
+                Case SysState.Fault
+
+            End Select
+
+
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_StateEnded():\n%0", ex)
+        End Try
+
+    End Sub
+
+    Private Sub EnqueueEvent(ByVal cEventCode As SysEventCode, Optional ByVal e As Object = Nothing)
+        ' The result of TryEnqueue is not checked, so an event the queue refuses is dropped.
+        mG10m2VVwu.TryEnqueue(New SysEvent(cEventCode, e))
+    End Sub
+
+    Private Sub EnqueueEvent(ByVal c As SysEvent)
+        mG10m2VVwu.TryEnqueue(c)
+
+    End Sub
+    ''' <summary>
+    ''' Events enqueued here go to the second queue, not the one EnqueueEvent feeds.
+    ''' </summary>
+    Private Sub EnqueueSecondaryEvent(ByVal cEventCode As SysEventCode, Optional ByVal e As Object = Nothing)
+        Gsc0LRXuOb.TryEnqueue(New SysEvent(cEventCode, e))
+
+    End Sub
+
+    Private Sub EnqueueSecondaryEvent(ByVal c As SysEvent)
+        Gsc0LRXuOb.TryEnqueue(c)
+    End Sub
+
+    ''' <summary>
+    ''' Reports the failed event together with the error message just recorded.
+    ''' </summary>
+    Private Sub Handle_Event_Failed(ByVal c As SysEvent)
+
+        Handle_Error(My.Resources.ErrorCodeEventFailed, c)
+        If d7Q0drYT0s Is Nothing = False Then
+            RaiseEvent EventFailed(Me, X7M0VMwK2x, c, d7Q0drYT0s.Msg)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Start-up is rechecked only while the I/O controller reports a connection.
+    ''' </summary>
+    Private Sub CheckStartupIfIOConnected()
+        If mIOCtrl.IsConnected Then
+            Handle_State_CheckStartup()
+        End If
+    End Sub
+
+    Private Sub Handle_mCoreCtrlStart(ByVal strCoreServerIP As String)
+
+
+        Try
+
+
+            ' mCoreCtrl is Shared, so this replaces the one client used by every instance. The old
+            ' client is shut down and given 500 ms before a new one is created.
+            If Not mCoreCtrl Is Nothing Then
+                mCoreCtrl.Shutdown()
+                System.Threading.Thread.Sleep(500)
+                mCoreCtrl = Nothing
+            End If
+
+            mCoreCtrl = New RenleTro.GalaxyTrack.Pridanor.Core.CoreClientControl(App.Configuration.CoreEndPointName, strCoreServerIP)
+            ' Handlers are attached before Start so early status and authentication changes are
+            ' not missed.
+            AddHandler mCoreCtrl.ConnectionStatusChanged, AddressOf mCoreCtrl_ConnectionStatusChanged
+            AddHandler mCoreCtrl.AuthenticationChanged, AddressOf mCoreCtrl_AuthenticationChanged
+
+            mCoreCtrl.Start()
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_mCoreCtrlStart:\n%0", ex)
+        End Try
+    End Sub
+
+
+    Private Sub mCoreCtrl_ConnectionStatusChanged(ByVal c As Object, ByVal e As Boolean)
+
+        Try
+            AppLogger.LogMsg(LogLevel.Information, "Core connection status changed to %0", e.ToString)
+            ' The flag is set on the calling thread right away. The event is queued for
+            ' Handle_State, which ignores CoreConnectionChanged during Startup.
+            W3I0cHknI3 = e
+
+            Dim EventData As Object = e
+            EnqueueEvent(SysEventCode.CoreConnectionChanged, EventData)
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Exception, "Exception in mCoreCtrl_ConnectionStatusChanged:\n%0", ex)
+        End Try
+    End Sub
+
+End Class
