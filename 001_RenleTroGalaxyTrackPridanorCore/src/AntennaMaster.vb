@@ -53,4 +53,10 @@ Public Class AntennaMaster
     <DataMember(Order:=36)> Public Reader3Ant4Enabled As Boolean
     <DataMember(Order:=37)> Public Reader3Ant4Pwr As Double
     <DataMember(Order:=38)> Public Reader3Ant4Sens As Integer
+    Sub New()
+        MyBase.New()
+    End Sub
+    Sub New(ByVal ErrCode As ErrorCode, ByVal ErrMsg As String)
+        MyBase.New(ErrCode, ErrMsg)
+    End Sub
 End Class

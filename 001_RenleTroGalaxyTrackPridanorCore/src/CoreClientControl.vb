@@ -68,6 +68,22 @@ Public Class CoreClientControl
 	''' could not be immediately sent to the Core Service Host.
 	''' </summary>
 	Private ForceIntoQueueDir As String
+	''' <summary>
+	''' Guards AuthRsp, which each sign-in replaces.
+	''' </summary>
+	Private ReadOnly AuthLock As New Object
+
+	''' <summary>
+	''' The restart signal starts set, so the service thread builds the first proxy on its first pass.
+	''' </summary>
+	Public Sub New(ByVal EndPointName As String, ByVal ActivationKey As String)
+		MyBase.New()
+		RestartSignal = New System.Threading.ManualResetEvent(True)
+		AuthNowSignal = New System.Threading.ManualResetEvent(False)
+		SetStatusNowSignal = New System.Threading.ManualResetEvent(False)
+		CurrentStationStatus = New StationStatus
+		Init(EndPointName, ActivationKey)
+	End Sub
 
 	Private Sub Init(ByVal pEndPointName As String,
 		ByVal pActivationKey As String)
@@ -110,8 +126,9 @@ Public Class CoreClientControl
 		' reading the folder or assembly info again.
 		Static path As String = Nothing
 		If path Is Nothing Then
-			path = System.Environment.GetFolderPath(
-			System.Environment.SpecialFolder.CommonApplicationData)
+			' On Linux the common folder (/usr/share) is not writable, so the user's own data folder is used.
+			path = System.Environment.GetFolderPath(If(System.Environment.OSVersion.Platform = PlatformID.Unix,
+			System.Environment.SpecialFolder.LocalApplicationData, System.Environment.SpecialFolder.CommonApplicationData))
 			' Company and product names pass through RemoveIllegalCharsInFileName with "_" as the
 			' replacement, so each can be used as a folder name.
 			path = IO.Path.Combine(path, Misc.RemoveIllegalCharsInFileName(My.Application.Info.CompanyName, "_"))
@@ -354,7 +371,7 @@ Public Class CoreClientControl
 		Return Not Reply.IsError
 	End Function
 
-	Public Function AntennaConfig_GetAll(Reply As AntennaConfigResponse) As Boolean
+	Public Function AntennaConfig_GetAll(ByRef Reply As AntennaConfigResponse) As Boolean
 		Reply = Nothing
 		Try
 
@@ -452,7 +469,7 @@ Public Class CoreClientControl
 	End Function
 
 
-	Public Function CycleCntMstr_GetAll(Reply As CycleCntMstrListResponse) As Boolean
+	Public Function CycleCntMstr_GetAll(ByRef Reply As CycleCntMstrListResponse) As Boolean
 		Reply = Nothing
 		Try
 			If IsConnected Then
@@ -473,7 +490,7 @@ Public Class CoreClientControl
 		ErrorCheckReply(Reply)
 		Return Not Reply.IsError
 	End Function
-	Public Function CycleCntMstr_GetByStatus(Status As String, TheState As String, Reply As CycleCntMstrListResponse) As Boolean
+	Public Function CycleCntMstr_GetByStatus(Status As String, TheState As String, ByRef Reply As CycleCntMstrListResponse) As Boolean
 		Reply = Nothing
 
 		Try
@@ -561,7 +578,7 @@ Public Class CoreClientControl
 		ErrorCheckReply(reply)
 		Return Not reply.IsError
 	End Function
-	Public Function CycleCountDtl_GetByMstrKey(CylCntMstrKey As Integer, Reply As CycleCntDtlListResponse) As Boolean
+	Public Function CycleCountDtl_GetByMstrKey(CylCntMstrKey As Integer, ByRef Reply As CycleCntDtlListResponse) As Boolean
 		Reply = Nothing
 		Try
 			If IsConnected Then
@@ -1114,7 +1131,9 @@ Public Class CoreClientControl
 					End If
 				Else
 
-					' The restart signal is sent when the client parameters have changed. 
+					' The restart signal is sent when the client parameters have changed, and a lost
+					' proxy is rebuilt the same way.
+					If Proxy Is Nothing Then RestartSignal.Set()
 					If RestartSignal.WaitOne(0, False) Then
 						ProxyDisconnected()
 						RestartSignal.Reset()
@@ -1147,8 +1166,8 @@ Public Class CoreClientControl
 								AuthenticateStation()
 
 							End SyncLock
-							' AuthRsp stays Nothing until some authentication reply has arrived. A
-							' failed call also leaves the previous AuthRsp in place.
+							' AuthRsp stays Nothing until some authentication reply has arrived, and a
+							' failed call clears it.
 							If AuthRsp Is Nothing Then
 								AppLogger.LogMsg(LogLevel.DebugInfo, "Cannot connect to server")
 								connectstopwatch = Stopwatch.StartNew()
@@ -1222,6 +1241,8 @@ Public Class CoreClientControl
 									' for a later pass.
 									If rsp IsNot Nothing AndAlso Not rsp.IsError Then
 										TagObsStore.Delete(id)
+									Else
+										Exit While
 									End If
 								End If
 
@@ -1243,6 +1264,8 @@ Public Class CoreClientControl
 								SendDeactivation(ObservationRAMQueue.Peek, rsp)
 								If rsp IsNot Nothing AndAlso Not rsp.IsError Then
 									ObservationRAMQueue.Dequeue()
+								Else
+									Exit While
 								End If
 							End While
 						End If
@@ -1312,7 +1335,7 @@ Public Class CoreClientControl
 	End Function
 
 	Private Function IsAuthenticated() As Boolean
-		SyncLock AuthRsp
+		SyncLock AuthLock
 			Return AuthRsp IsNot Nothing AndAlso Not AuthRsp.IsError
 		End SyncLock
 	End Function
@@ -1336,14 +1359,13 @@ Public Class CoreClientControl
 	Private Sub ProxyDisconnected()
 		Try
 			If Proxy IsNot Nothing Then
-				' A faulted channel cannot be closed, so it is aborted. Otherwise it is closed,
-				' and the station logs off first only while authenticated, because log-off needs
-				' the token.
+				' The station logs off first only while authenticated, because log-off needs the
+				' token. The channel is then aborted: Close on a duplex channel stalls on Mono.
 				If Proxy.State <> System.ServiceModel.CommunicationState.Faulted Then
 					If Me.IsConnected Then
 						Proxy.StationLogOff(Station_AuthToken)
 					End If
-					Proxy.Close()
+					Proxy.Abort()
 				Else
 					Proxy.Abort()
 				End If
@@ -1367,8 +1389,8 @@ Public Class CoreClientControl
 		Try
 			' The old code is read before the call, so AuthenticationChanged fires only when the
 			' error code changes, not on every sign-in.
-			Dim OldErrorCode As ErrorCode = AuthRsp.ErrCode
-			SyncLock AuthRsp
+			Dim OldErrorCode As ErrorCode = If(AuthRsp Is Nothing, ErrorCode.Unknown, AuthRsp.ErrCode)
+			SyncLock AuthLock
 				AuthRsp = Proxy.AuthenticateStation(Me.ActivationKeyEncrypted)
 
 				success = Not AuthRsp.IsError
@@ -1384,8 +1406,11 @@ Public Class CoreClientControl
 			End SyncLock
 
 		Catch ex As Exception
-			' If the call throws, AuthRsp keeps its previous value. The error is recorded as
-			' NoResponse, and the service thread is signalled to rebuild the proxy.
+			' If the call throws, AuthRsp is cleared so an old success does not count. The error
+			' is recorded as NoResponse, and the service thread is signalled to rebuild the proxy.
+			SyncLock AuthLock
+				AuthRsp = Nothing
+			End SyncLock
 			Me.LastError = ErrorCode.NoResponse
 			Me.LastErrorMsg = ex.Message
 			Me.RestartSignal.Set()

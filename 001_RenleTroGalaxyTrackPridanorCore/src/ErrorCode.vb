@@ -21,5 +21,6 @@ Public Enum ErrorCode
     ServerFault = 13
     NoResponse = 14
     BaseNotAuthorized = 15
+    TxError = 16
     Unknown = 255
 End Enum

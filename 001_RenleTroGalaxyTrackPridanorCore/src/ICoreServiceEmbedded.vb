@@ -131,7 +131,7 @@ Public Class CoreServiceEmbeddedClient
         Return MyBase.Channel.GetVersion()
     End Function
 
-    Public Function GetAntennaMaster(ByVal AuthToken As String, ByVal Aisle As String) As RenleTro.GalaxyTrack.AntennaMaster Implements RenleTro.GalaxyTrack.Pridanor.Core.ICoreServiceEmbedded.GetAntennaMaster
+    Public Function GetAntennaMaster(ByVal AuthToken As String, ByVal Aisle As String) As RenleTro.GalaxyTrack.Pridanor.Core.AntennaMaster Implements RenleTro.GalaxyTrack.Pridanor.Core.ICoreServiceEmbedded.GetAntennaMaster
         Return MyBase.Channel.GetAntennaMaster(AuthToken, Aisle)
     End Function
 
