@@ -36,13 +36,28 @@ Public Class clsProductPresent
     Private tmrProductPresent08 As Timers.Timer
     Private tmrProductPresent09 As Timers.Timer
 
+    ''' <summary>Slots 0 to 9; Reader3_Antenna_N_Sensor is slot 5 + N.</summary>
+    Public Const cAntCount As Integer = 10
+
     ''' <summary>
-    ''' In a DeBUG build this returns at once and the timers are left as they are.
+    ''' Creates the ten timers with an interval of ProductPresent_Seconds and wires their Elapsed
+    ''' handlers.
     ''' </summary>
+    Public Sub New()
+        Dim ms As Double = App.Configuration.ProductPresent_Seconds * 1000
+        tmrProductPresent00 = New Timers.Timer(ms) : AddHandler tmrProductPresent00.Elapsed, AddressOf tmrProductPresent00_Elapsed
+        tmrProductPresent01 = New Timers.Timer(ms) : AddHandler tmrProductPresent01.Elapsed, AddressOf tmrProductPresent01_Elapsed
+        tmrProductPresent02 = New Timers.Timer(ms) : AddHandler tmrProductPresent02.Elapsed, AddressOf tmrProductPresent02_Elapsed
+        tmrProductPresent03 = New Timers.Timer(ms) : AddHandler tmrProductPresent03.Elapsed, AddressOf tmrProductPresent03_Elapsed
+        tmrProductPresent04 = New Timers.Timer(ms) : AddHandler tmrProductPresent04.Elapsed, AddressOf tmrProductPresent04_Elapsed
+        tmrProductPresent05 = New Timers.Timer(ms) : AddHandler tmrProductPresent05.Elapsed, AddressOf tmrProductPresent05_Elapsed
+        tmrProductPresent06 = New Timers.Timer(ms) : AddHandler tmrProductPresent06.Elapsed, AddressOf tmrProductPresent06_Elapsed
+        tmrProductPresent07 = New Timers.Timer(ms) : AddHandler tmrProductPresent07.Elapsed, AddressOf tmrProductPresent07_Elapsed
+        tmrProductPresent08 = New Timers.Timer(ms) : AddHandler tmrProductPresent08.Elapsed, AddressOf tmrProductPresent08_Elapsed
+        tmrProductPresent09 = New Timers.Timer(ms) : AddHandler tmrProductPresent09.Elapsed, AddressOf tmrProductPresent09_Elapsed
+    End Sub
+
     Public Sub Shutdown()
-#If DeBUG = True Then
-        Return
-#End If
         tmrProductPresent00.Enabled = False
         tmrProductPresent00.Dispose()
         tmrProductPresent01.Enabled = False
@@ -79,13 +94,7 @@ Public Class clsProductPresent
         End Set
     End Property
 
-    ''' <summary>
-    ''' In a DeBUG build this returns at once, so presence is never updated or reported there.
-    ''' </summary>
     Public Sub SetTempProdPresent(Ant As Integer, IsPresent As Boolean)
-#If DeBUG = True Then
-        Return
-#End If
         Try
             AppLogger.LogMsg(LogLevel.Debug, "SetTempProdPresent() : ", {Ant.ToString(), IsPresent.ToString()})
             ' An Ant of 10 or more is ignored. A negative Ant passes this test, matches no Case
@@ -119,6 +128,16 @@ Public Class clsProductPresent
             AppLogger.LogMsg(LogLevel.Error, "clsProductPresent.sETTempProdPresent() : ", {"EXCEPTION : ", ex.Message & " INNER EXCEPTION : " & ex.ToString})
         End Try
     End Sub
+
+    Public ReadOnly Property cProductPresent(Ant As Integer) As Boolean
+        Get
+            Return TagPresent(Ant)
+        End Get
+    End Property
+
+    Public Function GetProdPresent(code As PresentCode) As Boolean
+        Return TagPresent(code)
+    End Function
 
     ''' <summary>
     ''' Ants outside 0 to 9 are ignored. The pending value is not changed, so the elapse reports
@@ -210,3 +229,11 @@ Public Class clsProductPresent
     End Sub
 
 End Class
+
+''' <summary>The clsProductPresent slots of reader 3's antenna sensors.</summary>
+Public Enum PresentCode
+    Reader3_Antenna_1_Sensor = 6
+    Reader3_Antenna_2_Sensor = 7
+    Reader3_Antenna_3_Sensor = 8
+    Reader3_Antenna_4_Sensor = 9
+End Enum
