@@ -11,6 +11,9 @@ Imports System.Security.Cryptography
 ''' </summary>
 Public Module Security
 
+    ''' <summary>The one key the Options password hash (EncryptStringHMACSHA256) uses everywhere.</summary>
+    Public Const PasswordHashKey As String = "HMAC_KEY_PLACEHOLDER"
+
     ''' <summary>
     ''' Yields a 16-byte digest, so always 24 Base64 characters.
     ''' </summary>

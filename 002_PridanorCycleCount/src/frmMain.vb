@@ -790,7 +790,7 @@ Public Class frmMain
                 Dim x = frm.ShowDialog
                 If x = System.Windows.Forms.DialogResult.OK Then
                     '** if entered
-                    If Security.EncryptStringSHA256(frm.Password) = EncryptedValidPassword Then
+                    If Security.EncryptStringHMACSHA256(frm.Password, Security.PasswordHashKey) = EncryptedValidPassword Then
                         compare = True
                     Else
                         '** if no match tell em

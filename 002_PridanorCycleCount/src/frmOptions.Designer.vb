@@ -406,7 +406,7 @@ Partial Class frmOptions
         '
         'ImageList1
         '
-        Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1.Images.AddRange(New System.Drawing.Image() {My.Resources.CheckBoxOff, My.Resources.CheckBox})
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         Me.ImageList1.Images.SetKeyName(0, "CheckBoxOff.gif")
         Me.ImageList1.Images.SetKeyName(1, "CheckBox.gif")

@@ -62,11 +62,11 @@ Public Class frmOptions
     ''' <param name="e"></param>
     Private Sub btnSetNewPassword_Click(sender As Object, e As EventArgs) Handles btnSetNewPassword.Click
         ' Validate passwords and confirm they are matching and set
-        If RenleTro.Utility.Security.EncryptStringHMACSHA256AsBase64(txtCurrentPassword.Text, "HMAC_KEY_PLACEHOLDER") = App.Configuration.InstalledResourceCode Then
+        If Security.EncryptStringHMACSHA256(txtCurrentPassword.Text, Security.PasswordHashKey) = App.Configuration.InstalledResourceCode Then
             ' Two empty new-password boxes are equal and are accepted.
             If txtNewPassword1.Text = txtNewPassword2.Text Then
                 ' Save new password
-                App.Configuration.InstalledResourceCode = RenleTro.Utility.Security.EncryptStringHMACSHA256AsBase64(txtNewPassword1.Text, "HMAC_KEY_PLACEHOLDER")
+                App.Configuration.InstalledResourceCode = Security.EncryptStringHMACSHA256(txtNewPassword1.Text, Security.PasswordHashKey)
                 ' This is written at once, so Cancel does not undo a password change.
                 App.Configuration.Write()
 
