@@ -7,34 +7,6 @@ Partial Public Class dsGalaxyTrack
     Partial Public Class HighJumpDataDataTable
         Inherits Global.System.Data.TypedTableBase(Of HighJumpDataRow)
         
-        Private jGRcWDVQq9 As Global.System.Data.DataColumn
-        
-        Private tTEcTlWFUL As Global.System.Data.DataColumn
-        
-        Private MohckVe9c8 As Global.System.Data.DataColumn
-        
-        Private VX4cSI4Opf As Global.System.Data.DataColumn
-        
-        Private MpkcemSIIY As Global.System.Data.DataColumn
-        
-        Private sSEcB53DOO As Global.System.Data.DataColumn
-        
-        Private Rx3cD4Jxid As Global.System.Data.DataColumn
-        
-        Private Ef8cCSM4Nx As Global.System.Data.DataColumn
-        
-        Private qRgc3hkvoG As Global.System.Data.DataColumn
-        
-        Private DGhcMR6lxZ As Global.System.Data.DataColumn
-        
-        Private pKdc5XtNn0 As Global.System.Data.DataColumn
-        
-        Private SlVcqo7tNI As Global.System.Data.DataColumn
-        
-        Private MIjcHpnYZb As Global.System.Data.DataColumn
-        
-        Private frNcaXjRPu As Global.System.Data.DataColumn
-        
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
         Public Event HighJumpDataRowChanged As HighJumpDataRowChangeEventHandler
         
@@ -96,70 +68,70 @@ Partial Public Class dsGalaxyTrack
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
         Friend Sub InitVars()
-            Me.jGRcWDVQq9 = MyBase.Columns("RecId")
-            Me.tTEcTlWFUL = MyBase.Columns("RecordCreateDate")
-            Me.MohckVe9c8 = MyBase.Columns("Processed")
-            Me.VX4cSI4Opf = MyBase.Columns("ErrMsg")
-            Me.MpkcemSIIY = MyBase.Columns("ProcessDate")
-            Me.sSEcB53DOO = MyBase.Columns("DateTimeScanned")
-            Me.Rx3cD4Jxid = MyBase.Columns("WhId")
-            Me.Ef8cCSM4Nx = MyBase.Columns("HuId")
-            Me.qRgc3hkvoG = MyBase.Columns("Aisle")
-            Me.DGhcMR6lxZ = MyBase.Columns("Bay")
-            Me.pKdc5XtNn0 = MyBase.Columns("Level")
-            Me.SlVcqo7tNI = MyBase.Columns("LocationId")
-            Me.MIjcHpnYZb = MyBase.Columns("GalaxyLocation")
-            Me.frNcaXjRPu = MyBase.Columns("TagId")
+            Me.columnRecId = MyBase.Columns("RecId")
+            Me.columnRecordCreateDate = MyBase.Columns("RecordCreateDate")
+            Me.columnProcessed = MyBase.Columns("Processed")
+            Me.columnErrMsg = MyBase.Columns("ErrMsg")
+            Me.columnProcessDate = MyBase.Columns("ProcessDate")
+            Me.columnDateTimeScanned = MyBase.Columns("DateTimeScanned")
+            Me.columnWhId = MyBase.Columns("WhId")
+            Me.columnHuId = MyBase.Columns("HuId")
+            Me.columnAisle = MyBase.Columns("Aisle")
+            Me.columnBay = MyBase.Columns("Bay")
+            Me.columnLevel = MyBase.Columns("Level")
+            Me.columnLocationId = MyBase.Columns("LocationId")
+            Me.columnGalaxyLocation = MyBase.Columns("GalaxyLocation")
+            Me.columnTagId = MyBase.Columns("TagId")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
         Private Sub InitClass()
-            Me.jGRcWDVQq9 = New Global.System.Data.DataColumn("RecId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.jGRcWDVQq9)
-            Me.tTEcTlWFUL = New Global.System.Data.DataColumn("RecordCreateDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.tTEcTlWFUL)
-            Me.MohckVe9c8 = New Global.System.Data.DataColumn("Processed", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.MohckVe9c8)
-            Me.VX4cSI4Opf = New Global.System.Data.DataColumn("ErrMsg", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.VX4cSI4Opf)
-            Me.MpkcemSIIY = New Global.System.Data.DataColumn("ProcessDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.MpkcemSIIY)
-            Me.sSEcB53DOO = New Global.System.Data.DataColumn("DateTimeScanned", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.sSEcB53DOO)
-            Me.Rx3cD4Jxid = New Global.System.Data.DataColumn("WhId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.Rx3cD4Jxid)
-            Me.Ef8cCSM4Nx = New Global.System.Data.DataColumn("HuId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.Ef8cCSM4Nx)
-            Me.qRgc3hkvoG = New Global.System.Data.DataColumn("Aisle", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.qRgc3hkvoG)
-            Me.DGhcMR6lxZ = New Global.System.Data.DataColumn("Bay", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.DGhcMR6lxZ)
-            Me.pKdc5XtNn0 = New Global.System.Data.DataColumn("Level", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.pKdc5XtNn0)
-            Me.SlVcqo7tNI = New Global.System.Data.DataColumn("LocationId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.SlVcqo7tNI)
-            Me.MIjcHpnYZb = New Global.System.Data.DataColumn("GalaxyLocation", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.MIjcHpnYZb)
-            Me.frNcaXjRPu = New Global.System.Data.DataColumn("TagId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.frNcaXjRPu)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Dynamic_Constraint1", New Global.System.Data.DataColumn() {Me.jGRcWDVQq9}, true))
-            Me.jGRcWDVQq9.AutoIncrement = true
-            Me.jGRcWDVQq9.AutoIncrementSeed = -1
-            Me.jGRcWDVQq9.AutoIncrementStep = -1
-            Me.jGRcWDVQq9.AllowDBNull = false
-            Me.jGRcWDVQq9.ReadOnly = true
-            Me.jGRcWDVQq9.Unique = true
-            Me.MohckVe9c8.MaxLength = 1
-            Me.VX4cSI4Opf.MaxLength = 250
-            Me.Rx3cD4Jxid.MaxLength = 10
-            Me.Ef8cCSM4Nx.MaxLength = 22
-            Me.qRgc3hkvoG.MaxLength = 3
-            Me.DGhcMR6lxZ.MaxLength = 2
-            Me.pKdc5XtNn0.MaxLength = 2
-            Me.SlVcqo7tNI.MaxLength = 30
-            Me.MIjcHpnYZb.MaxLength = 10
-            Me.frNcaXjRPu.MaxLength = 30
+            Me.columnRecId = New Global.System.Data.DataColumn("RecId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRecId)
+            Me.columnRecordCreateDate = New Global.System.Data.DataColumn("RecordCreateDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRecordCreateDate)
+            Me.columnProcessed = New Global.System.Data.DataColumn("Processed", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProcessed)
+            Me.columnErrMsg = New Global.System.Data.DataColumn("ErrMsg", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnErrMsg)
+            Me.columnProcessDate = New Global.System.Data.DataColumn("ProcessDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnProcessDate)
+            Me.columnDateTimeScanned = New Global.System.Data.DataColumn("DateTimeScanned", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDateTimeScanned)
+            Me.columnWhId = New Global.System.Data.DataColumn("WhId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnWhId)
+            Me.columnHuId = New Global.System.Data.DataColumn("HuId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHuId)
+            Me.columnAisle = New Global.System.Data.DataColumn("Aisle", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAisle)
+            Me.columnBay = New Global.System.Data.DataColumn("Bay", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBay)
+            Me.columnLevel = New Global.System.Data.DataColumn("Level", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLevel)
+            Me.columnLocationId = New Global.System.Data.DataColumn("LocationId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLocationId)
+            Me.columnGalaxyLocation = New Global.System.Data.DataColumn("GalaxyLocation", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGalaxyLocation)
+            Me.columnTagId = New Global.System.Data.DataColumn("TagId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnTagId)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Dynamic_Constraint1", New Global.System.Data.DataColumn() {Me.columnRecId}, true))
+            Me.columnRecId.AutoIncrement = true
+            Me.columnRecId.AutoIncrementSeed = -1
+            Me.columnRecId.AutoIncrementStep = -1
+            Me.columnRecId.AllowDBNull = false
+            Me.columnRecId.ReadOnly = true
+            Me.columnRecId.Unique = true
+            Me.columnProcessed.MaxLength = 1
+            Me.columnErrMsg.MaxLength = 250
+            Me.columnWhId.MaxLength = 10
+            Me.columnHuId.MaxLength = 22
+            Me.columnAisle.MaxLength = 3
+            Me.columnBay.MaxLength = 2
+            Me.columnLevel.MaxLength = 2
+            Me.columnLocationId.MaxLength = 30
+            Me.columnGalaxyLocation.MaxLength = 10
+            Me.columnTagId.MaxLength = 30
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -322,6 +294,24 @@ Partial Public Class dsGalaxyTrack
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
             Me.InitVars()
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

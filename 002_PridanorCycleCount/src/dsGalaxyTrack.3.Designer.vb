@@ -9,8 +9,6 @@ Partial Public Class dsGalaxyTrack
         
         Private columnRecId As Global.System.Data.DataColumn
         
-        Private columnCycleCountId As Global.System.Data.DataColumn
-        
         Private columnHJEntryId As Global.System.Data.DataColumn
         
         Private columnLicensePlate As Global.System.Data.DataColumn
@@ -226,7 +224,7 @@ Partial Public Class dsGalaxyTrack
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
         Friend Sub InitVars()
             Me.columnRecId = MyBase.Columns("RecId")
-            Me.columnCycleCountId = MyBase.Columns("CycleCountId")
+            Me.columnCyclCntMstrId = MyBase.Columns("CyclCntMstrId")
             Me.columnHJEntryId = MyBase.Columns("HJEntryId")
             Me.columnLicensePlate = MyBase.Columns("LicensePlate")
             Me.columnHJ_WarehouseId = MyBase.Columns("HJ_WarehouseId")
@@ -249,8 +247,8 @@ Partial Public Class dsGalaxyTrack
         Private Sub InitClass()
             Me.columnRecId = New Global.System.Data.DataColumn("RecId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRecId)
-            Me.columnCycleCountId = New Global.System.Data.DataColumn("CycleCountId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCycleCountId)
+            Me.columnCyclCntMstrId = New Global.System.Data.DataColumn("CyclCntMstrId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCyclCntMstrId)
             Me.columnHJEntryId = New Global.System.Data.DataColumn("HJEntryId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnHJEntryId)
             Me.columnLicensePlate = New Global.System.Data.DataColumn("LicensePlate", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -285,7 +283,7 @@ Partial Public Class dsGalaxyTrack
             Me.columnRecId.AutoIncrementSeed = -1
             Me.columnRecId.AutoIncrementStep = -1
             Me.columnRecId.AllowDBNull = false
-            Me.columnCycleCountId.AllowDBNull = false
+            Me.columnCyclCntMstrId.AllowDBNull = false
             Me.columnHJEntryId.AllowDBNull = false
             Me.columnLicensePlate.AllowDBNull = false
             Me.columnLicensePlate.Unique = true

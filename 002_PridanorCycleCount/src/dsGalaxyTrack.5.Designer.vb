@@ -104,6 +104,24 @@ Partial Public Class dsGalaxyTrack
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
         Public ReadOnly Property AntennaConfigurationColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnAntennaConfiguration
@@ -465,6 +483,93 @@ Partial Public Class dsGalaxyTrack
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
             Return New AntennaConfigDataTable()
         End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnAntennaConfiguration = MyBase.Columns("AntennaConfiguration")
+            Me.columnReader1Ant1Enabled = MyBase.Columns("Reader1Ant1Enabled")
+            Me.columnReader1Ant1Pwr = MyBase.Columns("Reader1Ant1Pwr")
+            Me.columnReader1Ant1Sens = MyBase.Columns("Reader1Ant1Sens")
+            Me.columnReader1Ant2Enabled = MyBase.Columns("Reader1Ant2Enabled")
+            Me.columnReader1Ant2Pwr = MyBase.Columns("Reader1Ant2Pwr")
+            Me.columnReader1Ant2Sens = MyBase.Columns("Reader1Ant2Sens")
+            Me.columnReader1Ant3Enabled = MyBase.Columns("Reader1Ant3Enabled")
+            Me.columnReader1Ant3Pwr = MyBase.Columns("Reader1Ant3Pwr")
+            Me.columnReader1Ant3Sens = MyBase.Columns("Reader1Ant3Sens")
+            Me.columnReader1Ant4Enabled = MyBase.Columns("Reader1Ant4Enabled")
+            Me.columnReader1Ant4Pwr = MyBase.Columns("Reader1Ant4Pwr")
+            Me.columnReader1Ant4Sens = MyBase.Columns("Reader1Ant4Sens")
+            Me.columnReader2Ant1Enabled = MyBase.Columns("Reader2Ant1Enabled")
+            Me.columnReader2Ant1Pwr = MyBase.Columns("Reader2Ant1Pwr")
+            Me.columnReader2Ant1Sens = MyBase.Columns("Reader2Ant1Sens")
+            Me.columnReader2Ant2Enabled = MyBase.Columns("Reader2Ant2Enabled")
+            Me.columnReader2Ant2Pwr = MyBase.Columns("Reader2Ant2Pwr")
+            Me.columnReader2Ant2Sens = MyBase.Columns("Reader2Ant2Sens")
+            Me.columnReader2Ant3Enabled = MyBase.Columns("Reader2Ant3Enabled")
+            Me.columnReader2Ant3Pwr = MyBase.Columns("Reader2Ant3Pwr")
+            Me.columnReader2Ant3Sens = MyBase.Columns("Reader2Ant3Sens")
+            Me.columnReader2Ant4Enabled = MyBase.Columns("Reader2Ant4Enabled")
+            Me.columnReader2Ant4Pwr = MyBase.Columns("Reader2Ant4Pwr")
+            Me.columnReader2Ant4Sens = MyBase.Columns("Reader2Ant4Sens")
+            Me.columnReader3Ant1Enabled = MyBase.Columns("Reader3Ant1Enabled")
+            Me.columnReader3Ant1Pwr = MyBase.Columns("Reader3Ant1Pwr")
+            Me.columnReader3Ant1Sens = MyBase.Columns("Reader3Ant1Sens")
+            Me.columnReader3Ant2Enabled = MyBase.Columns("Reader3Ant2Enabled")
+            Me.columnReader3Ant2Pwr = MyBase.Columns("Reader3Ant2Pwr")
+            Me.columnReader3Ant2Sens = MyBase.Columns("Reader3Ant2Sens")
+            Me.columnReader3Ant3Enabled = MyBase.Columns("Reader3Ant3Enabled")
+            Me.columnReader3Ant3Pwr = MyBase.Columns("Reader3Ant3Pwr")
+            Me.columnReader3Ant3Sens = MyBase.Columns("Reader3Ant3Sens")
+            Me.columnReader3Ant4Enabled = MyBase.Columns("Reader3Ant4Enabled")
+            Me.columnReader3Ant4Pwr = MyBase.Columns("Reader3Ant4Pwr")
+            Me.columnReader3Ant4Sens = MyBase.Columns("Reader3Ant4Sens")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnAntennaConfiguration = MyBase.Columns.Add("AntennaConfiguration", GetType(String))
+            Me.columnReader1Ant1Enabled = MyBase.Columns.Add("Reader1Ant1Enabled", GetType(Byte))
+            Me.columnReader1Ant1Pwr = MyBase.Columns.Add("Reader1Ant1Pwr", GetType(Double))
+            Me.columnReader1Ant1Sens = MyBase.Columns.Add("Reader1Ant1Sens", GetType(Integer))
+            Me.columnReader1Ant2Enabled = MyBase.Columns.Add("Reader1Ant2Enabled", GetType(Byte))
+            Me.columnReader1Ant2Pwr = MyBase.Columns.Add("Reader1Ant2Pwr", GetType(Double))
+            Me.columnReader1Ant2Sens = MyBase.Columns.Add("Reader1Ant2Sens", GetType(Integer))
+            Me.columnReader1Ant3Enabled = MyBase.Columns.Add("Reader1Ant3Enabled", GetType(Byte))
+            Me.columnReader1Ant3Pwr = MyBase.Columns.Add("Reader1Ant3Pwr", GetType(Double))
+            Me.columnReader1Ant3Sens = MyBase.Columns.Add("Reader1Ant3Sens", GetType(Integer))
+            Me.columnReader1Ant4Enabled = MyBase.Columns.Add("Reader1Ant4Enabled", GetType(Byte))
+            Me.columnReader1Ant4Pwr = MyBase.Columns.Add("Reader1Ant4Pwr", GetType(Double))
+            Me.columnReader1Ant4Sens = MyBase.Columns.Add("Reader1Ant4Sens", GetType(Integer))
+            Me.columnReader2Ant1Enabled = MyBase.Columns.Add("Reader2Ant1Enabled", GetType(Byte))
+            Me.columnReader2Ant1Pwr = MyBase.Columns.Add("Reader2Ant1Pwr", GetType(Double))
+            Me.columnReader2Ant1Sens = MyBase.Columns.Add("Reader2Ant1Sens", GetType(Integer))
+            Me.columnReader2Ant2Enabled = MyBase.Columns.Add("Reader2Ant2Enabled", GetType(Byte))
+            Me.columnReader2Ant2Pwr = MyBase.Columns.Add("Reader2Ant2Pwr", GetType(Double))
+            Me.columnReader2Ant2Sens = MyBase.Columns.Add("Reader2Ant2Sens", GetType(Integer))
+            Me.columnReader2Ant3Enabled = MyBase.Columns.Add("Reader2Ant3Enabled", GetType(Byte))
+            Me.columnReader2Ant3Pwr = MyBase.Columns.Add("Reader2Ant3Pwr", GetType(Double))
+            Me.columnReader2Ant3Sens = MyBase.Columns.Add("Reader2Ant3Sens", GetType(Integer))
+            Me.columnReader2Ant4Enabled = MyBase.Columns.Add("Reader2Ant4Enabled", GetType(Byte))
+            Me.columnReader2Ant4Pwr = MyBase.Columns.Add("Reader2Ant4Pwr", GetType(Double))
+            Me.columnReader2Ant4Sens = MyBase.Columns.Add("Reader2Ant4Sens", GetType(Integer))
+            Me.columnReader3Ant1Enabled = MyBase.Columns.Add("Reader3Ant1Enabled", GetType(Byte))
+            Me.columnReader3Ant1Pwr = MyBase.Columns.Add("Reader3Ant1Pwr", GetType(Double))
+            Me.columnReader3Ant1Sens = MyBase.Columns.Add("Reader3Ant1Sens", GetType(Integer))
+            Me.columnReader3Ant2Enabled = MyBase.Columns.Add("Reader3Ant2Enabled", GetType(Byte))
+            Me.columnReader3Ant2Pwr = MyBase.Columns.Add("Reader3Ant2Pwr", GetType(Double))
+            Me.columnReader3Ant2Sens = MyBase.Columns.Add("Reader3Ant2Sens", GetType(Integer))
+            Me.columnReader3Ant3Enabled = MyBase.Columns.Add("Reader3Ant3Enabled", GetType(Byte))
+            Me.columnReader3Ant3Pwr = MyBase.Columns.Add("Reader3Ant3Pwr", GetType(Double))
+            Me.columnReader3Ant3Sens = MyBase.Columns.Add("Reader3Ant3Sens", GetType(Integer))
+            Me.columnReader3Ant4Enabled = MyBase.Columns.Add("Reader3Ant4Enabled", GetType(Byte))
+            Me.columnReader3Ant4Pwr = MyBase.Columns.Add("Reader3Ant4Pwr", GetType(Double))
+            Me.columnReader3Ant4Sens = MyBase.Columns.Add("Reader3Ant4Sens", GetType(Integer))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnAntennaConfiguration}, true))
+            Me.columnAntennaConfiguration.AllowDBNull = false
+            Me.columnAntennaConfiguration.Unique = true
+        End Sub
         
     End Class
     

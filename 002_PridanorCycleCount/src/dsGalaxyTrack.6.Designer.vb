@@ -78,9 +78,11 @@ Partial Public Class dsGalaxyTrack
         
         Private ___EnablePowerRamping As Global.System.Data.DataColumn
         
+        ' Set-up of another table of this name (antenna settings keyed by AntennaName); the dataset's
+        ' AntennaConfig table (AntennaConfiguration + Reader*) is set up by InitVars/InitClass in piece 5.
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
-        Friend Sub InitVars()
+        Friend Sub InitAntennaSettingsVars()
             Me.___AntennaName = MyBase.Columns("AntennaName")
             Me.___AntennaNumber = MyBase.Columns("AntennaNumber")
             Me.___AntennaGain = MyBase.Columns("AntennaGain")
@@ -122,7 +124,7 @@ Partial Public Class dsGalaxyTrack
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
-        Private Sub InitClass()
+        Private Sub InitAntennaSettingsClass()
             Me.___AntennaName = New Global.System.Data.DataColumn("AntennaName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.___AntennaName)
             Me.___AntennaNumber = New Global.System.Data.DataColumn("AntennaNumber", GetType(Short), Nothing, Global.System.Data.MappingType.Element)

@@ -253,8 +253,8 @@ Partial Public Class dsGalaxyTrack
                 Me.tableCCntMstr.InitVars
             End If
         End If
-        Me.relationCycleCountMstrBLOCycleCount = Me.Relations("CycleCountMstrBLOCycleCount")
-        Me.relationCycleCountDetlCycleCount = Me.Relations("CycleCountDetlCycleCount")
+        Me.relationCycleCountMstrBLOCycleCount = Me.Relations("FK_AisleAntennaConfig_AntennaConfig")
+        Me.relationCycleCountDetlCycleCount = Me.Relations("CycleCountMstr_CycleCountDetl")
     End Sub
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -277,9 +277,9 @@ Partial Public Class dsGalaxyTrack
         MyBase.Tables.Add(Me.tableAntennaConfig)
         Me.tableCCntMstr = New CCntMstrDataTable()
         MyBase.Tables.Add(Me.tableCCntMstr)
-        Me.relationCycleCountMstrBLOCycleCount = New Global.System.Data.DataRelation("CycleCountMstrBLOCycleCount", New Global.System.Data.DataColumn() {Me.tableAisleAntennaConfig.AntennaConfigColumn}, New Global.System.Data.DataColumn() {Me.tableAntennaConfig.AntennaConfigurationColumn}, false)
+        Me.relationCycleCountMstrBLOCycleCount = New Global.System.Data.DataRelation("FK_AisleAntennaConfig_AntennaConfig", New Global.System.Data.DataColumn() {Me.tableAisleAntennaConfig.AntennaConfigColumn}, New Global.System.Data.DataColumn() {Me.tableAntennaConfig.AntennaConfigurationColumn}, false)
         Me.Relations.Add(Me.relationCycleCountMstrBLOCycleCount)
-        Me.relationCycleCountDetlCycleCount = New Global.System.Data.DataRelation("CycleCountDetlCycleCount", New Global.System.Data.DataColumn() {Me.tableCycleCountMstr.RecIdColumn}, New Global.System.Data.DataColumn() {Me.tableCycleCountDetl.CyclCntMstrIdColumn}, false)
+        Me.relationCycleCountDetlCycleCount = New Global.System.Data.DataRelation("CycleCountMstr_CycleCountDetl", New Global.System.Data.DataColumn() {Me.tableCycleCountMstr.RecIdColumn}, New Global.System.Data.DataColumn() {Me.tableCycleCountDetl.CyclCntMstrIdColumn}, false)
         Me.Relations.Add(Me.relationCycleCountDetlCycleCount)
     End Sub
 
@@ -428,6 +428,24 @@ Partial Public Class dsGalaxyTrack
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
             Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

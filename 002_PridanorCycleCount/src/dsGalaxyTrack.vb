@@ -385,7 +385,9 @@ Partial Public Class dsGalaxyTrack
         Public Sub New()
             MyBase.New
             Y3ppf2oWPbNOX81mCV.Nb7WSxYShjvr3kq1CK.SLV0fFIsptsZtjvFft17
-            Me.TableName = bqPHZg8UgLTUTA2vnh.rGEd1ajW6vdv2b6RNi.Uojh0nlU1K(31426)
+            ' The name under which the dataset (dsGalaxyTrack.Designer.vb InitVars), the adapter's mapping
+            ' and frmMain's binding source look this table up.
+            Me.TableName = "CycleCountDetl"
             ' BeginInit and EndInit bracket the setup, so columns and constraints are built as a
             ' single initialization step.
             Me.BeginInit
@@ -402,6 +404,24 @@ Partial Public Class dsGalaxyTrack
             MyBase.New(info, context)
             Y3ppf2oWPbNOX81mCV.Nb7WSxYShjvr3kq1CK.SLV0fFIsptsZtjvFft17
             Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
