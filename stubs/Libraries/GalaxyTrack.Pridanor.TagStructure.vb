@@ -14,7 +14,7 @@ Imports RenleTro.RFID.EPCglobal.TDS
 
 Namespace GalaxyTrack.Pridanor.TagStructure
 
-    Public Module TagLayout
+    Friend Module TagLayout
         Public Const BayHeader As Byte = &H42
         Public Const LicensePlateHeader As Byte = &H4C
 
@@ -30,18 +30,6 @@ Namespace GalaxyTrack.Pridanor.TagStructure
 
         Friend Function Text(b() As Byte, start As Integer, length As Integer) As String
             Return Encoding.ASCII.GetString(b, start, length).TrimEnd(ChrW(0), " "c)
-        End Function
-
-        ''' <summary>The 24 hex digits of a tag with this header and these fields (each padded to its width).</summary>
-        Public Function Encode(header As Byte, ParamArray fields() As KeyValuePair(Of String, Integer)) As String
-            Dim b As New List(Of Byte) From {header}
-            For Each f In fields
-                Dim t() As Byte = Encoding.ASCII.GetBytes(If(f.Key, ""))
-                If t.Length > f.Value Then Throw New ArgumentException("'" & f.Key & "' is longer than " & f.Value & " characters")
-                b.AddRange(t) : b.AddRange(New Byte(f.Value - t.Length - 1) {})
-            Next
-            b.AddRange(New Byte(11 - b.Count) {})
-            Return BitConverter.ToString(b.ToArray(), 0, 12).Replace("-", "")
         End Function
     End Module
 
@@ -62,10 +50,6 @@ Namespace GalaxyTrack.Pridanor.TagStructure
             If b Is Nothing OrElse b(11) <> 0 Then Return Nothing
             Return New BayTag96(b)
         End Function
-
-        Public Shared Function ToHex(warehouse As String, aisle As String, bay As String) As String
-            Return Encode(BayHeader, New KeyValuePair(Of String, Integer)(warehouse, 4), New KeyValuePair(Of String, Integer)(aisle, 4), New KeyValuePair(Of String, Integer)(bay, 2))
-        End Function
     End Class
 
     Public Class LicensePlateTag96
@@ -83,10 +67,6 @@ Namespace GalaxyTrack.Pridanor.TagStructure
         Public Shared Function TryConvertTagHexToLicensePlateTag96(hex As String) As LicensePlateTag96
             Dim b() As Byte = Decode(hex, LicensePlateHeader)
             Return If(b Is Nothing, Nothing, New LicensePlateTag96(b))
-        End Function
-
-        Public Shared Function ToHex(plate As String) As String
-            Return Encode(LicensePlateHeader, New KeyValuePair(Of String, Integer)(plate, 11))
         End Function
     End Class
 

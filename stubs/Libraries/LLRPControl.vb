@@ -72,7 +72,7 @@ Public Class LLRPControl
         End Function
     End Class
 
-    Public Const ReaderPort As Integer = 5084
+    Private Const ReaderPort As Integer = 5084
 
     Public Event ConnectionStatusChanged(IsConnected As Boolean)
     Public Event StatusChange(sender As LLRPControl, state As CtrlState)
@@ -269,12 +269,12 @@ Namespace RenleTro.RFID.EPCglobal.TDS
         End Sub
 
         ''' <summary>The EPC for a hex string of whole bytes, or Nothing when it is not one.</summary>
-        Public Shared Function FromHex(hex As String) As EPCEncoding
+        Friend Shared Function FromHex(hex As String) As EPCEncoding
             Dim b() As Byte = ParseHex(hex)
             Return If(b Is Nothing, Nothing, New EPCEncoding(b))
         End Function
 
-        Public Shared Function ParseHex(hex As String) As Byte()
+        Friend Shared Function ParseHex(hex As String) As Byte()
             If hex Is Nothing OrElse hex.Length = 0 OrElse hex.Length Mod 2 <> 0 Then Return Nothing
             Dim b(hex.Length \ 2 - 1) As Byte
             For i As Integer = 0 To b.Length - 1
