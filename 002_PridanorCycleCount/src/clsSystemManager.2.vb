@@ -94,7 +94,7 @@ Partial Public Class clsSystemManager
             mPauseSystem = value
 
             'Log Pause State change to log
-            QueueSysEvent(SysEventCode.PauseChanged, Nothing)
+            EnqueueEvent(SysEventCode.PauseChanged, Nothing)
         End Set
     End Property
 
@@ -120,21 +120,21 @@ Partial Public Class clsSystemManager
     ''' </summary>
     Public Sub OpenCycleCount()
         'UI button event
-        SetSysState(SysState.OpenCycleCount)
+        Handle_ChangeState(SysState.OpenCycleCount)
     End Sub
     Public Sub StartCycleCount()
         'UI button event
-        SetSysState(SysState.CycleCounting)
+        Handle_ChangeState(SysState.CycleCounting)
     End Sub
 
     Public Sub SyncToHighJump()
         'UI button event to sync manually via Cycle Count Push button
-        QueueSysEvent(New SysEvent(SysEventCode.ProcessManualSync, Nothing))
+        EnqueueEvent(New SysEvent(SysEventCode.ProcessManualSync, Nothing))
     End Sub
 
     Public Sub CloseCycleCount()
         'UI button event
-        SetSysState(SysState.Finished)
+        Handle_ChangeState(SysState.Finished)
     End Sub
 #End Region
 
@@ -159,7 +159,7 @@ Partial Public Class clsSystemManager
             Try
                 While Not mqSysEvents.IsEmpty
                     AppLogger.LogMsg(LogLevel.Debug, "Event Queue has {0} pending events", mqSysEvents.Count.ToString)
-                    ProcessSysEvent(mqSysEvents.Dequeue())
+                    Handle_State(mqSysEvents.Dequeue())
                 End While
 
                 ' At most 10 priority events run before the loop drops back to the normal
@@ -168,7 +168,7 @@ Partial Public Class clsSystemManager
                 ' before the break.
                 While Not mqPriorityEvents.IsEmpty
                     If spinCountDown < 10 Then
-                        ProcessSysEvent(mqPriorityEvents.Dequeue())
+                        Handle_State(mqPriorityEvents.Dequeue())
                         spinCountDown += 1
                     Else
                         AppLogger.LogMsg(LogLevel.Debug, "Event Queue has {0} pending events", mqPriorityEvents.Count.ToString)
@@ -212,10 +212,10 @@ Partial Public Class clsSystemManager
         Try
             ' State is Startup while initialization runs, so IsActive and IsReady are both
             ' False until it changes.
-            CycleCountSysState(SysState.Startup)
+            Handle_ChangeState(SysState.Startup)
 
             'Controller Verbose Logging
-            RaiseEvent SysMgr_VerboseLoggingEnabled(App.Configuration.VerboseLoggingEnabled)
+            RaiseEvent VerboseLoggingEnabled(App.Configuration.VerboseLoggingEnabled)
             AppLogger.LogMsg(LogLevel.Debug, "System Settings Loaded - Set System Manager to IDLE State")
 
             'Start the thread to process events
@@ -231,8 +231,8 @@ Partial Public Class clsSystemManager
 
             'Setup Gantner IO control
             mIOCtrl = New G400_IO(App.Configuration.G400IPAddress, App.Configuration.G400IPPort)
-            AddHandler mIOCtrl.ConnectionStatusChanged, AddressOf mIOCtrl_ConnectionStatsChanged
-            AddHandler mIOCtrl.InputChanged, AddressOf mIOCtrl_IOInputChanged
+            AddHandler mIOCtrl.ConnectionStatusChanged, AddressOf IO_ConnectionStatusChanged
+            AddHandler mIOCtrl.InputChanged, AddressOf IO_InputChanged
             mIOCtrl.Start()
 
             'Start Tag Managers and Timers for Tag Processing
@@ -247,13 +247,10 @@ Partial Public Class clsSystemManager
             mTagMgr_Loc.Start()
 
             'intialize and start the Core Manager
-            InitCoreMgr()
+            Handle_mCoreCtrlStart(App.Configuration.CoreActivationKey)
 
             'intialize and start the RFID Controllers
             InitRFIDCtrl()
-
-            'initialize and start the barcode reader
-            InitBarCodeRdr()
 
             ' The timer is one-shot and starts disabled, so it fires only after something
             ' enables it, and then only once per enable.
@@ -278,7 +275,7 @@ Partial Public Class clsSystemManager
     Private Sub Shutdown()
         Try
             'Clear Queues
-            ClearEventQueue()
+            mqSysEvents.Clear()
             mqPriorityEvents.Clear()
             AppLogger.LogMsg(LogLevel.Debug, "Core is Shutting Down, Clear All Low Priority Queue Events")
 
@@ -289,9 +286,9 @@ Partial Public Class clsSystemManager
                 If mRFIDCtrl1.IsRunning Then mRFIDCtrl1.DisableRead()
 
                 'Remove event handlers
-                RemoveHandler mRFIDCtrl1.ConnectionStatusChanged, AddressOf mRFIDCtrl1_ConnectionStatsChanged
-                RemoveHandler mRFIDCtrl1.StatusChange, AddressOf mRFIDCtrl1_StatusChanged
-                RemoveHandler mRFIDCtrl1.TagsObserved, AddressOf mRFIDCtrl1_TagsObservered
+                RemoveHandler mRFIDCtrl1.ConnectionStatusChanged, AddressOf Handle_mRFIDCtrl1ReaderConnectionStatusChanged
+                RemoveHandler mRFIDCtrl1.StatusChange, AddressOf Handle_mRFIDCtrl1ReaderStatusChange
+                RemoveHandler mRFIDCtrl1.TagsObserved, AddressOf Handle_mRFIDCtrl1TagsObserved
 
                 'Shutdown the thread.
                 'DO NOT need to block waiting for shutdown since the IO thread is terminating.
@@ -317,9 +314,9 @@ Partial Public Class clsSystemManager
                 If mRFIDCtrl2.IsRunning Then mRFIDCtrl2.DisableRead()
 
                 'Remove event handlers
-                RemoveHandler mRFIDCtrl2.ConnectionStatusChanged, AddressOf mRFIDCtrl2_ConnectionStatsChanged
-                RemoveHandler mRFIDCtrl2.StatusChange, AddressOf mRFIDCtrl2_StatusChanged
-                RemoveHandler mRFIDCtrl2.TagsObserved, AddressOf mRFIDCtrl2_TagsObservered
+                RemoveHandler mRFIDCtrl2.ConnectionStatusChanged, AddressOf mRFIDCtrl2_ConnectionStatusChanged
+                RemoveHandler mRFIDCtrl2.StatusChange, AddressOf mRFIDCtrl2_StatusChange
+                RemoveHandler mRFIDCtrl2.TagsObserved, AddressOf Handle_mRFIDCtrl2ReadersTagsObserved
 
                 'Shutdown the thread.
                 'DO NOT need to block waiting for shutdown since the IO thread is terminating.
@@ -342,9 +339,9 @@ Partial Public Class clsSystemManager
                 If mRFIDCtrl3.IsRunning Then mRFIDCtrl3.DisableRead()
 
                 'Remove event handlers
-                RemoveHandler mRFIDCtrl3.ConnectionStatusChanged, AddressOf mRFIDCtrl3_ConnectionStatsChanged
-                RemoveHandler mRFIDCtrl3.StatusChange, AddressOf mRFIDCtrl3_StatusChanged
-                RemoveHandler mRFIDCtrl3.TagsObserved, AddressOf mRFIDCtrl3_TagsObservered
+                RemoveHandler mRFIDCtrl3.ConnectionStatusChanged, AddressOf mRFIDCtrl3_ConnectionStatusChanged
+                RemoveHandler mRFIDCtrl3.StatusChange, AddressOf mRFIDCtrl3_StatusChange
+                RemoveHandler mRFIDCtrl3.TagsObserved, AddressOf Handle_mRFIDCtrl3ReadersTagsObserved
 
                 'Shutdown the thread.
                 'DO NOT need to block waiting for shutdown since the IO thread is terminating.
@@ -363,8 +360,8 @@ Partial Public Class clsSystemManager
             AppLogger.LogMsg(LogLevel.Debug, "Core is Shutting Down, ShutDown Core Manager")
 
             If mCoreCtrl IsNot Nothing Then
-                RemoveHandler mCoreCtrl.ConnectionStatusChanged, AddressOf mCoreCtrl_ConnectionStatsChanged
-                RemoveHandler mCoreCtrl.AuthenticationChanged, AddressOf mCoreCtrl_AuthenticationChanged
+                RemoveHandler mCoreCtrl.ConnectionStatusChanged, AddressOf mCoreCtrl_ConnectionStatusChanged
+                RemoveHandler mCoreCtrl.AuthenticationChanged, AddressOf _CoreAuthenticationChanged
 
                 If mCoreCtrl.IsRunning Then
                     mCoreCtrl.ShutdownWithWait(500)
@@ -393,8 +390,8 @@ Partial Public Class clsSystemManager
 
             If mIOCtrl IsNot Nothing Then
                 'Remove Event Handlers
-                RemoveHandler mIOCtrl.ConnectionStatusChanged, AddressOf mIOCtrl_ConnectionStatsChanged
-                RemoveHandler mIOCtrl.InputChanged, AddressOf mIOCtrl_IOInputChanged
+                RemoveHandler mIOCtrl.ConnectionStatusChanged, AddressOf IO_ConnectionStatusChanged
+                RemoveHandler mIOCtrl.InputChanged, AddressOf IO_InputChanged
             End If
 
             'Shutdown the thread.

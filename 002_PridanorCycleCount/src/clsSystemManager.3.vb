@@ -12,26 +12,16 @@ Partial Public Class clsSystemManager
     Inherits ThreadManager
 
 
-    Private X7M0VMwK2x As SysState
-    Private ENR0QQXAOT As SysState
-
-    Private sAB0EUZTSw As StateChangeRequest
-    Private d7Q0drYT0s As EventError
 
 
     Private hDZ00yDaET As Boolean
-    Private Lil0sEDNrj As Boolean
-    Private bg60X6tunc As Boolean
     Private W3I0cHknI3 As Boolean
-    Private YUv0t0WVJj As Boolean
 
 #Region "Controls"
 
 #End Region
 
 #Region "Event Queues"
-    Private mG10m2VVwu As Utility.BlockingQueue(Of SysEvent)
-    Private Gsc0LRXuOb As Utility.BlockingQueue(Of SysEvent)
 #End Region
 
 
@@ -45,14 +35,15 @@ Partial Public Class clsSystemManager
             ' While a state change is pending, normal dispatch is skipped. Only connection and
             ' reader status events are acted on, and the rest are just reported through
             ' EventProcessed.
-            If sAB0EUZTSw Is Nothing Then
+            If mRequestState Is Nothing Then
                 ' The last error is reset per event, but only when no state change is pending.
-                d7Q0drYT0s = Nothing
+                mFailureEvent = Nothing
 
                 SyncLock syncState
+                    If mSysState <> SysState.Startup Then Handle_State_ConnectionEvent(c)
                     ' c is dereferenced without a check in this branch. A Nothing event ends in
                     ' the Catch below and is only logged.
-                    Select Case X7M0VMwK2x
+                    Select Case mSysState
                         Case SysState.Startup
                             Select Case c.EventCode
                                 Case SysEventCode.IOStatusChanged
@@ -60,27 +51,27 @@ Partial Public Class clsSystemManager
 
                                 Case SysEventCode.Reader1_RFIDConnectionStatusChanged
 
-                                    Handle_mRFIDCtrl1ConnectionStatusChange(mRFIDCtrl1_isConnected)
+                                    Handle_mRFIDCtrl1ReaderConnectionStatusChanged_secondary(mRFIDCtrl1_isConnected)
                                 Case SysEventCode.Reader1_RFIDStatusChanged
                                     RFIDCtrlState1 = CType(c.Data, LLRPControl.CtrlState)
                                     Handle_mRFIDCtrl1ReaderStatusChange(RFIDCtrlState1)
 
                                 Case SysEventCode.Reader2_RFIDConnectionStatusChanged
 
-                                    Handle_mRFIDCtrl2ConnectionStatusChange(mRFIDCtrl2_isConnected)
+                                    Handle_mRFIDCtrl2ReaderConnectionStatusChanged(mRFIDCtrl2_isConnected)
                                 Case SysEventCode.Reader2_RFIDStatusChanged
                                     RFIDCtrlState2 = CType(c.Data, LLRPControl.CtrlState)
                                     Handle_mRFIDCtrl2ReaderStatusChange(RFIDCtrlState2)
 
                                 Case SysEventCode.Reader3_RFIDConnectionStatusChanged
 
-                                    Handle_mRFIDCtrl3ConnectionStatusChange(mRFIDCtrl3_isConnected)
+                                    Handle_mRFIDCtrl3ReaderConnectionStatusChanged(mRFIDCtrl3_isConnected)
                                 Case SysEventCode.Reader3_RFIDStatusChanged
                                     RFIDCtrlState3 = CType(c.Data, LLRPControl.CtrlState)
                                     Handle_mRFIDCtrl3ReaderStatusChange(RFIDCtrlState3)
 
                                 Case SysEventCode.CoreAuthenticationChanged
-                                    Handle_mCoreCtrlAuthenticationChange(YUv0t0WVJj)
+                                    Handle_mCoreCtrlAuthenticationChange(mCoreAuthenticated)
                                 Case SysEventCode.CoreConnectionChanged
                                 Case SysEventCode.Reader1_TagRead
 
@@ -100,7 +91,7 @@ Partial Public Class clsSystemManager
 
                             Select Case c.EventCode
                                 Case SysEventCode.InputChanged
-                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+                                    OnMicroIOInputChanged(CType(c.Data, InputChange))
 
                                 Case SysEventCode.ProductPresentChanged
                                     Dim data As ProdPresentSensorState
@@ -112,12 +103,12 @@ Partial Public Class clsSystemManager
                         Case SysState.Idle
                             Select Case c.EventCode
                                 Case SysEventCode.InputChanged
-                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+                                    OnMicroIOInputChanged(CType(c.Data, InputChange))
 
                                 Case SysEventCode.DataLoaded
                                     Dim CycleCountLocation As String
                                     CycleCountLocation = c.Data.ToString
-                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                                    RaiseEvent EventProcessed(Me, mSysState, c)
 
                                 Case SysEventCode.ProductPresentChanged
                                     Dim data As ProdPresentSensorState
@@ -130,14 +121,14 @@ Partial Public Class clsSystemManager
                             Select Case c.EventCode
                                 Case SysEventCode.IOStatusChanged
                                 Case SysEventCode.SysEventFailed
-
+                                    Handle_Event_Failed(c)
                                 Case SysEventCode.InputChanged
-                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+                                    OnMicroIOInputChanged(CType(c.Data, InputChange))
 
                                 Case SysEventCode.DataLoaded
                                     Dim CycleCountLocation As String
                                     CycleCountLocation = c.Data.ToString
-                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                                    RaiseEvent EventProcessed(Me, mSysState, c)
 
                                 Case SysEventCode.ProductPresentChanged
                                     Dim data As ProdPresentSensorState
@@ -145,38 +136,39 @@ Partial Public Class clsSystemManager
 
                                     RaiseEvent ProductPresentChanged(Me, data)
                                 Case SysEventCode.ProcessManualSync
-                                    Handle_State_OpenCycleCount_ManualSync()
+                                    HandleManualSync()
                             End Select
                         Case SysState.LookForLocation
 
                             Select Case c.EventCode
                                 Case SysEventCode.InputChanged
-                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+                                    OnMicroIOInputChanged(CType(c.Data, InputChange))
                                 Case SysEventCode.LocationRead
                                     Dim location As BayTag96 = CType(c.Data, BayTag96)
-                                    Handle_State_LookForLocation_LocationRead(location)
+                                    _ProcessBayLocationChanged(location)
                                 Case SysEventCode.ProductPresentChanged
                                     Dim data As ProdPresentSensorState
                                     data = c.Data
                                     RaiseEvent ProductPresentChanged(Me, data)
                                 Case SysEventCode.ProcessManualSync
-                                    Handle_State_OpenCycleCount_ManualSync()
+                                    HandleManualSync()
                                 Case SysEventCode.PauseChanged
-                                    ' The flag bg60X6tunc decides whether pause is applied or
+                                    ' The flag mPauseSystem decides whether pause is applied or
                                     ' lifted. EventProcessed follows in both cases.
-                                    If bg60X6tunc Then
-                                        Handle_State_CycleCounting_PauseEnabled()
+                                    If mPauseSystem Then
+                                        Turn_Off_Reader_Read()
 
                                     Else
-                                        Handle_State_CycleCounting_PauseDisabled()
+                                        Turn_On_Reader_Read()
                                     End If
-                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                                    RaiseEvent EventProcessed(Me, mSysState, c)
                             End Select
                         Case SysState.CycleCounting
 
                             Select Case c.EventCode
                                 Case SysEventCode.IOStatusChanged
                                 Case SysEventCode.SysEventFailed
+                                    Handle_Event_Failed(c)
                                 Case SysEventCode.DataLoaded
 
                                 Case SysEventCode.LocationChanged
@@ -188,10 +180,10 @@ Partial Public Class clsSystemManager
                                     AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ReceivedLocationRead, Location.Aisle, Location.Bay)
                                     ' A location read during counting goes through the same
                                     ' handler as in LookForLocation.
-                                    Handle_State_LookForLocation_LocationRead(Location)
+                                    _ProcessBayLocationChanged(Location)
 
                                 Case SysEventCode.InputChanged
-                                    Handle_State_InputChanged(CType(c.Data, InputChange))
+                                    OnMicroIOInputChanged(CType(c.Data, InputChange))
                                 Case SysEventCode.ProductPresentChanged
                                     Dim data As ProdPresentSensorState
                                     data = c.Data
@@ -202,20 +194,20 @@ Partial Public Class clsSystemManager
 
                                     data = c.Data
                                     AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ReceivedLicensePlateData, data.LPTag.LicensePlate, data.Antenna.ToString, data.RSSI.ToString)
-                                    Handle_CycleCount_LicensePlateRead(data)
+                                    _ProcessLicensePlateData(data)
 
                                 Case SysEventCode.ProcessEndOfAisle
-                                    Handle_CycleCount_ProcessEndOfAisle()
+                                    SyncCountedLocation()
                                 Case SysEventCode.ProcessManualSync
-                                    Handle_State_OpenCycleCount_ManualSync()
+                                    HandleManualSync()
                                 Case SysEventCode.PauseChanged
-                                    If bg60X6tunc Then
-                                        Handle_State_CycleCounting_PauseEnabled()
+                                    If mPauseSystem Then
+                                        Turn_Off_Reader_Read()
 
                                     Else
-                                        Handle_State_CycleCounting_PauseDisabled()
+                                        Turn_On_Reader_Read()
                                     End If
-                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                                    RaiseEvent EventProcessed(Me, mSysState, c)
                             End Select
 
                         Case SysState.Finished
@@ -225,13 +217,17 @@ Partial Public Class clsSystemManager
 
                                     ' EventProcessed is raised before the cycle count is closed,
                                     ' so listeners see the Finished state first.
-                                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                                    RaiseEvent EventProcessed(Me, mSysState, c)
                                     HandleCloseCycleCount()
-
+                                Case SysEventCode.SysEventFailed
+                                    Handle_Event_Failed(c)
+                                Case SysEventCode.InputChanged
+                                    OnMicroIOInputChanged(CType(c.Data, InputChange))
                             End Select
                         Case SysState.Paused
 
                         Case SysState.Failed
+                            If c.EventCode = SysEventCode.InputChanged Then OnMicroIOInputChanged(CType(c.Data, InputChange))
                         Case SysState.Fault
                         Case SysState.ReaderFault
                     End Select
@@ -249,7 +245,7 @@ Partial Public Class clsSystemManager
                             RaiseEvent mIOCtrlConnectionStatusChanged(Me, mIOCtrl.IsConnected)
 
                         Case SysEventCode.CoreAuthenticationChanged
-                            Handle_mCoreCtrlAuthenticationChange(YUv0t0WVJj)
+                            Handle_mCoreCtrlAuthenticationChange(mCoreAuthenticated)
 
                         Case SysEventCode.Reader1_RFIDStatusChanged
                             ' Unlike the Startup branch, reader states are passed on here without
@@ -257,7 +253,7 @@ Partial Public Class clsSystemManager
                             Handle_mRFIDCtrl1ReaderStatusChange(CType(c.Data, LLRPControl.CtrlState))
                         Case SysEventCode.Reader1_RFIDConnectionStatusChanged
 
-                            Handle_mRFIDCtrl1ConnectionStatusChange(mRFIDCtrl1_isConnected)
+                            Handle_mRFIDCtrl1ReaderConnectionStatusChanged_secondary(mRFIDCtrl1_isConnected)
                         Case SysEventCode.Reader2_RFIDStatusChanged
                             Handle_mRFIDCtrl2ReaderStatusChange(CType(c.Data, LLRPControl.CtrlState))
 
@@ -266,7 +262,7 @@ Partial Public Class clsSystemManager
 
                     End Select
 
-                    RaiseEvent EventProcessed(Me, X7M0VMwK2x, c)
+                    RaiseEvent EventProcessed(Me, mSysState, c)
                 End If
             End If
 
@@ -274,11 +270,11 @@ Partial Public Class clsSystemManager
             ' dispatch, so the entry and exit actions never run in the middle of a Select. If an
             ' exception is thrown earlier, the request stays pending and is applied after the next
             ' event.
-            If Not sAB0EUZTSw Is Nothing Then
-                Handle_ChangeState(sAB0EUZTSw.F5ScrbXMmU())
+            If Not mRequestState Is Nothing Then
+                Handle_ChangeState(mRequestState.RequestedState)
                 ' A request queued during the Handle_ChangeState call above, such as the switch to
                 ' Idle when leaving Paused, is discarded here.
-                sAB0EUZTSw = Nothing
+                mRequestState = Nothing
             End If
 
         Catch ex As Exception
@@ -294,13 +290,13 @@ Partial Public Class clsSystemManager
             ' Only reader 1, the I/O controller and the flag passed to the core authentication
             ' handler are required. Readers 2 and 3 do not hold back start-up. And does not
             ' short-circuit, so all three operands are read.
-            If YUv0t0WVJj And mRFIDCtrl1_isConnected And mIOCtrl_isConnected Then
+            If mCoreAuthenticated And mRFIDCtrl1_isConnected And mIOCtrl_isConnected Then
                 hDZ00yDaET = True
-                Lil0sEDNrj = True
+                mSystemReady = True
                 Handle_ChangeState(SysState.Idle)
 
             Else
-                Lil0sEDNrj = False
+                mSystemReady = False
             End If
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Exception, "Error in Handle_State_CheckStartup:\n%0", (ex.Message & vbCrLf & ex.ToString))
@@ -314,7 +310,7 @@ Partial Public Class clsSystemManager
     ''' overwrites the first.
     ''' </summary>
     Private Sub Async_ChangeState(ByVal c As SysState)
-        sAB0EUZTSw = New StateChangeRequest(c)
+        mRequestState = New StateChangeRequest(c)
     End Sub
 
     ''' <summary>
@@ -322,7 +318,7 @@ Partial Public Class clsSystemManager
     ''' change is pending.
     ''' </summary>
     Private Sub Handle_Error(ByVal cMsg As String, ByVal ParamArray Params() As Object)
-        d7Q0drYT0s = New EventError(cMsg, Params)
+        mFailureEvent = New EventError(cMsg, Params)
     End Sub
 
     ''' <summary>
@@ -335,12 +331,12 @@ Partial Public Class clsSystemManager
         Try
 
             Handle_StateEnded()
-            ENR0QQXAOT = X7M0VMwK2x
+            mNewState = mSysState
 
-            X7M0VMwK2x = c
+            mSysState = c
             Handle_StateStarted()
 
-            RaiseEvent StateChanged(Me, ENR0QQXAOT, X7M0VMwK2x)
+            RaiseEvent StateChanged(Me, mNewState, mSysState)
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_ChangeState:\n%0", ex)
         End Try
@@ -358,13 +354,13 @@ Partial Public Class clsSystemManager
         Try
 
 
-            Select Case X7M0VMwK2x
+            Select Case mSysState
 
                 Case SysState.Startup
                     AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_Startup)
                 Case SysState.LookForLocation
                     AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_LookForLocation)
-                    RaiseEvent SysMgrSendMessage(Me, "LLRP Server Awaiting Connection")
+                    RaiseEvent SysMgr_Message(Me, "LLRP Server Awaiting Connection")
 
                     mRFIDCtrl1.EnableRead(LLRPControl.CtrlEventId.EnableRead)
                 Case SysState.OpenCycleCount
@@ -387,9 +383,10 @@ Partial Public Class clsSystemManager
 
 
                         mRFIDCtrl1.EnableRead(LLRPControl.CtrlEventId.EnableRead)
+                        _CycleCountMstr_OpenCreate()
 
                     Else
-                        RaiseEvent SysMgrSendMessage(Me, My.Resources.msgSystemManager_OpenCycleExcept)
+                        RaiseEvent SysMgr_Message(Me, My.Resources.msgSystemManager_OpenCycleExcept)
 
                     End If
                 Case SysState.CycleCounting
@@ -405,7 +402,7 @@ Partial Public Class clsSystemManager
 
                             End If
                         Next
-                        RaiseEvent SysMgrSendMessage(Me, My.Resources.msgSystemManager_InitCracolin)
+                        RaiseEvent SysMgr_Message(Me, My.Resources.msgSystemManager_InitCracolin)
                     End If
                 Case SysState.Idle
                     AppLogger.LogMsg(LogLevel.Information, My.Resources.msgSystemManager_ChangingState, My.Resources.SysState_Idle)
@@ -433,11 +430,11 @@ Partial Public Class clsSystemManager
 
                     ' Entering Finished processes the end of the aisle at once. The Finished event
                     ' then closes the cycle count from Handle_State.
-                    Handle_CycleCount_ProcessEndOfAisle()
+                    SyncCountedLocation()
 
             End Select
 
-            RaiseEvent StateChanged(Me, ENR0QQXAOT, X7M0VMwK2x)
+            RaiseEvent StateChanged(Me, mNewState, mSysState)
 
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_StateStarted():\n%0", ex)
@@ -447,8 +444,8 @@ Partial Public Class clsSystemManager
     Private Sub Handle_StateEnded()
 
         Try
-            AppLogger.LogMsg(LogLevel.Information, "%0 State has ended", X7M0VMwK2x.ToString)
-            Select Case X7M0VMwK2x
+            AppLogger.LogMsg(LogLevel.Information, "%0 State has ended", mSysState.ToString)
+            Select Case mSysState
 
                 ' Leaving Paused queues a further change to Idle, which Handle_State applies once
                 ' the current event is finished.
@@ -475,23 +472,23 @@ Partial Public Class clsSystemManager
 
     Private Sub EnqueueEvent(ByVal cEventCode As SysEventCode, Optional ByVal e As Object = Nothing)
         ' The result of TryEnqueue is not checked, so an event the queue refuses is dropped.
-        mG10m2VVwu.TryEnqueue(New SysEvent(cEventCode, e))
+        mqSysEvents.TryEnqueue(New SysEvent(cEventCode, e))
     End Sub
 
     Private Sub EnqueueEvent(ByVal c As SysEvent)
-        mG10m2VVwu.TryEnqueue(c)
+        mqSysEvents.TryEnqueue(c)
 
     End Sub
     ''' <summary>
     ''' Events enqueued here go to the second queue, not the one EnqueueEvent feeds.
     ''' </summary>
     Private Sub EnqueueSecondaryEvent(ByVal cEventCode As SysEventCode, Optional ByVal e As Object = Nothing)
-        Gsc0LRXuOb.TryEnqueue(New SysEvent(cEventCode, e))
+        mqPriorityEvents.TryEnqueue(New SysEvent(cEventCode, e))
 
     End Sub
 
     Private Sub EnqueueSecondaryEvent(ByVal c As SysEvent)
-        Gsc0LRXuOb.TryEnqueue(c)
+        mqPriorityEvents.TryEnqueue(c)
     End Sub
 
     ''' <summary>
@@ -500,8 +497,8 @@ Partial Public Class clsSystemManager
     Private Sub Handle_Event_Failed(ByVal c As SysEvent)
 
         Handle_Error(My.Resources.ErrorCodeEventFailed, c)
-        If d7Q0drYT0s Is Nothing = False Then
-            RaiseEvent EventFailed(Me, X7M0VMwK2x, c, d7Q0drYT0s.Msg)
+        If mFailureEvent Is Nothing = False Then
+            RaiseEvent EventFailed(Me, mSysState, c, mFailureEvent.Msg)
         End If
 
     End Sub
@@ -533,7 +530,7 @@ Partial Public Class clsSystemManager
             ' Handlers are attached before Start so early status and authentication changes are
             ' not missed.
             AddHandler mCoreCtrl.ConnectionStatusChanged, AddressOf mCoreCtrl_ConnectionStatusChanged
-            AddHandler mCoreCtrl.AuthenticationChanged, AddressOf mCoreCtrl_AuthenticationChanged
+            AddHandler mCoreCtrl.AuthenticationChanged, AddressOf _CoreAuthenticationChanged
 
             mCoreCtrl.Start()
         Catch ex As Exception

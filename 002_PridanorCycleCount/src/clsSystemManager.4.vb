@@ -32,7 +32,7 @@ Partial Public Class clsSystemManager
             ' A missing response is treated as an unknown error, so it counts as not
             ' authenticated.
             If e Is Nothing Then
-                e = New CoreAuthResponse(ErrorCode.UnknownError, CommandAuthentication.NOT_SET)
+                e = New CoreAuthResponse(ErrorCode.Unknown, String.Empty)
             End If
 
             mCoreAuthResponse = e
@@ -45,11 +45,11 @@ Partial Public Class clsSystemManager
             If mCoreAuthenticated = False Then
                 RaiseEvent CoreAuthenticationChanged(Me, mCoreAuthenticated)
 
-                RecordEvent(SysEventCode.CoreAuthenticationChanged, mCoreAuthenticated)
+                EnqueueEvent(SysEventCode.CoreAuthenticationChanged, mCoreAuthenticated)
             ElseIf mCoreAuthenticated = True And mCoreAuthInitialized = False Then
                 RaiseEvent CoreAuthenticationChanged(Me, mCoreAuthenticated)
 
-                RecordEvent(SysEventCode.CoreAuthenticationChanged, mCoreAuthenticated)
+                EnqueueEvent(SysEventCode.CoreAuthenticationChanged, mCoreAuthenticated)
 
                 AppLogger.LogMsg(LogLevel.Debug, msg_CoreAuthenticationChanged_InitialConnection)
 
@@ -120,13 +120,13 @@ Partial Public Class clsSystemManager
                         Dim tmp As LicensePlateData = c
 
                         ' Assumes the stored location is a 3-character aisle, a 2-character bay
-                        ' and a 2-character level. For example "A12" & "03" & "02" gives
-                        ' "A120302": the first five characters "A1203" are matched against the
-                        ' current aisle and bay, and "02" is taken as the level. A stored location
-                        ' shorter than 7 characters throws here, and the read is only logged as a
+                        ' and a 1-character level. For example "A12" & "03" & "B" gives
+                        ' "A1203B": the first five characters "A1203" are matched against the
+                        ' current aisle and bay, and "B" is taken as the level. A stored location
+                        ' shorter than 6 characters throws here, and the read is only logged as a
                         ' warning.
                         If curAisl & Me.mCurrLocation.Bay = mCountDtl.GT_Location.Substring(0, 5) Then
-                            tmp.Level = mCountDtl.GT_Location.Substring(5, 2)
+                            tmp.Level = mCountDtl.GT_Location.Substring(5, 1)
                             tmp.RSSI = mCountDtl.RSSI
                             RaiseEvent PalletRead(Me, tmp)
                         End If
@@ -210,9 +210,9 @@ Partial Public Class clsSystemManager
             End If
 
             If blnRV = True Then
-                RecordEvent(New SysEvent(SysEventCode.DataLoaded, msg))
+                EnqueueEvent(New SysEvent(SysEventCode.DataLoaded, msg))
             Else
-                RecordError(New SysEvent(SysEventCode.DataLoaded, msg))
+                Handle_Event_Failed(New SysEvent(SysEventCode.DataLoaded, msg))
             End If
 
         Catch ex As Exception
@@ -405,7 +405,7 @@ Partial Public Class clsSystemManager
                 mCurrAisle = String.Empty
                 mCurrLocation = Nothing
 
-                RecordEvent(SysEventCode.ProcessEndOfAisle, Nothing)
+                EnqueueEvent(SysEventCode.ProcessEndOfAisle, Nothing)
 
                 RaiseEvent LocationChanged(Me, c)
 
@@ -430,12 +430,12 @@ Partial Public Class clsSystemManager
 
                 If mCurrLocation.Warehouse <> oLoc.Warehouse Then
                     'new warehouse - should happen only at opening or startup.
-                    _Process_Initial_CycleCountLocation(oLoc)
                     _Compute_BayAisle_Counts(oLoc.Aisle, oLoc.Bay)
+                    _Process_Initial_CycleCountLocation(oLoc)
                 ElseIf mCurrLocation.Aisle <> oLoc.Aisle Then
                     'new aisle
-                    _Process_Initial_CycleCountLocation(oLoc)
                     _Compute_BayAisle_Counts(oLoc.Aisle, oLoc.Bay)
+                    _Process_Initial_CycleCountLocation(oLoc)
                 ElseIf mCurrLocation.Bay <> oLoc.Bay Then
                     'new bay
                     _Process_Initial_CycleCountLocation(oLoc)
@@ -492,7 +492,7 @@ Partial Public Class clsSystemManager
                             End If
 
                             If Not blnRV Then
-                                RaiseEvent Failure(Me, mSysState, New SysEvent(SysEventCode.LocationChanged, Nothing), "Unable to create/update the Cycle Counter Location Table.")
+                                RaiseEvent EventFailed(Me, mSysState, New SysEvent(SysEventCode.LocationChanged, Nothing), "Unable to create/update the Cycle Counter Location Table.")
                             End If
                         End Using
                     End If
@@ -507,7 +507,7 @@ Partial Public Class clsSystemManager
                             blnRV = DBManagerLocal._CycleCountLocations_GetBy_AisleBay(oCMD, c.Warehouse, curAisl, c.Bay, mCurrCyclCntLoc, msg)
 
                             If Not blnRV Then
-                                RaiseEvent Failure(Me, mSysState, New SysEvent(SysEventCode.LocationChanged, Nothing), "Unable to create/update the Cycle Counter Location Table.")
+                                RaiseEvent EventFailed(Me, mSysState, New SysEvent(SysEventCode.LocationChanged, Nothing), "Unable to create/update the Cycle Counter Location Table.")
                             End If
                         End Using
 

@@ -54,24 +54,24 @@ Partial Public Class clsSystemManager
                     ' returned. Every other path ends in the SysEventFailed event at the bottom.
                     If Not CType(antennaMaster, CoreMessage).IsError Then
 
-                        ConfigureAntennas()
+                        Set_AntennaSet_From_Config()
                         SetLocation = True
                     End If
                 Else
-                    antennaMaster = New AntennaMaster(ErrorCode.Unknown_Error, "7336")
+                    antennaMaster = New AntennaMaster(ErrorCode.Unknown, "7336")
                 End If
             Else
-                antennaMaster = New AntennaMaster(ErrorCode.Unknown_Error, "7432")
+                antennaMaster = New AntennaMaster(ErrorCode.Unknown, "7432")
             End If
 
             Dim LocationCounter As Integer = 0
-            Dim strLocation As String = mCurrLocation.Aisle
+            Dim strLocation As String = strAntenLoc
             ' The aisle is cut to its first three characters before the lookup, so "A12-3" queries
             ' aisle "A12". Shorter values are used as they are.
-            If mCurrLocation.Aisle.Length > 3 Then
-                strLocation = mCurrLocation.Aisle.Substring(0, 3)
+            If strAntenLoc.Length > 3 Then
+                strLocation = strAntenLoc.Substring(0, 3)
             Else
-                strLocation = mCurrLocation.Aisle
+                strLocation = strAntenLoc
             End If
 
             If mCoreCtrl.GetLocations_ByAisle(mCurrLocation.Warehouse, strLocation, locations) Then
@@ -131,7 +131,7 @@ Partial Public Class clsSystemManager
 
                         GetScanData_FromList(cycleCountDtlList.CycleCountDtlList, mCCMstrKey)
                     Else
-                        RaiseEvent EventMessage(Me, "No pallets found")
+                        RaiseEvent SysMgr_Message(Me, "No pallets found")
                     End If
                 Else
                     strMsg = CDbl("1454") & CType(cycleCountDtlList, CoreMessage).ErrMsg
@@ -144,7 +144,7 @@ Partial Public Class clsSystemManager
             End If
 
             If Not SetLocation Then
-                HandleEvent(New SysEvent(SysEventCode.SysEventFailed, strMsg))
+                EnqueueEvent(New SysEvent(SysEventCode.SysEventFailed, strMsg))
             End If
 
         Catch ex As Exception
@@ -258,7 +258,7 @@ Partial Public Class clsSystemManager
                                                     Next
 
                                                 Else
-                                                    HandleEvent(New SysEvent(SysEventCode.SysEventFailed, "1454"))
+                                                    EnqueueEvent(New SysEvent(SysEventCode.SysEventFailed, "1454"))
                                                 End If
 
                                             End If
@@ -292,7 +292,7 @@ Partial Public Class clsSystemManager
                                                 UpdateList = New List(Of CycleCountDtl)
                                             End If
                                         Else
-                                            HandleEvent(New SysEvent(SysEventCode.SysEventFailed, "1454"))
+                                            EnqueueEvent(New SysEvent(SysEventCode.SysEventFailed, "1454"))
                                         End If
                                     End If
 
@@ -328,7 +328,7 @@ Partial Public Class clsSystemManager
 
                         End If
 
-                        If clsState = SysState.Finished Then
+                        If mSysState = SysState.Finished Then
                             If bSuccess Then
                                 bSuccess = mCoreCtrl.CycleCount_UpdateHighJump("Sync", resp1)
                             End If
@@ -336,13 +336,11 @@ Partial Public Class clsSystemManager
                             ' response without an error.
                             If resp1 IsNot Nothing Then
                                 If Not CType(resp1, CoreMessage).IsError Then
-                                    If clsState = SysState.Finished Then
-                                        HandleEvent(New SysEvent(SysEventCode.Finished, "Task Completed"))
-                                    Else
-                                        RaiseEvent EventProcessed(Me, clsState, New SysEvent(SysEventCode.ProcessEndOfAisle, "Task Completed"))
-                                    End If
+                                    EnqueueEvent(New SysEvent(SysEventCode.Finished, "Task Completed"))
                                 End If
                             End If
+                        ElseIf bSuccess Then
+                            RaiseEvent EventProcessed(Me, mSysState, New SysEvent(SysEventCode.ProcessEndOfAisle, "Task Completed"))
                         End If
                     End Using
                 End If
@@ -417,7 +415,7 @@ Partial Public Class clsSystemManager
 						If resp1 IsNot Nothing Then
 							If Not (CType(resp1, CoreMessage)).IsError Then
 
-								RaiseEvent EventProcessed(Me, clsState, New SysEvent(SysEventCode.ProcessManualSync, "Manual Sync Triggered"))
+								RaiseEvent EventProcessed(Me, mSysState, New SysEvent(SysEventCode.ProcessManualSync, "Manual Sync Triggered"))
 							End If
 						End If
 
@@ -475,11 +473,11 @@ Partial Public Class clsSystemManager
                         LocationsMismatched = 0
                         PalletsSeen = 0
 
-                        RaiseEvent EventProcessed(Me, clsState, New SysEvent(SysEventCode.Finished, "Task Completed"))
+                        RaiseEvent EventProcessed(Me, mSysState, New SysEvent(SysEventCode.Finished, "Task Completed"))
 
                     Else
                         ' handle failure
-                        HandleEvent(New SysEvent(SysEventCode.SysEventFailed, "Close Cycle Count Failed"))
+                        EnqueueEvent(New SysEvent(SysEventCode.SysEventFailed, "Close Cycle Count Failed"))
                     End If
                 End If
                 ' The readers are stopped whenever a master was present, even when the close was

@@ -113,7 +113,7 @@ Partial Public Class clsSystemManager
             End If
 
             'Raise Event that the antenna master has been changed
-            RaiseEvent AntennaConfigChanged(Me, mCurrAntennaMstr)
+            RaiseEvent SysMgr_AntConfigChanged(Me, mCurrAntennaMstr)
         Catch ex As Exception
             ' An exception at any step skips the remaining readers and the AntennaConfigChanged
             ' event. Readers already disabled above can be left with read off.
@@ -247,14 +247,14 @@ Partial Public Class clsSystemManager
         ' The field is set before RaiseSysEvent so anything run from that event, including the
         ' secondary handler, reads the new value rather than the previous one.
         mRFIDCtrl1_isConnected = status
-        RaiseSysEvent(SysEventCode.Reader1_RFIDConnectionStatusChanged, status) 'Raise the initial connection status change message and raise an event 
+        EnqueueEvent(SysEventCode.Reader1_RFIDConnectionStatusChanged, status) 'Raise the initial connection status change message and raise an event 
     End Sub
 
     Private Sub Handle_mRFIDCtrl1ReaderConnectionStatusChanged_secondary(status As Boolean) 'Needs to be sub'ed since it will be triggered from the RaiseSysEvent
         'Will be used only when the connection status is re-triggered within the state database.
         Try
             'Raise the event and write the result to the event log
-            RaiseEvent RFID_ConnectionStatusChanged(mRFIDCtrl1_isConnected)
+            RaiseEvent SysMgr_RFID1_ConnectionStatusChanged(mRFIDCtrl1_isConnected)
             AppLogger.LogMsg(LogLevel.Info, "Handle_mRFIDCtrl1ReaderConnectionStatusChanged:  RFIDReader connection status changed.  mRFIDCtrl1_isConnected = {0}", mRFIDCtrl1_isConnected.ToString)
 
             If (status) Then 'Reader Startup is completed. Timer is not used to track startup since start is completed.
@@ -281,14 +281,14 @@ Partial Public Class clsSystemManager
         ' Same name as the Protected one-argument overload below. This overload matches the
         ' StatusChange signature (control, state) that AddHandler binds to, and only forwards the
         ' state as a system event.
-        RaiseSysEvent(SysEventCode.Reader1_RFIDStatusChanged, ctrlState)
+        EnqueueEvent(SysEventCode.Reader1_RFIDStatusChanged, ctrlState)
     End Sub
 
     Protected Sub Handle_mRFIDCtrl1ReaderStatusChange(RFIDReaderCtrlState As LLRPControl.CtrlState)
         'Will be used only when the reader status is re-triggered within the state database.
         Try
 
-            RaiseEvent RFID_Status_Change(mRFIDCtrl1, RFIDReaderCtrlState) 'Raise event for status change to the ui layer
+            RaiseEvent SysMgr_RFID1_StatusChange(mRFIDCtrl1, RFIDReaderCtrlState) 'Raise event for status change to the ui layer
 
             ' Both checks below use the controller's live IsConnected rather than the cached
             ' mRFIDCtrl1_isConnected field, and the two can differ.
@@ -298,7 +298,7 @@ Partial Public Class clsSystemManager
             If (connectionStatus) Then 'If the reader is still connected
                 Select Case RFIDReaderCtrlState
                     Case LLRPControl.CtrlState.Idle 'Muted Message. If the reader has returned to Idle State.  
-                        If (occupancyState = SysState.Occupied) Then 'If there has been occupancy, meaning a tag is present
+                        If (mSysState = SysState.Occupied) Then 'If there has been occupancy, meaning a tag is present
                         End If
                     Case LLRPControl.CtrlState.EnablingRead, LLRPControl.CtrlState.DecodingTags
                         AppLogger.LogMsg(LogLevel.Info, "Handle_mRFIDCtrl1ReaderStatusChange:  Sending Beep to indicate reader enable on return to Idle state.")
@@ -327,7 +327,7 @@ Partial Public Class clsSystemManager
             ' reader later connects.
             mReader1CanError = True
             AppLogger.LogMsg(LogLevel.Info, "Handle_mRFIDCtrl1ReaderStartupExpire: Reader1 Startup Timer has expired.  Setting Timer Expired boolean to True.")
-            RaiseSysEvent(SysEventCode.Reader1_StartupTimerExpired, Nothing)
+            EnqueueEvent(SysEventCode.Reader1_StartupTimerExpired, Nothing)
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Error, "Handle_mRFIDCtrl1ReaderStartupExpire:  Exception = {0}", ex.Message & ", STACK = " & ex.ToString)
         End Try

@@ -35,7 +35,7 @@ Partial Public Class clsSystemManager
     Public Event sysMgr_RFIDconnectionStatusChanged2 As SysMgr_RFID2_ConnectionStatusChangedDelegate
 #End Region
 
-    Private Sub mUldC6AfXQ(ops As Object, e As ArrayList)
+    Private Sub Handle_mRFIDCtrl1TagsObserved(ops As Object, e As ArrayList)
         ' With RFID processing disabled, the call returns before the ReaderFault connection
         ' refresh as well.
         If App.Configuration.DisableSysProcRFID Then Return
@@ -44,12 +44,12 @@ Partial Public Class clsSystemManager
             Dim palletStatus As PalletTagManager.TagStatus = PalletTagManager.TagStatus.New
 
             ' In ReaderFault the connected flag is refreshed from the control before the
-            ' bg60X6tunc check, so it updates even while reads are being ignored.
-            If X7M0VMwK2x = clsSystemManager.SysState.ReaderFault Then
+            ' mPauseSystem check, so it updates even while reads are being ignored.
+            If mSysState = clsSystemManager.SysState.ReaderFault Then
                 mRFIDCtrl1_isConnected = mRFIDCtrl1.IsConnected
             End If
 
-            If bg60X6tunc Then Return
+            If mPauseSystem Then Return
 
 
             Dim baytag As BayTag96 = Nothing
@@ -84,8 +84,8 @@ Partial Public Class clsSystemManager
                                 ' Every SysEvent still waiting in this queue is discarded before
                                 ' LocationRead is raised, so events queued while the previous bay
                                 ' was current are dropped, not processed.
-                                Gsc0LRXuOb.Clear()
-                                i3QdcY7cA6(New SysEvent(SysEventCode.LocationRead, baytag))
+                                mqPriorityEvents.Clear()
+                                EnqueueEvent(New SysEvent(SysEventCode.LocationRead, baytag))
                             End If
                         End If
                     End If
@@ -118,18 +118,18 @@ Partial Public Class clsSystemManager
                                     '2. Sensors are installed: only upsert the reads of the antennas whose product present sensor is set.
                                     If (mCurrAntennaMstr.Reader1Ant3Enabled And ProductPresent(0)) Or (mCurrAntennaMstr.Reader1Ant4Enabled And ProductPresent(1)) Then
                                         'Upsert the reads
-                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, ta.Antenna, CInt(ta.RSSI), UUudfEcTAn(1, ta.Antenna))
+                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, ta.Antenna, CInt(ta.RSSI), PhysLocation_Get(1, ta.Antenna))
                                         ' CInt rounds a fractional RSSI to the nearest integer
                                         ' with halves going to even, e.g. -62.5 becomes -62 and
                                         ' -63.5 becomes -64.
-                                        KEJd8xKB9b(SysEventCode.CycleCntDetl_Upsert, reads)
+                                        EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, reads)
                                     End If
                                 Else
                                     '3. if we do NOT have sensors installed, just upsert the reads.
                                     If mCurrAntennaMstr.Reader1Ant3Enabled Or mCurrAntennaMstr.Reader1Ant4Enabled Then
                                         'Upsert the reads
-                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, ta.Antenna, CInt(ta.RSSI), UUudfEcTAn(1, ta.Antenna))
-                                        KEJd8xKB9b(SysEventCode.CycleCntDetl_Upsert, reads)
+                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, ta.Antenna, CInt(ta.RSSI), PhysLocation_Get(1, ta.Antenna))
+                                        EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, reads)
                                     End If
                                 End If
                             End If
@@ -145,7 +145,7 @@ Partial Public Class clsSystemManager
         End Try
     End Sub
 
-    Private Sub ldmd3TNYel()
+    Private Sub Setup_mRFIDCtrl2()
         If App.Configuration.DisableSysProcRFID Then Return
 
         Try
@@ -203,11 +203,11 @@ Partial Public Class clsSystemManager
             ' Mode, session and search mode are applied together before Start.
             mRFIDCtrl2.SetRFIDConfig(ReaderMode2.ReaderMode, ReaderMode2.Session, ReaderMode2.SearchMode)
 
-            AddHandler mRFIDCtrl2.ConnectionStatusChanged, AddressOf CSGdMi6poT
+            AddHandler mRFIDCtrl2.ConnectionStatusChanged, AddressOf mRFIDCtrl2_ConnectionStatusChanged
 
-            AddHandler mRFIDCtrl2.StatusChange, AddressOf ouVdqFBAaF
+            AddHandler mRFIDCtrl2.StatusChange, AddressOf mRFIDCtrl2_StatusChange
 
-            AddHandler mRFIDCtrl2.TagsObserved, AddressOf iF2davhgkN
+            AddHandler mRFIDCtrl2.TagsObserved, AddressOf Handle_mRFIDCtrl2ReadersTagsObserved
 
             ' The mode is set and the handlers are attached before Start, so the first status and
             ' tag events reach this class. The startup timer created next has a 45000 ms due time
@@ -225,20 +225,20 @@ Partial Public Class clsSystemManager
         End Try
     End Sub
 #Region "Private Sub Handle_mRFIDCtrl2ReaderConnectionStatusChanged()"
-    Private Sub CSGdMi6poT(isConnected As Boolean)
-        ' The flag is stored before sEUdvMSsCO is called, so whatever handles
+    Private Sub mRFIDCtrl2_ConnectionStatusChanged(isConnected As Boolean)
+        ' The flag is stored before EnqueueEvent is called, so whatever handles
         ' Reader2_RFIDConnectionStatusChanged sees the new value.
         mRFIDCtrl2_isConnected = isConnected
 
-        sEUdvMSsCO(SysEventCode.Reader2_RFIDConnectionStatusChanged, isConnected)
+        EnqueueEvent(SysEventCode.Reader2_RFIDConnectionStatusChanged, isConnected)
     End Sub
 
-    Private Sub bpCd5XNVQL(isConnected As Boolean)
-        If Not App.Configuration.DisableSysProcRFID Then Return
+    Private Sub Handle_mRFIDCtrl2ReaderConnectionStatusChanged(isConnected As Boolean)
+        If App.Configuration.DisableSysProcRFID Then Return
 
         Try
             ' The event carries the stored mRFIDCtrl2_isConnected, not the isConnected argument.
-            RaiseEvent sysMgr_RFIDconnectionStatusChanged2(mRFIDCtrl2_isConnected)
+            RaiseEvent SysMgr_RFID2_ConnectionStatusChanged(mRFIDCtrl2_isConnected)
 
             AppLogger.LogMsg(LogLevel.ApplicationTrace, "mRFIDCtrl2_ConnectionStatusChanged() -> isConnected=[{0}].", New Object() {mRFIDCtrl2_isConnected.ToString})
 
@@ -262,8 +262,8 @@ Partial Public Class clsSystemManager
     End Sub
 #End Region
 #Region "Private Sub mRFIDCtrl_SysMgr_StatusChange()"
-    Private Sub ouVdqFBAaF(c As LLRPControl, e As LLRPControl.CtrlState)
-        sEUdvMSsCO(SysEventCode.Reader2_RFIDStatusChanged, e)
+    Private Sub mRFIDCtrl2_StatusChange(c As LLRPControl, e As LLRPControl.CtrlState)
+        EnqueueEvent(SysEventCode.Reader2_RFIDStatusChanged, e)
     End Sub
 #End Region
 
@@ -273,7 +273,7 @@ Partial Public Class clsSystemManager
         Try
             ' Listeners are told before the state is recorded or the connection checked, so they
             ' get every state, even while disconnected.
-            RaiseEvent sysMgr_RFIDStatusChanged2(mRFIDCtrl2, RFIDReaderCtrlState)
+            RaiseEvent SysMgr_RFID2_StatusChange(mRFIDCtrl2, RFIDReaderCtrlState)
 
             ' Read live from the control rather than from the cached mRFIDCtrl2_isConnected flag.
             Dim RFIDConnectionStatus As Boolean = mRFIDCtrl2.IsConnected
@@ -301,28 +301,28 @@ Partial Public Class clsSystemManager
 #Region "Private Sub ReaderStartupExpire2()"
     ''' <summary>
     ''' Runs on a thread-pool thread once the 45 s due time passes; the expiry is handed to
-    ''' sEUdvMSsCO as Reader2_StartupTimerExpired with no payload.
+    ''' EnqueueEvent as Reader2_StartupTimerExpired with no payload.
     ''' </summary>
-    Private Sub ukVdHU11hb(ops As Object)
-        mReader1CanError = True
+    Private Sub ReaderStartupExpire2(ops As Object)
+        mReader2CanError = True
 
         AppLogger.LogMsg(LogLevel.ApplicationTrace, "mReaderStartupTimer Time has expired.", New Object() {})
 
-        sEUdvMSsCO(SysEventCode.Reader2_StartupTimerExpired, Nothing)
+        EnqueueEvent(SysEventCode.Reader2_StartupTimerExpired, Nothing)
     End Sub
 #End Region
 
-    Private Sub iF2davhgkN(ops As Object, e As ArrayList)
+    Private Sub Handle_mRFIDCtrl2ReadersTagsObserved(ops As Object, e As ArrayList)
         If App.Configuration.DisableSysProcRFID Then Return
 
         Try
             Dim palletStatus As PalletTagManager.TagStatus = PalletTagManager.TagStatus.New
 
-            If X7M0VMwK2x = clsSystemManager.SysState.ReaderFault Then
+            If mSysState = clsSystemManager.SysState.ReaderFault Then
                 mRFIDCtrl2_isConnected = mRFIDCtrl2.IsConnected
             End If
 
-            If bg60X6tunc Then Return
+            If mPauseSystem Then Return
 
             Dim licensePlateTag As LicensePlateTag96 = Nothing
             If e.Count > 0 Then
@@ -354,15 +354,15 @@ Partial Public Class clsSystemManager
                                     '2. Sensors are installed: only upsert the reads of the antennas whose product present sensor is set.
                                     If (mCurrAntennaMstr.Reader2Ant1Enabled And ProductPresent(2)) Or (mCurrAntennaMstr.Reader2Ant2Enabled And ProductPresent(3)) Then
                                         'Upsert the reads
-                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, taga.Antenna, CInt(taga.RSSI), UUudfEcTAn(2, taga.Antenna))
-                                        KEJd8xKB9b(SysEventCode.CycleCntDetl_Upsert, reads)
+                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, taga.Antenna, CInt(taga.RSSI), PhysLocation_Get(2, taga.Antenna))
+                                        EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, reads)
                                     End If
                                 Else
                                     '3. if we do NOT have sensors installed, just upsert the reads.
                                     If mCurrAntennaMstr.Reader2Ant1Enabled Or mCurrAntennaMstr.Reader2Ant2Enabled Then
                                         'Upsert the reads
-                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, taga.Antenna, CInt(taga.RSSI), UUudfEcTAn(2, taga.Antenna))
-                                        KEJd8xKB9b(SysEventCode.CycleCntDetl_Upsert, reads)
+                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, taga.Antenna, CInt(taga.RSSI), PhysLocation_Get(2, taga.Antenna))
+                                        EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, reads)
                                     End If
                                 End If
                             End If
@@ -385,15 +385,15 @@ Partial Public Class clsSystemManager
                                     '2. Sensors are installed: only upsert the reads of the antennas whose product present sensor is set.
                                     If (mCurrAntennaMstr.Reader2Ant3Enabled And ProductPresent(4)) Or (mCurrAntennaMstr.Reader2Ant4Enabled And ProductPresent(5)) Then
                                         'Upsert the reads
-                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, taga.Antenna, CInt(taga.RSSI), UUudfEcTAn(2, taga.Antenna))
-                                        KEJd8xKB9b(SysEventCode.CycleCntDetl_Upsert, reads)
+                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, taga.Antenna, CInt(taga.RSSI), PhysLocation_Get(2, taga.Antenna))
+                                        EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, reads)
                                     End If
                                 Else
                                     '3. if we do NOT have sensors installed, just upsert the reads.
                                     If mCurrAntennaMstr.Reader2Ant3Enabled Or mCurrAntennaMstr.Reader2Ant4Enabled Then
                                         'Upsert the reads
-                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, taga.Antenna, CInt(taga.RSSI), UUudfEcTAn(2, taga.Antenna))
-                                        KEJd8xKB9b(SysEventCode.CycleCntDetl_Upsert, reads)
+                                        Dim reads As LicensePlateData = New LicensePlateData(licensePlateTag, taga.Antenna, CInt(taga.RSSI), PhysLocation_Get(2, taga.Antenna))
+                                        EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, reads)
                                     End If
                                 End If
                             End If

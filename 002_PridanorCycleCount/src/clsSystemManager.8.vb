@@ -170,7 +170,7 @@ Partial Public Class clsSystemManager
 	''' </summary>
 	Private Sub mRFIDCtrl3_ConnectionStatusChanged(isConnected As Boolean)
 		mRFIDCtrl3_isConnected = isConnected
-		QueueSysEvent(SysEventCode.Reader3_RFIDConnectionStatusChanged, isConnected)
+		EnqueueEvent(SysEventCode.Reader3_RFIDConnectionStatusChanged, isConnected)
 	End Sub
 
 	Private Sub Handle_mRFIDCtrl3ReaderConnectionStatusChanged(isConnected As Boolean)
@@ -180,7 +180,7 @@ Partial Public Class clsSystemManager
 
 		Try
 
-			RaiseEvent RFID3_ConnectionStatusChanged(mRFIDCtrl3_isConnected)
+			RaiseEvent SysMgr_RFID3_ConnectionStatusChanged(mRFIDCtrl3_isConnected)
 			AppLogger.LogMsg(LogLevel.INFO, "Reader3:Connection Status Changed <-- {0}", mRFIDCtrl3_isConnected.ToString)
 
 			If isConnected Then
@@ -212,7 +212,7 @@ Partial Public Class clsSystemManager
 
 		Try
 			AppLogger.LogMsg(LogLevel.INFO, "Reader3: Status Changed <-- {0}", newState.ToString)
-			QueueSysEvent(SysEventCode.Reader3_RFIDStatusChanged, newState)
+			EnqueueEvent(SysEventCode.Reader3_RFIDStatusChanged, newState)
 
 		Catch ex As Exception
 			AppLogger.LogMsg(LogLevel.ERR, "Reader3: Unhandled exception in Sys_StateChange.", ex.Message + vbCrLf + ex.ToString)
@@ -221,7 +221,7 @@ Partial Public Class clsSystemManager
 
 	Protected Sub Handle_mRFIDCtrl3ReaderStatusChange(RFIDReaderCtrlState As LLRPControl.CtrlState)
 		Try
-			RaiseEvent RFID3_StatusChange(mRFIDCtrl3, RFIDReaderCtrlState)
+			RaiseEvent SysMgr_RFID3_StatusChange(mRFIDCtrl3, RFIDReaderCtrlState)
 
 			Dim ic As Boolean
 			ic = mRFIDCtrl3.IsConnected
@@ -237,9 +237,9 @@ Partial Public Class clsSystemManager
 	End Sub
 
 	Private Sub ReaderStartupExpire3(state As Object)
-		mReader1CanError = True
+		mReader3CanError = True
 		AppLogger.LogMsg(LogLevel.INFO, "Reader3: CanError Set to True")
-		QueueSysEvent(SysEventCode.Reader3_StartupTimerExpired, Nothing)
+		EnqueueEvent(SysEventCode.Reader3_StartupTimerExpired, Nothing)
 	End Sub
 
 	Private Sub Handle_mRFIDCtrl3ReadersTagsObserved(sender As Object, e As ArrayList)
@@ -256,13 +256,13 @@ Partial Public Class clsSystemManager
 			'								override setting connected.
 			'
 			' As this is a workaround for the Iomega reader.	
-			If X7M0VMwK2x = SysState.ReaderFault Then
-				mRFIDCtrl2_isConnected = mRFIDCtrl2.IsConnected
+			If mSysState = SysState.ReaderFault Then
+				mRFIDCtrl3_isConnected = mRFIDCtrl3.IsConnected
 
 			End If
 
-			' While bg60X6tunc is True, every observed tag is ignored.
-			If Not bg60X6tunc Then
+			' While mPauseSystem is True, every observed tag is ignored.
+			If Not mPauseSystem Then
 
 				Dim lp As LicensePlateTag96
 
@@ -307,7 +307,7 @@ Partial Public Class clsSystemManager
 														(mCurrAntennaMstr.Reader3Ant2Enabled And ProductPresent.GetProdPresent(PresentCode.Reader3_Antenna_2_Sensor)) Then
 
 											Dim newLPD As New LicensePlateData(lp, ta.Antenna, ta.RSSI, PhysLocation_Get(3, ta.Antenna))
-											QueueDetailEvent(SysEventCode.CycleCntDetl_Upsert, newLPD)
+											EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, newLPD)
 
 										End If
 
@@ -319,7 +319,7 @@ Partial Public Class clsSystemManager
 										If mCurrAntennaMstr.Reader3Ant1Enabled Or mCurrAntennaMstr.Reader3Ant2Enabled Then
 
 											Dim newLPD As New LicensePlateData(lp, ta.Antenna, ta.RSSI, PhysLocation_Get(3, ta.Antenna))
-											QueueDetailEvent(SysEventCode.CycleCntDetl_Upsert, newLPD)
+											EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, newLPD)
 
 										End If
 
@@ -348,7 +348,7 @@ Partial Public Class clsSystemManager
 														(mCurrAntennaMstr.Reader3Ant4Enabled And ProductPresent.GetProdPresent(PresentCode.Reader3_Antenna_4_Sensor)) Then
 
 											Dim newLPD As New LicensePlateData(lp, ta.Antenna, ta.RSSI, PhysLocation_Get(3, ta.Antenna))
-											QueueDetailEvent(SysEventCode.CycleCntDetl_Upsert, newLPD)
+											EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, newLPD)
 
 										End If
 
@@ -358,7 +358,7 @@ Partial Public Class clsSystemManager
 										If mCurrAntennaMstr.Reader3Ant3Enabled Or mCurrAntennaMstr.Reader3Ant4Enabled Then
 
 											Dim newLPD As New LicensePlateData(lp, ta.Antenna, ta.RSSI, PhysLocation_Get(3, ta.Antenna))
-											QueueDetailEvent(SysEventCode.CycleCntDetl_Upsert, newLPD)
+											EnqueueSecondaryEvent(SysEventCode.CycleCntDetl_Upsert, newLPD)
 
 										End If
 
@@ -395,26 +395,26 @@ Partial Public Class clsSystemManager
 			If aReaderNum > 0 And aReaderNum < 4 Then
 
 				' Packs the reader and antenna into one key: reader 3, antenna 2 gives 3 * 10 + 2
-				' = 32, which maps to "SPL". Antenna 0 on reader 3 gives 30, which falls to "Index
+				' = 32, which maps to level "D". Antenna 0 on reader 3 gives 30, which falls to "Index
 				' not defined".
 				Dim searchIndex As Integer = (aReaderNum * 10) + aAntennaNum
 
 				Select Case searchIndex
 
 					Case 13, 14
-						result = "Not Used"
+						result = "A"
 
 					Case 21, 22
-						result = "Mech Pitfall"
+						result = "B"
 
 					Case 23, 24
-						result = "Mech Overhead"
+						result = "C"
 
 					Case 31, 32
-						result = "SPL"
+						result = "D"
 
 					Case 33, 34
-						result = "Mech Tunnel"
+						result = "E"
 
 					Case Else
 						result = "Index not defined"
@@ -448,14 +448,14 @@ Partial Public Class clsSystemManager
 	Private Sub IO_ConnectionStatusChanged(sender As Object, e As Boolean)
 
 		mIOCtrl_isConnected = e
-		QueueSysEvent(SysEventCode.IOStatusChanged, e)
+		EnqueueEvent(SysEventCode.IOStatusChanged, e)
 
 	End Sub
 
 	Private Sub IO_InputChanged(sender As Object, e As InputChange)
 		' Input 0 changes no state here. Every input change is still raised and queued below.
 		If e.Index = 0 Then
-			Select Case X7M0VMwK2x
+			Select Case mSysState
 
 				Case SysState.Init
 					'Stay in INIT State until a reader is connected.
@@ -466,7 +466,7 @@ Partial Public Class clsSystemManager
 
 		RaiseEvent InputChanged(Me, e)
 
-		QueueSysEvent(SysEventCode.InputChanged, e)
+		EnqueueEvent(SysEventCode.InputChanged, e)
 
 	End Sub
 
@@ -477,7 +477,7 @@ Partial Public Class clsSystemManager
 	Private Sub Set_Activity()
 
 		Try
-			AppLogger.LogMsg(LogLevel.INFO, "Setting Activity to {0} due to IO Event.", X7M0VMwK2x.ToString)
+			AppLogger.LogMsg(LogLevel.INFO, "Setting Activity to {0} due to IO Event.", mSysState.ToString)
 		Catch ex As Exception
 			AppLogger.LogMsg(LogLevel.ERR, "Unhandled exception in Set_Activity.", "clsSystemManager", ex.Message + vbCrLf + ex.ToString)
 		End Try
@@ -487,7 +487,7 @@ Partial Public Class clsSystemManager
 #End Region
 
 
-	Private Sub ProdPresent_ProductPresentSensor(aSensorIndex As Byte, aState As Byte)
+	Private Sub OnMicroIOInputChanged(aSensorIndex As Byte, aState As Byte)
 		If App.Configuration.VirtualRFID_Enabled Then Return
 
 		Try

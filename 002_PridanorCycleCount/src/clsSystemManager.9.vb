@@ -55,6 +55,8 @@ Partial Public Class clsSystemManager
         Failed
         Fault
         ReaderFault
+        Init
+        Occupied
     End Enum
 
     ''' <summary>
@@ -279,7 +281,7 @@ Partial Public Class clsSystemManager
                     Case uInputs.mIO1_ResetOut
                         'When the reset occurs go back to idle.
                         If c.State = DigitalState.ON Then
-                            RequestStateChange(SysState.Idle)
+                            Async_ChangeState(SysState.Idle)
                         End If
                     Case Else
                         AppLogger.LogMsg(LogLevel.DEBUG, "(End) OnMicroIOInputChanged, State = {0}, IChg.Index={1}, IChg.State={2}", mSysState, c.Index, c.State)
@@ -303,7 +305,7 @@ Partial Public Class clsSystemManager
                     Case uInputs.mIO1_ResetOut
                         'When the reset occurs go back to idle.
                         If c.State <> DigitalState.OFF Then
-                            RequestStateChange(SysState.Idle)
+                            Async_ChangeState(SysState.Idle)
                         End If
                     Case Else
                         AppLogger.LogMsg(LogLevel.DEBUG, "(End) OnMicroIOInputChanged, State = {0}, IChg.Index={1}, IChg.State={2}", mSysState, c.Index, c.State)
@@ -328,7 +330,7 @@ Partial Public Class clsSystemManager
                     Case uInputs.mIO1_ResetOut
                         ' A reset input in Fault requests Fault again, whatever its state. It does
                         ' not go to Idle.
-                        RequestStateChange(SysState.Fault)
+                        Async_ChangeState(SysState.Fault)
                     Case Else
                         AppLogger.LogMsg(LogLevel.DEBUG, "(End) OnMicroIOInputChanged, State = {0}, IChg.Index={1}, IChg.State={2}", mSysState, c.Index, c.State)
                         Return

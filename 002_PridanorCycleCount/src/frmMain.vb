@@ -118,10 +118,10 @@ Public Class frmMain
             RemoveHandler SystemMgr.SysMgr_RFID3_ConnectionStatusChanged, AddressOf Me.SysMgr_SysMgr_RFID3_ConnectionStatusChanged
             RemoveHandler SystemMgr.SysMgr_RFID3_StatusChange, AddressOf Me.SysMgr_RFID3_StatusChange
             RemoveHandler SystemMgr.SysMgr_TagsObserved, AddressOf Me.SysMgr_On_SysMgr_TagsObserved
-            RemoveHandler SystemMgr.SysMgr_LocationChanged, AddressOf Me.SysMgr_LocationChanged
-            RemoveHandler SystemMgr.SysMgr_PalletRead, AddressOf Me.SysMgr_PalletRead
+            RemoveHandler SystemMgr.LocationChanged, AddressOf Me.SysMgr_LocationChanged
+            RemoveHandler SystemMgr.PalletRead, AddressOf Me.SysMgr_PalletRead
             RemoveHandler SystemMgr.SysMgr_AntConfigChanged, AddressOf Me.SysMgr_AntennaConfigChanged
-            RemoveHandler SystemMgr.SysMgr_ProductPresent, AddressOf Me.SysMgr_ProductPresent
+            RemoveHandler SystemMgr.ProductPresentChanged, AddressOf Me.SysMgr_ProductPresent
             RemoveHandler SystemMgr.SysMgr_Message, AddressOf Me.SysMgr_MessageReceived
             RemoveHandler SystemMgr.EventFailed, AddressOf Me.SysMgr_EventFailed
 
@@ -165,10 +165,10 @@ Public Class frmMain
             AddHandler SystemMgr.SysMgr_RFID3_ConnectionStatusChanged, AddressOf Me.SysMgr_SysMgr_RFID3_ConnectionStatusChanged
             AddHandler SystemMgr.SysMgr_RFID3_StatusChange, AddressOf Me.SysMgr_RFID3_StatusChange
             AddHandler SystemMgr.SysMgr_TagsObserved, AddressOf Me.SysMgr_On_SysMgr_TagsObserved
-            AddHandler SystemMgr.SysMgr_LocationChanged, AddressOf Me.SysMgr_LocationChanged
-            AddHandler SystemMgr.SysMgr_PalletRead, AddressOf Me.SysMgr_PalletRead
+            AddHandler SystemMgr.LocationChanged, AddressOf Me.SysMgr_LocationChanged
+            AddHandler SystemMgr.PalletRead, AddressOf Me.SysMgr_PalletRead
             AddHandler SystemMgr.SysMgr_AntConfigChanged, AddressOf Me.SysMgr_AntennaConfigChanged
-            AddHandler SystemMgr.SysMgr_ProductPresent, AddressOf Me.SysMgr_ProductPresent
+            AddHandler SystemMgr.ProductPresentChanged, AddressOf Me.SysMgr_ProductPresent
             AddHandler SystemMgr.SysMgr_Message, AddressOf Me.SysMgr_MessageReceived
             AddHandler SystemMgr.EventFailed, AddressOf Me.SysMgr_EventFailed
 
