@@ -9,7 +9,7 @@ Imports System.Data.SqlClient
 ''' command's CommandText and parameters. Methods without a command argument open and close their
 ''' own connection from GetConnString.
 ''' </summary>
-Public Class DBManagerLocal
+Partial Public Class DBManagerLocal
     Inherits SqlConnectionManager
     Public Sub New()
         MyBase.New()
@@ -160,7 +160,7 @@ Public Class DBManagerLocal
             SqlCmd.CommandText = UPDATE_CycleCountMstr
             SqlCmd.Parameters.Add(AsSqlParameter(_RECID, CycleCntMstr.RecId))
             SqlCmd.Parameters.Add(AsSqlParameter(FLD_CYCLCNTMSTR_OPENDATE, CycleCntMstr.OpenDate, False))
-            SqlCmd.Parameters.Add(AsSqlParameter(FLD_CYCLCNTMSTR_CLOSEDATE, DefaultDate, False))
+            SqlCmd.Parameters.Add(AsSqlParameter(FLD_CYCLCNTMSTR_CLOSEDATE, CycleCntMstr.CloseDate, True))
             SqlCmd.Parameters.Add(AsSqlParameter(FLD_CYCLCNTMSTR_STATUS, CycleCntMstr.Status, 20, False))
             SqlCmd.Parameters.Add(AsSqlParameter(FLD_CYCLCNTMSTR_STATE, CycleCntMstr.State, 20, False))
             SqlCmd.Parameters.Add(AsSqlParameter(FLD_CYCLCNTMSTR_LICPLATECNT, CycleCntMstr.LicensePlateCnt))
@@ -582,18 +582,18 @@ Public Class DBManagerLocal
                                     'aisles and bays are counted across all result records here
                                     'if full bays are counted is its counted as a bay
 
+                                    CurrAisle = GetStringValue(dr(FLD_CYCLCNTLOCS_AISLE), Str_Empty, True)
+                                    If CurrAisle <> PrevAisle Then
+                                        If FullAisle And PrevAisle <> Str_Empty Then NewAisleCnt += 1
+                                        FullAisle = True
+                                        PrevAisle = CurrAisle
+                                    End If
                                     If GetBooleanValue(dr(FLD_CYCLCNTLOCS_COUNTED), False) Then
                                         NewBayCnt += 1
                                     Else
                                         ' A NULL counted flag reads as False and lands here, so a
                                         ' bay with no flag keeps its aisle from being full.
                                         FullAisle = False
-                                    End If
-                                    CurrAisle = GetStringValue(dr(FLD_CYCLCNTLOCS_AISLE), Str_Empty, True)
-                                    If CurrAisle <> PrevAisle Then
-                                        If FullAisle Then NewAisleCnt += 1
-                                        FullAisle = True
-                                        PrevAisle = CurrAisle
                                     End If
 
                                 Loop
@@ -638,7 +638,7 @@ Public Class DBManagerLocal
         End Try
         Return isOpen
     End Function
-    Public Shared Function _CycleCountLocations_GetBy_All(ByVal SqlCmd As SqlClient.SqlCommand, ByVal lstCyclCntLocs As List(Of CycleCountLocations), ByRef ErrorMsg As String) As Boolean
+    Public Shared Function _CycleCountLocations_GetBy_All(ByVal SqlCmd As SqlClient.SqlCommand, ByRef lstCyclCntLocs As List(Of CycleCountLocations), ByRef ErrorMsg As String) As Boolean
         Dim Results As Boolean = False
         Dim oLocations As CycleCountLocations = Nothing
         Dim theList As New List(Of CycleCountLocations)
@@ -801,8 +801,8 @@ Public Class DBManagerLocal
                     recId = GetIntegerValue(dr(_RECID), 0)
                     cnt += 1
                 Loop
-                ' Return codes: 0 means no row matched and one was inserted. -1 means no row
-                ' matched and the insert failed. 1 means exactly one row already exists. A value
+                ' Return codes: 0 means no row matched and one was inserted. -1 means the lookup
+                ' failed, or no row matched and the insert failed. 1 means exactly one row already exists. A value
                 ' above 1 is the number of rows that share this warehouse, aisle and bay. Nothing
                 ' is updated when a row already exists.
                 If recId = 0 Then
@@ -814,6 +814,7 @@ Public Class DBManagerLocal
                         Results = 0
                     Else
                         Results = -1
+                        ErrorMsg = Err
                     End If
 
                 Else
@@ -826,6 +827,7 @@ Public Class DBManagerLocal
 
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "DBManager: _CycleCountLocations_Upsert ERROR", ex.Message + vbCrLf + ex.ToString())
+                Results = -1
                 ErrorMsg = ex.Message
             End Try
         End Using

@@ -40,6 +40,19 @@ Module Globals
     End Function
 
 
+    ''' <summary>The local GalaxyTRACK connection string, under the names its callers use.</summary>
+    Friend Function GetConnectionString() As String
+        Return GetGT_CnxString()
+    End Function
+    Friend Function GetConnString() As String
+        Return GetGT_CnxString()
+    End Function
+    Friend ReadOnly Property GalaxyTrackConn As String
+        Get
+            Return GetGT_CnxString()
+        End Get
+    End Property
+
     Private Function AssembleSqlConnectionString(ByVal sTargetDataSource As String, ByVal sTargetInitialCatalog As String, ByVal bIntegratedSecurity As Boolean, ByVal sUserID As String, ByVal sPassword As String) As String
 
         Dim sSqlBuilder As New SqlConnectionStringBuilder
