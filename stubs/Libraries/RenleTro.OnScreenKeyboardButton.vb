@@ -8,7 +8,7 @@ Namespace RenleTro
     Public Class OnScreenKeyboardButton
         Inherits UserControl
 
-        Private ReadOnly mButton As New Button With {.Text = "Keyboard", .Dock = DockStyle.Fill}
+        Private ReadOnly mButton As New Button With {.Text = "Keyboard", .Dock = DockStyle.Fill, .Font = New Font(FontFamily.GenericSansSerif, 8.25!)}
         Private mKeyboard As Form
         Private mKeyboardLocation As Point? = Nothing
         Private mShift As Boolean

@@ -29,7 +29,10 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=GalaxyTRACK;User ID=galaxytrack;Password=galaxytrack;Encrypt=False")>
         Public ReadOnly Property GalaxyTrack_PridanorConnectionString() As String
             Get
-                Return CType(Me("GalaxyTrack_PridanorConnectionString"), String)
+                ' Mono's settings provider does not read <connectionStrings>: App.config's entry is taken
+                ' here first, as the .NET Framework provider does.
+                Dim cs = Global.System.Configuration.ConfigurationManager.ConnectionStrings("Pridanor.CycleCount.My.MySettings.GalaxyTrack_PridanorConnectionString")
+                Return If(cs?.ConnectionString, CType(Me("GalaxyTrack_PridanorConnectionString"), String))
             End Get
         End Property
     End Class
