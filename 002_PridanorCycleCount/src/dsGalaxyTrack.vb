@@ -385,9 +385,7 @@ Partial Public Class dsGalaxyTrack
         Public Sub New()
             MyBase.New
             Y3ppf2oWPbNOX81mCV.Nb7WSxYShjvr3kq1CK.SLV0fFIsptsZtjvFft17
-            ' The name under which the dataset (dsGalaxyTrack.Designer.vb InitVars), the adapter's mapping
-            ' and frmMain's binding source look this table up.
-            Me.TableName = "CycleCountDetl"
+            Me.TableName = bqPHZg8UgLTUTA2vnh.rGEd1ajW6vdv2b6RNi.Uojh0nlU1K(31426)
             ' BeginInit and EndInit bracket the setup, so columns and constraints are built as a
             ' single initialization step.
             Me.BeginInit
