@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Pridanor.CycleCount
 Imports Westwind.Utilities.Configuration
@@ -65,10 +64,6 @@ Public Class OptionsTests
                End Sub
     End Function
 
-    Private Shared Sub ClickOptions(main As frmMain)
-        DirectCast(GetType(frmMain).GetProperty("mnuOptions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main), ToolStripMenuItem).PerformClick()
-    End Sub
-
     Private Shared Function ShowOptions() As DialogResult
         Using frm As New frmOptions(False)
             Return frm.ShowDialog()
@@ -79,14 +74,14 @@ Public Class OptionsTests
     Public Sub OptionsNeedThePasswordAndAChangedPasswordOpensThemNextTime()
         Dim file As String = NewSettings()
         Using main As New frmMain()
-            Dim seen = Operate(Sub() ClickOptions(main), EnterPassword("wrong"))
+            Dim seen = Operate(Sub() main.mnuOptions.PerformClick(), EnterPassword("wrong"))
             Assert.Equal(3, seen.Count)
             Assert.StartsWith("frmEnterPassword|", seen(0))
             Assert.Matches("^\w+\|Password\|", seen(1))     ' MessageBox "Incorrect Password.  Access Denied."
             Assert.Equal("Form||You do not have the correct level of security to modify options", seen(2))
 
             Dim cleared As String = Nothing
-            seen = Operate(Sub() ClickOptions(main), EnterPassword(InitialPassword),
+            seen = Operate(Sub() main.mnuOptions.PerformClick(), EnterPassword(InitialPassword),
                            Sub(f)
                                Click(f, "btnSecurity")
                                For Each attempt In {({"wrong", "pw2", "pw2"}), ({InitialPassword, "pw2", "pw3"}), ({InitialPassword, "pw2", "pw2"})}
@@ -104,8 +99,8 @@ Public Class OptionsTests
 
             ' The change was written at once (Cancel does not undo it): the file holds the new password.
             App.Configuration = Load(file)
-            Assert.StartsWith("frmOptions|", Operate(Sub() ClickOptions(main), EnterPassword("pw2"))(1))
-            Assert.DoesNotContain(Operate(Sub() ClickOptions(main), EnterPassword(InitialPassword)), Function(s) s.StartsWith("frmOptions|"))
+            Assert.StartsWith("frmOptions|", Operate(Sub() main.mnuOptions.PerformClick(), EnterPassword("pw2"))(1))
+            Assert.DoesNotContain(Operate(Sub() main.mnuOptions.PerformClick(), EnterPassword(InitialPassword)), Function(s) s.StartsWith("frmOptions|"))
         End Using
     End Sub
 
