@@ -1371,8 +1371,12 @@ Public Class CoreClientControl
 				End If
 			End If
 		Catch ex As Exception
-			' If log-off or Close throws, the channel is aborted. Proxy is cleared in every case.
-			Proxy.Abort()
+			' If log-off throws, the channel is aborted. Proxy is cleared in every case. On Mono Abort
+			' itself throws when the channel could never be created; then there is nothing to abort.
+			Try
+				Proxy.Abort()
+			Catch
+			End Try
 		Finally
 			Proxy = Nothing
 		End Try

@@ -165,10 +165,14 @@ Public Class CoreUIClientControl
               CurrentTimer = CDefaultInfoTimer
             End If
             Result = WaitHandle.WaitAny(WaitHandles, CurrentTimer, False)
-            ' 258 is WaitHandle.WaitTimeout. GetVersion serves as a keep-alive; if it faults the
-            ' channel, IsConnected turns False and the reconnect path runs.
+            ' 258 is WaitHandle.WaitTimeout. GetVersion serves as a keep-alive; when it fails the client
+            ' is closed (a dead server leaves the channel Opened on Mono) and the reconnect path runs.
             If 258 = Result AndAlso IsConnected Then
-              _Client.GetVersion()
+              Try
+                _Client.GetVersion()
+              Catch ex As Exception
+                CloseClient()
+              End Try
             End If
 
           End If
@@ -192,8 +196,8 @@ Public Class CoreUIClientControl
     Return True
   End Function
   ''' <summary>
-  ''' Unsubscribes only while open, so the service stops calling back. A faulted client cannot be
-  ''' closed and is aborted instead. This always leaves _Client as Nothing and sets _NewClient.
+  ''' Unsubscribes only while open, so the service stops calling back. The client is then aborted:
+  ''' Close on a duplex channel stalls on Mono. This always leaves _Client as Nothing and sets _NewClient.
   ''' </summary>
   Private Sub CloseClient()
     Try
@@ -202,14 +206,18 @@ Public Class CoreUIClientControl
           If IsConnected Then
             _Client.Unsubscribe()
           End If
-          _Client.Close()
+          _Client.Abort()
         Else
           _Client.Abort()
         End If
 
       End If
     Catch ex As Exception
-      _Client.Abort()
+      ' On Mono Abort itself throws when the channel could never be created; then there is nothing to abort.
+      Try
+        _Client.Abort()
+      Catch
+      End Try
     Finally
       _Client = Nothing
     End Try

@@ -60,7 +60,7 @@ End Class
 Public Class CoreServiceStandIn
     Implements ICoreService, ICoreServiceEmbedded, ICoreUIService
 
-    ''' <summary>The app's "no date" value; pallets not seen yet carry it, and the lowest RSSI (LLRP PeakRSSI is 8-bit signed).</summary>
+    ''' <summary>The app's "no date" value, which pallets not seen yet carry, with the lowest RSSI (LLRP PeakRSSI is 8-bit signed).</summary>
     Private Shared ReadOnly NotSeen As New Date(1901, 1, 1)
     Private Const NotSeenRssi As Integer = -128
     ''' <summary>The Status of an open cycle count master; any other Status is closed.</summary>
