@@ -7,6 +7,7 @@ Imports RenleTro.GalaxyTrack.Pridanor.Core
 ''' <summary>The Core library's controls against the CoreService stand-in (issues 5 and 10). The station control is
 ''' aimed at a stand-in on a free port (Restart); the UI control reaches one on port 8731 (App.config).</summary>
 Public Class CoreServiceTests
+    Implements IDisposable
 
     Private Const StationKey As String = "PRIDANOR-STATION-01"
     Private Const UIPort As String = "8731"
@@ -18,9 +19,16 @@ Public Class CoreServiceTests
         Return ctrl
     End Function
 
-    Private Shared Function NewStateFile() As String
-        Return Path.Combine(Path.GetTempPath(), "corestate-" & Guid.NewGuid().ToString("N") & ".xml")
+    Private ReadOnly mStateFiles As New List(Of String)
+
+    Private Function NewStateFile() As String
+        mStateFiles.Add(Path.Combine(Path.GetTempPath(), "corestate-" & Guid.NewGuid().ToString("N") & ".xml"))
+        Return mStateFiles.Last()
     End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mStateFiles.ForEach(Sub(f) File.Delete(f))
+    End Sub
 
     ''' <summary>The TagIds of the observations the service saved, in order, that start with prefix.</summary>
     Private Shared Function SavedTagIds(stateFile As String, prefix As String) As List(Of String)
