@@ -4,8 +4,8 @@ Imports Pridanor.CycleCount
 Imports Westwind.Utilities.Configuration
 
 ''' <summary>
-''' Options (issue 9): the password that guards Menu -> Options and its change on the Security page, and
-''' OK's checks and save. A timer plays the operator: it answers each dialog as it comes up.
+''' Options (issue 9): the password that guards Menu -> Options and its change on the Security page, OK's
+''' checks and save, and Menu -> Exit. A timer plays the operator: it answers each dialog as it comes up.
 ''' </summary>
 Public Class OptionsTests
 
@@ -150,6 +150,19 @@ Public Class OptionsTests
                     Click(f, "btnCancel")
                 End Sub)
         Assert.Equal("CoreService2", Load(file).CoreEndPointName)
+    End Sub
+
+    <Fact>
+    Public Sub MenuExitClosesTheWindowAndShutsTheManagerAndItsDevicesDown()
+        Using st As New Station("Devices")
+            Dim devices = {"io", "reader1", "reader2", "reader3"}
+            Assert.True(Station.WaitFor(Function() devices.All(Function(d) st.Devices.Output.Contains("CONNECTED " & d))), "devices never connected")
+            Dim mgr As clsSystemManager = st.Manager
+            st.Form.BeginInvoke(New Action(Sub() st.Form.mnuExit.PerformClick()))
+            Assert.True(Station.WaitFor(Function() st.Form.IsDisposed), "window still open")
+            Assert.False(mgr.IsRunning)
+            Assert.True(Station.WaitFor(Function() devices.All(Function(d) st.Devices.Output.Contains("DISCONNECTED " & d)), 5000), String.Join("; ", st.Devices.Output))
+        End Using
     End Sub
 
 End Class
