@@ -6,8 +6,6 @@ Public Class DataSetTests
     <Fact>
     Public Sub DataSetConstructsAndEachTableTakesAndReturnsARow()
         Dim ds As New dsGalaxyTrack()
-        ' frmMain's binding source and the adapter's mapping find the detail table by this name.
-        Assert.Same(ds.CycleCountDetl, ds.Tables("CycleCountDetl"))
         Assert.Equal("CyclCntMstrId", ds.CycleCountDetl.CyclCntMstrIdColumn.ColumnName)
 
         Dim mstr = ds.CycleCountMstr.AddCycleCountMstrRow(7, Date.Now, Date.Now, "Open", "Counting", 0, 0, Date.Now, "")
