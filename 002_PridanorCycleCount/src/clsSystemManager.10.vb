@@ -31,6 +31,13 @@ Partial Public Class clsSystemManager
     Private Const CONST_VUNetwork_END As String = "OF"
 
     ''' <summary>
+    ''' Starts the Core client with the station's activation key.
+    ''' </summary>
+    Private Sub InitCoreMgr()
+        Handle_mCoreCtrlStart(App.Configuration.CoreActivationKey)
+    End Sub
+
+    ''' <summary>
     ''' Sets the three readers' start-up timer callbacks, then sets up and starts the readers.
     ''' </summary>
     Private Sub InitRFIDCtrl()
@@ -52,6 +59,9 @@ Partial Public Class clsSystemManager
                 RaiseEvent mIOCtrlConnectionStatusChanged(Me, mIOCtrl_isConnected)
             Case SysEventCode.CoreAuthenticationChanged
                 Handle_mCoreCtrlAuthenticationChange(mCoreAuthenticated)
+            Case SysEventCode.CoreConnectionChanged
+                ' A lost connection is a lost sign-in: no response counts as not authenticated.
+                If Not W3I0cHknI3 Then _CoreAuthenticationChanged(Me, Nothing)
             Case SysEventCode.Reader1_RFIDConnectionStatusChanged
                 Handle_mRFIDCtrl1ReaderConnectionStatusChanged_secondary(mRFIDCtrl1_isConnected)
             Case SysEventCode.Reader2_RFIDConnectionStatusChanged

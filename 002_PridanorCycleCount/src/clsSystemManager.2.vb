@@ -247,7 +247,7 @@ Partial Public Class clsSystemManager
             mTagMgr_Loc.Start()
 
             'intialize and start the Core Manager
-            Handle_mCoreCtrlStart(App.Configuration.CoreActivationKey)
+            InitCoreMgr()
 
             'intialize and start the RFID Controllers
             InitRFIDCtrl()

@@ -22,6 +22,9 @@ Public Class StationTests
             Assert.True(CBool(st.FormField("mCoreAuthStatus")))
             Assert.True(CBool(st.FormField("mRFIDCtrl1ConnStatus")))
             Assert.True(CBool(st.FormField("mIOCtrlConnStatus")))
+            ' Losing the Core service turns the core status back.
+            st.StandIns.Single(Function(s) s.Output.Any(Function(l) l.Contains("/CoreService"))).Dispose()
+            Assert.True(Station.WaitFor(Function() Not CBool(st.FormField("mCoreAuthStatus")), 40000), "core status kept after the service was lost")
         End Using
     End Sub
 
@@ -85,7 +88,7 @@ Public Class StationTests
             ' With the Core service gone, the next aisle's rows stay unsent and the window says so.
             st.Send("reader1 BAY 1 PRI1 002 01 -50", 4000)
             st.Send("reader1 PLATE 3 20000007 -55")
-            st.StandIns.Single(Function(s) s IsNot st.Devices AndAlso s.Output.Any(Function(l) l.Contains("CoreService"))).Dispose()
+            st.StandIns.Single(Function(s) s.Output.Any(Function(l) l.Contains("/CoreService"))).Dispose()
             ' Each aisle end has its own end tag (another TID).
             st.Send("reader1 BAY 1 PRI1 END OF -50 E2000002", 12000)
             Assert.Equal("Seen", Station.LocalRow("20000007").Status)
