@@ -7,36 +7,16 @@
 Imports RenleTro.MicroIO
 
 Public Class G400_IO
+    Inherits LineLink
 
     Public Event ConnectionStatusChanged(sender As Object, e As Boolean)
     Public Event InputChanged(sender As Object, e As InputChange)
 
-    Private ReadOnly mLink As LineLink
     Private mRegister As Integer
 
     Public Sub New(ip As String, port As Integer)
-        mLink = New LineLink("G400_IO " & ip & ":" & port, ip, port, Sub(up) RaiseEvent ConnectionStatusChanged(Me, up), AddressOf OnLine)
+        MyBase.New("G400_IO " & ip & ":" & port, ip, port)
     End Sub
-
-    Public Sub Start()
-        mLink.Start()
-    End Sub
-    Public Sub Shutdown()
-        mLink.Shutdown()
-    End Sub
-    Public Sub ShutdownWithWait(ms As Integer)
-        mLink.ShutdownWithWait(ms)
-    End Sub
-    Public ReadOnly Property IsRunning As Boolean
-        Get
-            Return mLink.IsRunning
-        End Get
-    End Property
-    Public ReadOnly Property IsConnected As Boolean
-        Get
-            Return mLink.IsConnected
-        End Get
-    End Property
 
     Public Sub SetSystemReadyState(state As Boolean)
         SetOutput("SystemReady", state)
@@ -57,11 +37,15 @@ Public Class G400_IO
         SetOutput("PassFail", state)
     End Sub
 
-    Private Sub SetOutput(name As String, state As Boolean)
-        mLink.Send("OUT " & name & If(state, " 1", " 0"))
+    Protected Overrides Sub OnConnection(up As Boolean)
+        RaiseEvent ConnectionStatusChanged(Me, up)
     End Sub
 
-    Private Sub OnLine(line As String)
+    Private Sub SetOutput(name As String, state As Boolean)
+        Send("OUT " & name & If(state, " 1", " 0"))
+    End Sub
+
+    Protected Overrides Sub OnLine(line As String)
         Dim p() As String = line.Split({" "c, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
         Dim index, state As Byte
         If p.Length < 3 OrElse Not p(0).Equals("IN", StringComparison.OrdinalIgnoreCase) OrElse

@@ -5,7 +5,7 @@
 ' second while down; Connected = TCP connection up) and reads text lines; while reading is enabled
 ' (EnableRead ... DisableRead) each `TAG <antenna> <epc-hex> <rssi> [<tid-hex>]` line becomes one
 ' TagsObserved event. Antennas: with no antenna configuration every antenna reads, otherwise only
-' the ones configured enabled. LineLink is also used by the G400_IO stand-in.
+' the ones configured enabled. LineLink is also the base of the G400_IO stand-in.
 Imports System.Collections
 Imports System.Globalization
 Imports System.Net.Sockets
@@ -15,6 +15,7 @@ Imports RenleTro.Logger
 Imports RenleTro.RFID.EPCglobal.TDS
 
 Public Class LLRPControl
+    Inherits LineLink
 
     Public Enum CtrlState
         Idle
@@ -78,7 +79,6 @@ Public Class LLRPControl
     Public Event StatusChange(sender As LLRPControl, state As CtrlState)
     Public Event TagsObserved(sender As Object, tags As ArrayList)
 
-    Private ReadOnly mLink As LineLink
     Private ReadOnly mLock As New Object
     Private ReadOnly mAntennas As New Dictionary(Of Integer, Boolean)
     Private mMode As New RFIDMode
@@ -88,28 +88,8 @@ Public Class LLRPControl
     Public Property ActivationKey As String = ""
 
     Public Sub New(address As String)
-        mLink = New LineLink("LLRPControl " & address, address, ReaderPort, AddressOf OnConnection, AddressOf OnLine)
+        MyBase.New("LLRPControl " & address, address, ReaderPort)
     End Sub
-
-    Public Sub Start()
-        mLink.Start()
-    End Sub
-    Public Sub Shutdown()
-        mLink.Shutdown()
-    End Sub
-    Public Sub ShutdownWithWait(ms As Integer)
-        mLink.ShutdownWithWait(ms)
-    End Sub
-    Public ReadOnly Property IsRunning As Boolean
-        Get
-            Return mLink.IsRunning
-        End Get
-    End Property
-    Public ReadOnly Property IsConnected As Boolean
-        Get
-            Return mLink.IsConnected
-        End Get
-    End Property
 
     Public Sub SetRFIDConfig(mode As RFIDMode.RFIDModeIdentifier, session As RFIDMode.RFIDSession, search As RFIDMode.RFIDSearchMode)
         mMode = New RFIDMode With {.ReaderMode = mode, .Session = session, .SearchMode = search}
@@ -119,7 +99,7 @@ Public Class LLRPControl
         SyncLock mAntennas
             mAntennas(port) = enabled
         End SyncLock
-        AppLogger.LogMsg(LogLevel.Debug, "LLRPControl {0}: antenna {1} enabled={2} power={3} dBm sensitivity={4}", mLink.Host, port, enabled, txPower_dBm, sensitivity)
+        AppLogger.LogMsg(LogLevel.Debug, "LLRPControl {0}: antenna {1} enabled={2} power={3} dBm sensitivity={4}", Host, port, enabled, txPower_dBm, sensitivity)
     End Sub
 
     Public Sub ClearAntennaConfiguration()
@@ -146,18 +126,18 @@ Public Class LLRPControl
     End Sub
 
     Private Sub SetState(s As CtrlState)
-        If Not mLink.IsConnected OrElse mState = s Then Return
+        If Not IsConnected OrElse mState = s Then Return
         mState = s
         RaiseEvent StatusChange(Me, s)
     End Sub
 
-    Private Sub OnConnection(up As Boolean)
+    Protected Overrides Sub OnConnection(up As Boolean)
         RaiseEvent ConnectionStatusChanged(up)
         mState = CType(-1, CtrlState)
         If up Then SetState(If(mReading, CtrlState.DecodingTags, CtrlState.Idle))
     End Sub
 
-    Private Sub OnLine(line As String)
+    Protected Overrides Sub OnLine(line As String)
         Dim p() As String = line.Split({" "c, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
         If p.Length < 4 OrElse Not p(0).Equals("TAG", StringComparison.OrdinalIgnoreCase) OrElse Not mReading Then Return
         Dim antenna As Integer, rssi As Double
@@ -175,21 +155,22 @@ Public Class LLRPControl
 End Class
 
 ''' <summary>TCP client thread that keeps a line connection to host:port up (retrying every second)
-''' and hands each received line and each connect/disconnect to its owner.</summary>
-Friend NotInheritable Class LineLink
+''' and hands each received line and each connect/disconnect to the device class.</summary>
+Public MustInherit Class LineLink
     Inherits RenleTro.Threading.ThreadManager
 
     Private ReadOnly mName As String
     Private ReadOnly mPort As Integer
-    Private ReadOnly mOnConnection As Action(Of Boolean)
-    Private ReadOnly mOnLine As Action(Of String)
     Private mSocket As Socket
 
-    Public Sub New(name As String, host As String, port As Integer, onConnection As Action(Of Boolean), onLine As Action(Of String))
-        mName = name : Me.Host = host : mPort = port : mOnConnection = onConnection : mOnLine = onLine
+    Friend Sub New(name As String, host As String, port As Integer)
+        mName = name : Me.Host = host : mPort = port
     End Sub
 
-    Public ReadOnly Property Host As String
+    Protected MustOverride Sub OnConnection(up As Boolean)
+    Protected MustOverride Sub OnLine(line As String)
+
+    Friend ReadOnly Property Host As String
 
     Public Overrides ReadOnly Property Name As String
         Get
@@ -203,7 +184,7 @@ Friend NotInheritable Class LineLink
         End Get
     End Property
 
-    Public Sub Send(line As String)
+    Friend Sub Send(line As String)
         Dim s As Socket = mSocket
         If s Is Nothing Then Return
         Try
@@ -228,7 +209,7 @@ Friend NotInheritable Class LineLink
             Try
                 s.Connect(Host, mPort)
                 mSocket = s
-                Notify(Sub() mOnConnection(True))
+                Notify(Sub() OnConnection(True))
                 Dim pending As New StringBuilder
                 Do Until ShutdownEvent.WaitOne(0)
                     If Not s.Poll(200000, SelectMode.SelectRead) Then Continue Do
@@ -239,7 +220,7 @@ Friend NotInheritable Class LineLink
                     While i >= 0
                         Dim line As String = text.Substring(0, i).Trim()
                         text = text.Substring(i + 1)
-                        If line <> "" Then Notify(Sub() mOnLine(line))
+                        If line <> "" Then Notify(Sub() OnLine(line))
                         i = text.IndexOf(ControlChars.Lf)
                     End While
                     pending.Clear().Append(text)
@@ -249,7 +230,7 @@ Friend NotInheritable Class LineLink
                 s.Close()
                 If mSocket IsNot Nothing Then
                     mSocket = Nothing
-                    Notify(Sub() mOnConnection(False))
+                    Notify(Sub() OnConnection(False))
                 End If
             End Try
         Loop Until ShutdownEvent.WaitOne(1000)
