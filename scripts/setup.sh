@@ -10,4 +10,4 @@ if [ ${#missing[@]} -gt 0 ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${missing[@]}" >/dev/null
 fi
-dotnet build PridanorCycleCount.slnx -nologo -v q -clp:ErrorsOnly
+dotnet build PridanorCycleCount.slnx -c Release -nologo -v q -clp:ErrorsOnly

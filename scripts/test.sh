@@ -6,7 +6,7 @@ cd "$(dirname "$0")/.."
 bash scripts/setup.sh || exit 1
 rm -rf TestResults
 export MONO_IOMAP=all
-xvfb-run -a dotnet test tests/PridanorCycleCount.Tests --no-build -nologo \
+xvfb-run -a dotnet test tests/PridanorCycleCount.Tests -c Release --no-build -nologo \
   --logger "trx;LogFileName=results.trx" --results-directory TestResults
 rc=$?
 python3 - TestResults/results.trx <<'PY'

@@ -57,7 +57,13 @@ Public Class clsProductPresent
         tmrProductPresent09 = New Timers.Timer(ms) : AddHandler tmrProductPresent09.Elapsed, AddressOf tmrProductPresent09_Elapsed
     End Sub
 
+    ''' <summary>
+    ''' In a DeBUG build this returns at once and the timers are left as they are.
+    ''' </summary>
     Public Sub Shutdown()
+#If DeBUG = True Then
+        Return
+#End If
         tmrProductPresent00.Enabled = False
         tmrProductPresent00.Dispose()
         tmrProductPresent01.Enabled = False
@@ -94,7 +100,13 @@ Public Class clsProductPresent
         End Set
     End Property
 
+    ''' <summary>
+    ''' In a DeBUG build this returns at once, so presence is never updated or reported there.
+    ''' </summary>
     Public Sub SetTempProdPresent(Ant As Integer, IsPresent As Boolean)
+#If DeBUG = True Then
+        Return
+#End If
         Try
             AppLogger.LogMsg(LogLevel.Debug, "SetTempProdPresent() : ", {Ant.ToString(), IsPresent.ToString()})
             ' An Ant of 10 or more is ignored. A negative Ant passes this test, matches no Case

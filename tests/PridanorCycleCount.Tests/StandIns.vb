@@ -20,9 +20,9 @@ Public Class StandIn
         End Get
     End Property
 
-    ''' <summary>The built exe of stubs/name (Debug or Release).</summary>
+    ''' <summary>The built exe of stubs/name (Release or Debug).</summary>
     Public Shared Function ExePath(name As String) As String
-        For Each config As String In {"Debug", "Release"}
+        For Each config As String In {"Release", "Debug"}
             Dim p As String = Path.Combine(RepoRoot, "stubs", name, "bin", config, "net48", name & ".exe")
             If File.Exists(p) Then Return p
         Next
