@@ -59,9 +59,10 @@ Public Class CoreServiceTests
             AddHandler bad.AuthenticationChanged, Sub(s, a) badAuth.Add(a)
             AddHandler bad.ConnectionStatusChanged, Sub(s, c) badConnected = badConnected Or c
             Try
+                ' One at a time: Mono's service host lets the second of two sessions opened at once time out.
                 good.Start()
-                bad.Start()
                 Assert.True(connected.Wait(15000))
+                bad.Start()
                 Assert.False(goodAuth.IsError)
                 Assert.True(good.IsConnected)
                 Dim a As CoreAuthResponse = Nothing
@@ -71,6 +72,26 @@ Public Class CoreServiceTests
             Finally
                 good.ShutdownWithWait(3000)
                 bad.ShutdownWithWait(3000)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmbeddedClientSignsInAndCallsWithItsToken()
+        Dim port As String = StandIn.FreePort().ToString()
+        Using New StandIn("CoreService", port, NewStateFile())
+            Dim client As New CoreServiceEmbeddedClient("CoreServiceEmbedded", "net.tcp://127.0.0.1:" & port & "/CoreServiceEmbedded")
+            Try
+                Dim key As String = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(StationKey))
+                Dim auth As CoreAuthResponse = client.AuthenticateStation(key)
+                Assert.Equal(ErrorCode.Success, auth.ErrCode)
+                Dim locs As LocationListResponse = client.GetLocations_ByAisle(auth.AuthToken, "PRI1", "001")
+                Assert.Equal(ErrorCode.Success, locs.ErrCode)
+                Assert.NotEmpty(locs.LocationList)
+                Dim wrong As String = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("NOT-THE-KEY"))
+                Assert.Equal(ErrorCode.InvalidActivationKey, client.AuthenticateStation(wrong).ErrCode)
+            Finally
+                client.Abort()
             End Try
         End Using
     End Sub

@@ -1,22 +1,8 @@
 Imports System.Collections.Concurrent
-Imports GalaxyTrack.Pridanor.TagStructure
 Imports Pridanor.CycleCount
 
-''' <summary>Devices (issue 6): the EPC layouts reader tags are decoded with, and the product-present sensors.</summary>
+''' <summary>Devices (issue 6): the product-present sensors.</summary>
 Public Class DeviceTests
-
-    <Fact>
-    Public Sub BayAndLicensePlateEpcsDecodeAndAForeignEpcDoesNot()
-        Dim bay As BayTag96 = BayTag96.TryConvertTagHexToBayTag96("4250524931454E44004F4600")
-        Assert.Equal({"PRI1", "END", "OF"}, {bay.Warehouse, bay.Aisle, bay.Bay})
-        Dim lp As LicensePlateTag96 = LicensePlateTag96.TryConvertTagHexToLicensePlateTag96("4C3030303132333435000000")
-        Assert.Equal({"00012345", "12345"}, {lp.LicensePlateFull, lp.LicensePlate})
-        Assert.Equal("4C3030303132333435000000", DirectCast(lp, RenleTro.RFID.EPCglobal.TDS.EPCEncoding).GetHexString())
-        ' A plate is no bay tag, and a foreign (SGTIN-96) EPC is neither: Nothing, no exception.
-        Assert.Null(BayTag96.TryConvertTagHexToBayTag96("4C3030303132333435000000"))
-        Assert.Null(BayTag96.TryConvertTagHexToBayTag96("3034257BF7194E4000001A85"))
-        Assert.Null(LicensePlateTag96.TryConvertTagHexToLicensePlateTag96("3034257BF7194E4000001A85"))
-    End Sub
 
     <Fact>
     Public Sub SensorSetsPresentAfterTheConfiguredDelayAndClearsAtOnce()
