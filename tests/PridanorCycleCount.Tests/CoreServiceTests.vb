@@ -92,6 +92,8 @@ Public Class CoreServiceTests
                 Assert.Equal(ErrorCode.InvalidActivationKey, client.AuthenticateStation(wrong).ErrCode)
             Finally
                 client.Abort()
+                ' Mono's WCF client leaves an ambient transaction on the calling thread, which later SqlConnections would join.
+                Transactions.Transaction.Current = Nothing
             End Try
         End Using
     End Sub
