@@ -38,15 +38,6 @@ Public Class CoreServiceTests
             Select(Function(n) n.InnerText).Where(Function(t) t.StartsWith(prefix)).ToList()
     End Function
 
-    Private Shared Function WaitFor(condition As Func(Of Boolean), ms As Integer) As Boolean
-        Dim sw As Stopwatch = Stopwatch.StartNew()
-        Do Until condition()
-            If sw.ElapsedMilliseconds > ms Then Return False
-            Thread.Sleep(200)
-        Loop
-        Return True
-    End Function
-
     <Fact>
     Public Sub SignsInWithTheStationKeyAndReportsAWrongKey()
         Dim port As String = StandIn.FreePort().ToString()
@@ -109,7 +100,7 @@ Public Class CoreServiceTests
                 Assert.True(ctrl.LogObservation(New Observation With {.TagId = id, .TimeStamp = Date.Now}))
             Next
             Using New StandIn("CoreService", port, state)
-                Assert.True(WaitFor(Function() SavedTagIds(state, run).Count >= ids.Count, 30000))
+                Assert.True(Station.WaitFor(Function() SavedTagIds(state, run).Count >= ids.Count, 30000))
                 ctrl.ShutdownWithWait(3000)
                 Assert.Equal(ids, SavedTagIds(state, run))
             End Using
