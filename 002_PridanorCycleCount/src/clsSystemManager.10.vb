@@ -80,10 +80,11 @@ Partial Public Class clsSystemManager
     End Sub
 
     ''' <summary>
-    ''' The core client is started again when a reader reports Idle with no core client.
+    ''' The core client is started again when a reader reports Idle with no core client. It signs in
+    ''' with the station's key from the settings, as at start-up, not with the reader's key.
     ''' </summary>
     Private Sub ResetReaderConnection(ByVal ActivationKey As String)
-        Handle_mCoreCtrlStart(App.Configuration.CoreActivationKey)
+        InitCoreMgr()
     End Sub
 
     ''' <summary>
