@@ -962,8 +962,7 @@ Public Class CoreClientControl
 	Public Function t_rfid_hj_to_Galaxy_GetAll(ByRef Reply As HighjumpToGalaxyTrackResponse) As Boolean
 		Reply = Nothing
 		Try
-			' This call checks authentication only, not the proxy's communication state.
-			If IsAuthenticated() Then
+			If IsConnected Then
 
 				SyncLock Proxy
 					Reply = Proxy.t_rfid_hj_to_Galaxy_GetAll(Station_AuthToken)
@@ -1236,10 +1235,10 @@ Public Class CoreClientControl
 								TagCount += 1
 								If TagObsStore.GetNextObs(id, Obs) Then
 									SendDeactivation(Obs, rsp)
-									' A stored observation is deleted only after the service
-									' accepts it. On any error or missing reply it stays on disk
-									' for a later pass.
-									If rsp IsNot Nothing AndAlso Not rsp.IsError Then
+									' A stored observation is deleted once the service accepts or
+									' refuses it. On a lost connection, a fault or a missing reply it
+									' stays on disk for a later pass.
+									If rsp IsNot Nothing AndAlso IsSettled(rsp) Then
 										TagObsStore.Delete(id)
 									Else
 										Exit While
@@ -1258,11 +1257,11 @@ Public Class CoreClientControl
 								Dim rsp As CoreResponse = Nothing
 
 								' The head is only peeked and is dequeued only after the service
-								' accepts it. A rejected observation stays at the front and is
-								' retried on the next pass, and the rest of the queue waits behind
-								' it.
+								' accepts or refuses it. One that could not be delivered stays at
+								' the front and is retried on the next pass, and the rest of the
+								' queue waits behind it.
 								SendDeactivation(ObservationRAMQueue.Peek, rsp)
-								If rsp IsNot Nothing AndAlso Not rsp.IsError Then
+								If rsp IsNot Nothing AndAlso IsSettled(rsp) Then
 									ObservationRAMQueue.Dequeue()
 								Else
 									Exit While
@@ -1332,6 +1331,18 @@ Public Class CoreClientControl
 		ErrorCheckReply(reply)
 
 		Return Not reply.IsError
+	End Function
+
+	''' <summary>
+	''' True when the service accepted the observation, or answered that it refuses it: sending it
+	''' again cannot succeed. A lost connection, a fault or a database error is worth a retry.
+	''' </summary>
+	Private Shared Function IsSettled(reply As CoreResponse) As Boolean
+		Select Case reply.ErrCode
+			Case ErrorCode.NotAuthorized, ErrorCode.DatabaseError, ErrorCode.ServerFault, ErrorCode.NoResponse
+				Return False
+		End Select
+		Return Not reply.IsTxError
 	End Function
 
 	Private Function IsAuthenticated() As Boolean

@@ -94,10 +94,10 @@ Public Class CoreUIClient : Inherits DuplexClientBase(Of ICoreUIService) : Imple
   Function AisleAntennaConfig_Delete(Aisle As String, ByRef ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_Delete
     Return MyBase.Channel.AisleAntennaConfig_Delete(Aisle, ErrMsg)
   End Function
-  Function AisleAntennaConfig_GetByAisle(Aisle As String, ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_GetByAisle
+  Function AisleAntennaConfig_GetByAisle(Aisle As String, ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ByRef ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_GetByAisle
     Return MyBase.Channel.AisleAntennaConfig_GetByAisle(Aisle, lstAisleAntennaConfig, ErrMsg)
   End Function
-  Function AisleAntennaConfig_GetAll(ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_GetAll
+  Function AisleAntennaConfig_GetAll(ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ByRef ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_GetAll
     Return MyBase.Channel.AisleAntennaConfig_GetAll(lstAisleAntennaConfig, ErrMsg)
   End Function
 

@@ -85,15 +85,19 @@ Public Class CoreUIClientControl
     End Try
     Return New List(Of StationInfo)
   End Function
-  Public Sub UpdateStationList()
+  ''' <summary>
+  ''' False when disconnected, when the call fails or when the service answers False.
+  ''' </summary>
+  Public Function UpdateStationList() As Boolean
     Try
       If IsConnected Then
-        _Client.UpdateStationList()
+        Return _Client.UpdateStationList()
       End If
     Catch ex As Exception
 
     End Try
-  End Sub
+    Return False
+  End Function
   ''' <summary>
   ''' Returns Nothing, not an empty list, when disconnected or on failure, so callers must check
   ''' for Nothing.
@@ -143,6 +147,7 @@ Public Class CoreUIClientControl
               RetryTimer = Stopwatch.StartNew
             End If
             If IsConnected = False Then
+              CurrentTimer = CDefaultRetryTimer
               If LastConnectedFlg = True Then
                 RetryTimer = Stopwatch.StartNew
                 RaiseEvent ConnectionStatusChanged(Me, False)

@@ -424,7 +424,7 @@ Public Class HighJumpData
         MyBase.New()
         ' Call the base constructor.
         Me.ErrCode = ErrCode
-        Me.ErrMsg = ErrMsg
+        MyBase.ErrMsg = ErrMsg
 
     End Sub
 

@@ -46,9 +46,9 @@ Public Interface ICoreUIService
     <OperationContract()> _
     Function AisleAntennaConfig_Delete(ByVal Aisle As String, ByRef ErrMsg As String) As Boolean
     <OperationContract()> _
-    Function AisleAntennaConfig_GetByAisle(ByVal Aisle As String, ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ByVal ErrMsg As String) As Boolean
+    Function AisleAntennaConfig_GetByAisle(ByVal Aisle As String, ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ByRef ErrMsg As String) As Boolean
     <OperationContract()> _
-    Function AisleAntennaConfig_GetAll(ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ByVal ErrMsg As String) As Boolean
+    Function AisleAntennaConfig_GetAll(ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ByRef ErrMsg As String) As Boolean
 
     <OperationContract()> _
     Function AntennaConfig_Insert(ByVal AntCfg As AntennaConfig, ByRef ErrMsg As String) As Boolean

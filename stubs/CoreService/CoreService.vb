@@ -485,14 +485,15 @@ Public Class CoreServiceStandIn
         Return UI(Local(True, Function() Remove(S.AisleConfigs, Function(x) Same(x.Aisle, Aisle), "Aisle antenna configuration")), ErrMsg)
     End Function
 
-    Public Function UIAisleAntennaConfig_GetByAisle(Aisle As String, ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_GetByAisle
+    Public Function UIAisleAntennaConfig_GetByAisle(Aisle As String, ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ByRef ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_GetByAisle
         SyncLock S
             lstAisleAntennaConfig = S.AisleConfigs.Where(Function(x) Same(x.Aisle, Aisle)).ToList()
         End SyncLock
+        If lstAisleAntennaConfig.Count = 0 Then ErrMsg = "No aisle antenna configuration for " & Aisle
         Return lstAisleAntennaConfig.Count > 0
     End Function
 
-    Public Function UIAisleAntennaConfig_GetAll(ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_GetAll
+    Public Function UIAisleAntennaConfig_GetAll(ByRef lstAisleAntennaConfig As List(Of AisleAntennaConfig), ByRef ErrMsg As String) As Boolean Implements ICoreUIService.AisleAntennaConfig_GetAll
         SyncLock S
             lstAisleAntennaConfig = S.AisleConfigs.ToList()
         End SyncLock

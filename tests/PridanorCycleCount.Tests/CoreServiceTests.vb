@@ -41,7 +41,7 @@ Public Class CoreServiceTests
     <Fact>
     Public Sub SignsInWithTheStationKeyAndReportsAWrongKey()
         Dim port As String = StandIn.FreePort().ToString()
-        Using New StandIn("CoreService", port, NewStateFile())
+        Using svc As New StandIn("CoreService", port, NewStateFile())
             Dim good As CoreClientControl = NewStation(port, StationKey), bad As CoreClientControl = NewStation(port, "NOT-THE-KEY")
             Dim connected As New ManualResetEventSlim(), goodAuth As CoreAuthResponse = Nothing
             Dim badAuth As New BlockingCollection(Of CoreAuthResponse), badConnected As Boolean = False
@@ -60,6 +60,20 @@ Public Class CoreServiceTests
                 Assert.True(badAuth.TryTake(a, 15000))
                 Assert.Equal(ErrorCode.InvalidActivationKey, a.ErrCode)
                 Assert.False(bad.IsConnected Or badConnected)
+
+                ' The replies reach the caller.
+                Dim antennas As AntennaConfigResponse = Nothing, masters As CycleCntMstrListResponse = Nothing
+                Dim byStatus As CycleCntMstrListResponse = Nothing, details As CycleCntDtlListResponse = Nothing
+                good.AntennaConfig_GetAll(antennas) : good.CycleCntMstr_GetAll(masters)
+                good.CycleCntMstr_GetByStatus("OPEN", "EA", byStatus) : good.CycleCountDtl_GetByMstrKey(1, details)
+                Assert.All(New CoreMessage() {antennas, masters, byStatus, details}, Sub(r) Assert.NotNull(r))
+
+                ' With the service gone, a failed call drops the proxy and the next call answers disconnected.
+                svc.Dispose()
+                Dim hj As HighjumpToGalaxyTrackResponse = Nothing
+                good.t_rfid_hj_to_Galaxy_GetAll(hj)
+                Assert.False(good.t_rfid_hj_to_Galaxy_GetAll(hj))
+                Assert.Equal("Core Service Disconnected", hj.ErrMsg)
             Finally
                 good.ShutdownWithWait(3000)
                 bad.ShutdownWithWait(3000)
