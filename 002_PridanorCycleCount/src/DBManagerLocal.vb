@@ -612,6 +612,8 @@ Partial Public Class DBManagerLocal
                             End Try
                         End Using
                     End Using
+                Else
+                    Results = False
                 End If
             End Using
         Catch ex As Exception

@@ -22,7 +22,8 @@ Module Globals
     End Function
 
     Public Function CleanFileName(fileName As String) As String
-        Return CleanFileName(fileName, String.Empty)
+        ' Invalid characters are removed: an empty String converts to the null Char, itself invalid.
+        Return Path.GetInvalidFileNameChars().Aggregate(fileName, Function(current, c) current.Replace(c.ToString(), String.Empty))
     End Function
     Public Function CleanFileName(fileName As String, replace As Char) As String
         Return Path.GetInvalidFileNameChars().Aggregate(fileName, Function(current, c) current.Replace(c.ToString(), replace))

@@ -26,6 +26,7 @@ Public Class PalletTagManager
             Timestamp = DateTime.Now
             DuplicateTime = Timestamp
             Status = PalletTagManager.TagStatus.[New]
+            GoodTag = True
             RSSI = PltRSSI
         End Sub
     End Class

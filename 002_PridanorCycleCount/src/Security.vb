@@ -74,9 +74,9 @@ Public Module Security
     Public Function EncryptStringHMACRIPEMD160(ByVal PlainTextString As String, ByVal Salt As String) As String
 
         Dim InputString() As Byte = System.Text.Encoding.UTF8.GetBytes(PlainTextString)
-        Dim oHMACSSHA1 As New HMACSHA1(System.Text.Encoding.UTF8.GetBytes(Salt))
+        Dim oHMACRIPEMD160 As New HMACRIPEMD160(System.Text.Encoding.UTF8.GetBytes(Salt))
 
-        Return Convert.ToBase64String(oHMACSSHA1.ComputeHash(InputString))
+        Return Convert.ToBase64String(oHMACRIPEMD160.ComputeHash(InputString))
 
     End Function
 

@@ -28,6 +28,7 @@ Public Class TagManager
             Timestamp = DateTime.Now
             DuplicateTime = Timestamp
             Status = TagManager.TagStatus.[New]
+            GoodTag = True
         End Sub
     End Class
 
@@ -161,7 +162,9 @@ Public Class TagManager
     End Property
 
     Public Sub ResetProductionCounter()
-        Me.mProductionCount = 0
+        SyncLock Me.tTagCache
+            Me.mProductionCount = 0
+        End SyncLock
     End Sub
 
     Public Function AddTag(ByVal TagId As String) As TagStatus
@@ -178,14 +181,16 @@ Public Class TagManager
 
                 ' With the equal defaults of 20000 ms this check always fires first, so Duplicate
                 ' appears only when Dup_Report_Time is shorter. An expired entry not yet swept is
-                ' reset to New here, but unlike a fresh insert it does not add to the count.
+                ' reset to New here and, like a fresh insert, adds to the count.
                 If tsTotal >= 0 Then
                     'tagId timed out, so give it the time stamp of new.
                     With TData
                         .Timestamp = nowTime
                         .DuplicateTime = nowTime
                         .Status = TagStatus.[New]
+                        .GoodTag = True
                     End With
+                    mProductionCount += 1UI
                 Else
                     If tsDup >= 0 Then
                         With TData
@@ -202,7 +207,7 @@ Public Class TagManager
                 Return TData.Status
             Else
                 Me.tTagCache.Add(TagId, New TagManager.TagData(TagId))
-                ' Only a first insert adds to the production count.
+                ' A first insert adds to the production count.
                 mProductionCount += 1UI
                 Return TagStatus.[New]
             End If
@@ -217,9 +222,10 @@ Public Class TagManager
             If Me.tTagCache.Contains(TagId) Then
                 Dim TData As TagManager.TagData = CType(Me.tTagCache(TagId), TagManager.TagData)
 
+                ' Only a good tag still in the cache lowers the count, once; one already swept is
+                ' ignored, and a count already reset to zero stays there.
+                If TData.GoodTag AndAlso Me.mProductionCount > 0UI Then Me.mProductionCount -= 1UI
                 TData.GoodTag = False
-                ' Only a tag still in the cache lowers the count; one already swept is ignored.
-                Me.mProductionCount -= 1UI
             End If
         End SyncLock
 

@@ -130,8 +130,10 @@ Public Class clsProductPresent
                 If IsPresent Then
                     TempProdPresent(Ant) = IsPresent
                 Else
-                    ' This is set before raising the event so handlers that read Present see the
-                    ' new value.
+                    ' The pending value is cleared too, so a timer already elapsing reports the
+                    ' loss rather than a stale gain. This is set before raising the event so
+                    ' handlers that read Present see the new value.
+                    TempProdPresent(Ant) = IsPresent
                     TagPresent(Ant) = IsPresent
                     RaiseEvent ProdtPresentIsPresent(Me, Ant, IsPresent)
                 End If

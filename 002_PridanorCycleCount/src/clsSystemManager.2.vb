@@ -264,6 +264,9 @@ Partial Public Class clsSystemManager
 
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Error, "Error, unable to initialize SysMgr Process, Exception: ({0})", ex)
+            ' The manager cannot run without what failed to start: the thread ends, and Shutdown
+            ' releases what was started.
+            mShutdown = True
         End Try
 
     End Sub
@@ -275,8 +278,8 @@ Partial Public Class clsSystemManager
     Private Sub Shutdown()
         Try
             'Clear Queues
-            mqSysEvents.Clear()
-            mqPriorityEvents.Clear()
+            mqSysEvents?.Clear()
+            mqPriorityEvents?.Clear()
             AppLogger.LogMsg(LogLevel.Debug, "Core is Shutting Down, Clear All Low Priority Queue Events")
 
             If mRFIDCtrl1 IsNot Nothing Then
@@ -379,12 +382,12 @@ Partial Public Class clsSystemManager
             ' The light tower, audible and pass/fail outputs are switched off while mIOCtrl is
             ' still connected. This must stay ahead of the IO shutdown, which sets mIOCtrl to
             ' Nothing.
-            mIOCtrl.SetSystemReadyState(False)
-            mIOCtrl.SetSLGreen(False)
-            mIOCtrl.SetSLAmber(False)
-            mIOCtrl.SetSLRed(False)
-            mIOCtrl.SetAudibleState(False)
-            mIOCtrl.Process_PassFail(False)
+            mIOCtrl?.SetSystemReadyState(False)
+            mIOCtrl?.SetSLGreen(False)
+            mIOCtrl?.SetSLAmber(False)
+            mIOCtrl?.SetSLRed(False)
+            mIOCtrl?.SetAudibleState(False)
+            mIOCtrl?.Process_PassFail(False)
 
             AppLogger.LogMsg(LogLevel.Debug, "Core is Shutting Down, Shutdown Tag Managers")
 
@@ -396,9 +399,9 @@ Partial Public Class clsSystemManager
 
             'Shutdown the thread.
             'DO NOT need to block waiting for shutdown since the IO thread is terminating.
-            mIOCtrl.ShutdownWithWait(500)
+            mIOCtrl?.ShutdownWithWait(500)
             System.Threading.Thread.Sleep(600)
-            If mIOCtrl.IsRunning Then
+            If mIOCtrl?.IsRunning Then
                 'Shutdown not completed by above, so force it to shutdown now.
                 mIOCtrl.Shutdown()
             End If
@@ -407,11 +410,11 @@ Partial Public Class clsSystemManager
 
             AppLogger.LogMsg(LogLevel.Debug, "Core is Shutting Down, Shutdown Digital IO")
 
-            If mPTagMgr.IsRunning Then
+            If mPTagMgr?.IsRunning Then
                 mPTagMgr.ShutdownWithWait(500)
             End If
             System.Threading.Thread.Sleep(600)
-            If mPTagMgr.IsRunning Then
+            If mPTagMgr?.IsRunning Then
                 mPTagMgr.Shutdown()
             End If
 
@@ -419,10 +422,10 @@ Partial Public Class clsSystemManager
 
             AppLogger.LogMsg(LogLevel.Debug, "Core is Shutting Down, Shutdown T-Tag")
 
-            mTagMgr_Loc.ShutdownWithWait(500)
+            mTagMgr_Loc?.ShutdownWithWait(500)
             System.Threading.Thread.Sleep(600)
 
-            If mTagMgr_Loc.IsRunning Then
+            If mTagMgr_Loc?.IsRunning Then
                 'Shutdown not completed by above, so force it to shutdown now.
                 mTagMgr_Loc.Shutdown()
             End If

@@ -271,10 +271,12 @@ Partial Public Class clsSystemManager
             ' exception is thrown earlier, the request stays pending and is applied after the next
             ' event.
             If Not mRequestState Is Nothing Then
-                Handle_ChangeState(mRequestState.RequestedState)
-                ' A request queued during the Handle_ChangeState call above, such as the switch to
-                ' Idle when leaving Paused, is discarded here.
+                Dim request As StateChangeRequest = mRequestState
+                ' The request is cleared before it is applied, so one queued during the
+                ' Handle_ChangeState call below, such as the switch to Idle when leaving Paused,
+                ' stays pending for the next event.
                 mRequestState = Nothing
+                Handle_ChangeState(request.RequestedState)
             End If
 
         Catch ex As Exception
@@ -434,8 +436,6 @@ Partial Public Class clsSystemManager
 
             End Select
 
-            RaiseEvent StateChanged(Me, mNewState, mSysState)
-
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_StateStarted():\n%0", ex)
         End Try
@@ -447,8 +447,8 @@ Partial Public Class clsSystemManager
             AppLogger.LogMsg(LogLevel.Information, "%0 State has ended", mSysState.ToString)
             Select Case mSysState
 
-                ' Leaving Paused queues a further change to Idle, which Handle_State applies once
-                ' the current event is finished.
+                ' Leaving Paused queues a further change to Idle, which Handle_State applies after
+                ' the next event.
                 Case SysState.Paused
                     Async_ChangeState(SysState.Idle)
                 Case SysState.Startup

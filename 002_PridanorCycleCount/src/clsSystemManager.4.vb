@@ -199,10 +199,13 @@ Partial Public Class clsSystemManager
                         Bays_Counted = stats.BaysCounted
                     End If
 
-
+                Else
+                    msg = String.Concat("Error :: Cycle Count Master NOT Opened :: Local Database Error - ", msg)
+                    blnRV = False
                 End If
             ElseIf ccMstr IsNot Nothing AndAlso ccMstr.IsError Then
                 msg = String.Concat("Error :: Cycle Count Master NOT Opened :: Server Call Error - ", ccMstr.ErrMsg)
+                blnRV = False
 
             Else
                 blnRV = False

@@ -134,6 +134,7 @@ Partial Public Class clsSystemManager
                         RaiseEvent SysMgr_Message(Me, "No pallets found")
                     End If
                 Else
+                    SetLocation = False
                     strMsg = CDbl("1454") & CType(cycleCountDtlList, CoreMessage).ErrMsg
                 End If
             Else
@@ -202,7 +203,7 @@ Partial Public Class clsSystemManager
                 If DBManagerLocal.DBConnect_GalaxyTrack(tagDtl_sql, "") Then
                     Using tagDtlMaxtime_sql As SqlCommand = tagDtl_sql.CreateCommand()
                         bSuccess = DBManagerLocal._CycleCountDtl_GetByMstrKey_Changed(tagDtlMaxtime_sql, mCCMstrKey, cycleCntDtlList, strMsg)
-                        AppLogger.LogMsg(LogLevel.Debug, "8000", cycleCntDtlList.Count.ToString)
+                        AppLogger.LogMsg(LogLevel.Debug, "8000", If(cycleCntDtlList Is Nothing, 0, cycleCntDtlList.Count).ToString)
                         If bSuccess Then
                             If cycleCntDtlList IsNot Nothing Then
                                 If cycleCntDtlList.Count > 0 Then

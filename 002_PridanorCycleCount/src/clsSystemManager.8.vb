@@ -69,7 +69,7 @@ Partial Public Class clsSystemManager
 						Case "Max Throughput"
 							.ReaderMode = LLRPControl.RFIDMode.RFIDModeIdentifier.MaxThroughput
 
-						Case "Max Miller"
+						Case "Hybrid Mode"
 							.ReaderMode = LLRPControl.RFIDMode.RFIDModeIdentifier.HybridMode
 
 						Case "Dense Reader M4"

@@ -859,9 +859,9 @@ Public Class frmMain
 
     Private Sub btnPause_Click(sender As Object, e As EventArgs) Handles btnPause.Click
 
-        ' The caption is the pause flag here too. "Pause" means the system is running, and
-        ' "Resume" means it is paused.
-        If Me.btnPause.Text = "Pause" Then
+        ' The pause flag decides, and the caption follows it: "Pause" while the system runs,
+        ' "Resume" while it is paused.
+        If Not SystemMgr.PauseSystem Then
             SystemMgr.PauseSystem = True
             Me.btnPause.Text = "Resume"
         Else

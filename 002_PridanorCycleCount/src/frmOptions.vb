@@ -168,6 +168,20 @@ Public Class frmOptions
             Return False
         End If
 
+        If Not mValidator.IsControlValid(txtRFID2IPAddr) Then
+            BigMessageBox.Show("Please enter a valid RFID Reader Address 2.", "Invalid Setting", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
+            tbcPanels.SelectedTab = tbcPanels.TabPages("tabComponets")
+            txtRFID2IPAddr.Select()
+            Return False
+        End If
+
+        If Not mValidator.IsControlValid(txtRFID3IPAddr) Then
+            BigMessageBox.Show("Please enter a valid RFID Reader Address 3.", "Invalid Setting", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
+            tbcPanels.SelectedTab = tbcPanels.TabPages("tabComponets")
+            txtRFID3IPAddr.Select()
+            Return False
+        End If
+
         Return True
     End Function
 

@@ -119,6 +119,17 @@ Public Class DatabaseTests
             Assert.True(DBManagerLocal._CountStats(stats))
             Assert.Equal({If(bay = "02", 1, 0), CInt(bay)}, {stats.AislesCounted, stats.BaysCounted})
         Next
+        Dim all As List(Of DBManagerLocal.CycleCountLocations) = Nothing
+        Assert.True(Local(Function(c) DBManagerLocal._CycleCountLocations_GetBy_All(c, all, mErr)))
+        Assert.Equal({"01", "02"}, all.Select(Function(l) l.Bay).OrderBy(Function(b) b))
+        Dim aisles As Integer = -1, bays As Integer = -1
+        Assert.True(DBManagerLocal._CycleCountLocationsCounted(aisles, bays))
+        Assert.Equal({1, 2}, {aisles, bays})
+
+        ' Without the database the counts are not reported as read.
+        mSql.Dispose()
+        SqlConnection.ClearAllPools()
+        Assert.False(DBManagerLocal._CycleCountLocationsCounted(aisles, bays))
     End Sub
 
 End Class

@@ -108,7 +108,7 @@ Public Class OptionsTests
     Public Sub OkShowsEachInvalidFieldOnItsPageAndSavesValidValuesCancelSavesNothing()
         Dim file As String = NewSettings()
         Dim notes As New List(Of String)
-        Dim bad = {({"txtCoreEndPointName", " "}), ({"txtIOCtrl_IPAddr", "127.0.0"}), ({"txtRFID1IPAddr", "300.0.0.1"})}
+        Dim bad = {({"txtCoreEndPointName", " "}), ({"txtIOCtrl_IPAddr", "127.0.0"}), ({"txtRFID1IPAddr", "300.0.0.1"}), ({"txtRFID2IPAddr", "127.0.0.x"}), ({"txtRFID3IPAddr", ""})}
         Dim seen = Operate(Sub() notes.Add(ShowOptions().ToString()),
             Sub(f)
                 Dim pages = DirectCast(Ctl(f, "tbcPanels"), TabControl)
@@ -134,8 +134,10 @@ Public Class OptionsTests
                 Click(f, "btnOK")
             End Sub)
         Assert.Equal({"tabGeneral CoreService 127.0.0.3", "tabComponets",
-                      "tabGeneral True General Options", "tabComponets True Components Options", "tabComponets True Components Options", "OK"}, notes)
-        Assert.Equal({"Please enter a Core EndPoint Name.", "Please enter a valid I/O Control IP address.", "Please enter a valid RFID Reader Address 1."},
+                      "tabGeneral True General Options", "tabComponets True Components Options", "tabComponets True Components Options",
+                      "tabComponets True Components Options", "tabComponets True Components Options", "OK"}, notes)
+        Assert.Equal({"Please enter a Core EndPoint Name.", "Please enter a valid I/O Control IP address.", "Please enter a valid RFID Reader Address 1.",
+                      "Please enter a valid RFID Reader Address 2.", "Please enter a valid RFID Reader Address 3."},
                      seen.Skip(1).Select(Function(s) s.Split("|"c)(2)))
 
         Dim cfg As AppConfig = Load(file)
@@ -150,6 +152,13 @@ Public Class OptionsTests
                     Click(f, "btnCancel")
                 End Sub)
         Assert.Equal("CoreService2", Load(file).CoreEndPointName)
+    End Sub
+
+    <Fact>
+    Public Sub HmacRipemd160HelperGivesTheRipemd160Digest()
+        ' RFC 2286, test case 2.
+        Assert.Equal(Convert.ToBase64String(Enumerable.Range(0, 20).Select(Function(i) Convert.ToByte("dda6c0213a485a9e24f4742064a7f033b43c4069".Substring(i * 2, 2), 16)).ToArray()),
+                     Security.EncryptStringHMACRIPEMD160("what do ya want for nothing?", "Jefe"))
     End Sub
 
     <Fact>

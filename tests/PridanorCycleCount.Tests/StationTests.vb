@@ -31,7 +31,10 @@ Public Class StationTests
     <Fact>
     Public Sub OpenCycleCountOpensTheCountOnTheCoreServiceAndStartsCounting()
         Using st As New Station("SqlServer", "CoreService", "Devices")
+            Dim opened As Integer = 0
+            AddHandler st.Manager.StateChanged, Sub(s, oldState, newState) If newState = clsSystemManager.SysState.OpenCycleCount Then Threading.Interlocked.Increment(opened)
             st.OpenCount()
+            Assert.Equal(1, opened)
             Dim mgr As clsSystemManager = st.Manager
             Assert.Equal("OPEN", mgr.mCycleCountMstr.Status)
             Assert.Equal(mgr.mCycleCountMstr.RecId, mgr.mCCMstrKey)
@@ -39,6 +42,17 @@ Public Class StationTests
             Assert.Equal("Close Cycle Count", st.Text("btnOpenCycleCnt"))
             Dim master As XElement = st.ServiceState("CycleCountMstr").Single()
             Assert.Equal({mgr.mCCMstrKey.ToString(), "OPEN"}, {Station.Field(master, "RecId"), Station.Field(master, "Status")})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpenCycleCountFailsWhileTheLocalDatabaseIsDown()
+        Using st As New Station("CoreService", "Devices")
+            st.WaitForState("Ready to Scan")
+            st.Click("btnOpenCycleCnt")
+            Assert.True(Station.WaitFor(Function() st.Text("lblMessage").Contains("NOT Opened")), st.Text("lblMessage"))
+            Threading.Thread.Sleep(2000)
+            Assert.NotEqual("Cycle Counting", st.Text("lblCurrentState"))
         End Using
     End Sub
 
