@@ -22,10 +22,12 @@ Module Globals
     End Function
 
     Public Function CleanFileName(fileName As String) As String
-        ' Invalid characters are removed: an empty String converts to the null Char, itself invalid.
-        Return Path.GetInvalidFileNameChars().Aggregate(fileName, Function(current, c) current.Replace(c.ToString(), String.Empty))
+        Return CleanFileName(fileName, String.Empty)
     End Function
-    Public Function CleanFileName(fileName As String, replace As Char) As String
+    ''' <summary>
+    ''' The replacement is a String, so an empty one removes the invalid characters.
+    ''' </summary>
+    Public Function CleanFileName(fileName As String, replace As String) As String
         Return Path.GetInvalidFileNameChars().Aggregate(fileName, Function(current, c) current.Replace(c.ToString(), replace))
     End Function
 
