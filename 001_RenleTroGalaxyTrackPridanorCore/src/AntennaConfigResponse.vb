@@ -29,7 +29,6 @@ Public Class AntennaConfigResponse
     Public Sub New(ByVal value As List(Of AntennaConfig))
         MyBase.New()
         AntennaConfig = New List(Of AntennaConfig)
-        AntennaConfig = New List(Of AntennaConfig)
         If Not AntennaConfig Is Nothing Then
             AntennaConfig.AddRange(value)
         End If

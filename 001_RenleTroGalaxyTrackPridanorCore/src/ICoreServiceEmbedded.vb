@@ -339,7 +339,6 @@ Public Class GalaxyTrackToHighjumpResponse
     ''' </summary>
     Public Sub New(ByVal value As Generic.List(Of GalaxyTrackToHighjump))
         lstGlxyTrk_To_HJ = New System.Collections.Generic.List(Of GalaxyTrackToHighjump)
-        lstGlxyTrk_To_HJ = New System.Collections.Generic.List(Of GalaxyTrackToHighjump)
         If (Not (lstGlxyTrk_To_HJ Is Nothing)) Then
             lstGlxyTrk_To_HJ.AddRange(value)
         End If
@@ -461,7 +460,6 @@ Public Class HighJumpDataResponse
     ''' list of 3 records gives a count of 3. value must not be Nothing.
     ''' </summary>
     Public Sub New(ByVal value As Generic.List(Of HighJumpData))
-        lstHighJumpData = New System.Collections.Generic.List(Of HighJumpData)
         lstHighJumpData = New System.Collections.Generic.List(Of HighJumpData)
         If (Not (lstHighJumpData Is Nothing)) Then
             lstHighJumpData.AddRange(value)
@@ -587,7 +585,6 @@ Public Class HighjumpToGalaxyTrackResponse
     ''' value must not be Nothing. HJ_To_GlsyTrkCnt is left at 0.
     ''' </summary>
     Public Sub New(ByVal value As Generic.List(Of HighjumpToGalaxyTrack))
-        lstHJ_To_GlxyTrk = New System.Collections.Generic.List(Of HighjumpToGalaxyTrack)
         lstHJ_To_GlxyTrk = New System.Collections.Generic.List(Of HighjumpToGalaxyTrack)
         If (Not (lstHJ_To_GlxyTrk Is Nothing)) Then
             lstHJ_To_GlxyTrk.AddRange(value)
