@@ -2,7 +2,7 @@
 <System.Xml.Serialization.XmlType([TypeName]:="ErrorCode")> _
 Public Enum ErrorCode
     ''' <summary>
-    ''' Values are explicit, so adding a code never shifts the others. New codes fit between 15 and
+    ''' Values are explicit, so adding a code never shifts the others. New codes fit between 16 and
     ''' 255.
     ''' </summary>
     Success = 0
