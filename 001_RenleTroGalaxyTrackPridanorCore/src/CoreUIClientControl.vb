@@ -28,7 +28,7 @@ Public Class CoreUIClientControl
   ''' Milliseconds that must pass since the last attempt before subscribing again. ThreadMain sets
   ''' it to 1.
   ''' </summary>
-  Private _CreationRetryCnt As Integer = CDefaultRetryTimer
+  Private _CreationRetryMs As Integer = CDefaultRetryTimer
   Private _NewClient As New System.Threading.ManualResetEvent(False)
   Private _DBSystemNotAvailable As ManualResetEvent
   Private _WakeUpEvent As ManualResetEvent
@@ -119,76 +119,74 @@ Public Class CoreUIClientControl
     Dim CurrentTimer As Integer = CDefaultRetryTimer
     Dim RetryTimer As Stopwatch
 
-    If True = True Then
-      _DBConnectDate = Date.Now
-      _DBLastConnectCheck = Date.Now.Subtract(New TimeSpan(0, 0, 10))
-      WaitHandles(0) = _WakeUpEvent
-      WaitHandles(1) = _NewClient
-      WaitHandles(2) = MyBase.ShutdownEvent
-      _CreationRetryCnt = 1
-      RetryTimer = New Stopwatch
+    _DBConnectDate = Date.Now
+    _DBLastConnectCheck = Date.Now.Subtract(New TimeSpan(0, 0, 10))
+    WaitHandles(0) = _WakeUpEvent
+    WaitHandles(1) = _NewClient
+    WaitHandles(2) = MyBase.ShutdownEvent
+    _CreationRetryMs = 1
+    RetryTimer = New Stopwatch
 
-      RetryTimer.Start()
-      Do
+    RetryTimer.Start()
+    Do
 
-        Try
-          If ShutdownEvent.WaitOne(100, False) Then
-            CancelThreadFlg = True
-          Else
-            If _NewClient.WaitOne(0, False) Then
-              CloseClient()
+      Try
+        If ShutdownEvent.WaitOne(100, False) Then
+          CancelThreadFlg = True
+        Else
+          If _NewClient.WaitOne(0, False) Then
+            CloseClient()
 
-              ' Reset must follow CloseClient, which sets _NewClient again. In the other order
-              ' the loop would rebuild the client on every pass.
-              _NewClient.Reset()
-              ' Subscribers can receive False more than once in a row.
-              RaiseEvent ConnectionStatusChanged(Me, False)
-              _Client = New CoreUIClient(_InstanceContext, _EndPointName)
+            ' Reset must follow CloseClient, which sets _NewClient again. In the other order
+            ' the loop would rebuild the client on every pass.
+            _NewClient.Reset()
+            ' Subscribers can receive False more than once in a row.
+            RaiseEvent ConnectionStatusChanged(Me, False)
+            _Client = New CoreUIClient(_InstanceContext, _EndPointName)
+            RetryTimer = Stopwatch.StartNew
+          End If
+          If Not IsConnected Then
+            CurrentTimer = CDefaultRetryTimer
+            If LastConnectedFlg Then
               RetryTimer = Stopwatch.StartNew
+              RaiseEvent ConnectionStatusChanged(Me, False)
+              LastConnectedFlg = False
             End If
-            If IsConnected = False Then
-              CurrentTimer = CDefaultRetryTimer
-              If LastConnectedFlg = True Then
+            If RetryTimer.ElapsedMilliseconds > _CreationRetryMs Then
+              RetryTimer.Reset()
+              ' A failed subscribe closes the client and sets _NewClient. WaitAny then returns
+              ' at once, and the next pass builds a fresh client.
+              If Not ClientSubscribe() Then
                 RetryTimer = Stopwatch.StartNew
-                RaiseEvent ConnectionStatusChanged(Me, False)
-                LastConnectedFlg = False
-              End If
-              If RetryTimer.ElapsedMilliseconds > _CreationRetryCnt Then
-                RetryTimer.Reset()
-                ' A failed subscribe closes the client and sets _NewClient. WaitAny then returns
-                ' at once, and the next pass builds a fresh client.
-                If False = ClientSubscribe() Then
-                  RetryTimer = Stopwatch.StartNew
 
-                Else
-                  LastConnectedFlg = True
-                  RaiseEvent ConnectionStatusChanged(Me, True)
-                End If
+              Else
+                LastConnectedFlg = True
+                RaiseEvent ConnectionStatusChanged(Me, True)
               End If
-
-            Else
-              CurrentTimer = CDefaultInfoTimer
-            End If
-            Result = WaitHandle.WaitAny(WaitHandles, CurrentTimer, False)
-            ' 258 is WaitHandle.WaitTimeout. GetVersion serves as a keep-alive; when it fails the client
-            ' is closed (a dead server leaves the channel Opened on Mono) and the reconnect path runs.
-            If 258 = Result AndAlso IsConnected Then
-              Try
-                _Client.GetVersion()
-              Catch ex As Exception
-                CloseClient()
-              End Try
             End If
 
+          Else
+            CurrentTimer = CDefaultInfoTimer
+          End If
+          Result = WaitHandle.WaitAny(WaitHandles, CurrentTimer, False)
+          ' GetVersion serves as a keep-alive; when it fails the client is closed (a dead server
+          ' leaves the channel Opened on Mono) and the reconnect path runs.
+          If WaitHandle.WaitTimeout = Result AndAlso IsConnected Then
+            Try
+              _Client.GetVersion()
+            Catch ex As Exception
+              CloseClient()
+            End Try
           End If
 
-        Catch ex As Exception
-          AppLogger.LogMsg(LogLevel.Exception, "ThreadMain() Exception: {0}", ex)
-        End Try
+        End If
 
-      Loop Until CancelThreadFlg = True
-      CloseClient()
-    End If
+      Catch ex As Exception
+        AppLogger.LogMsg(LogLevel.Exception, "ThreadMain() Exception: {0}", ex)
+      End Try
+
+    Loop Until CancelThreadFlg
+    CloseClient()
   End Sub
   Private Function ClientSubscribe() As Boolean
     Try
