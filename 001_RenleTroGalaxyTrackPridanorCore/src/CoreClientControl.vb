@@ -14,7 +14,7 @@ Public Class CoreClientControl
 	''' <summary>
 	''' 15,000 ms, used as the loop wait after each connected pass.
 	''' </summary>
-	Const FailedAuthenicationSleepTimeMs = 15000
+	Const ConnectedSleepTimeMs = 15000
 	''' <summary>
 	''' 5,000 ms, used after DatabaseError or ServerFault replies and as the first loop wait.
 	''' </summary>
@@ -22,7 +22,7 @@ Public Class CoreClientControl
 	''' <summary>
 	''' 60,000 ms, or one minute, used after a NotAuthorized sign-in reply.
 	''' </summary>
-	Const ReconnectTimeMsInvalidStationNumber = 60000
+	Const ReconnectTimeMsNotAuthorized = 60000
 	''' <summary>
 	''' 1000 * 60 * 24 = 1,440,000 ms, or 24 minutes, used after an InvalidActivationKey reply.
 	''' </summary>
@@ -231,8 +231,7 @@ Public Class CoreClientControl
 	Public Function LogDeactivate(obs As Observation, ByRef reply As CoreResponse) As Boolean
 		' The observation is sent at once, bypassing the RAM and disk queues. Nothing is stored if
 		' it fails.
-		Dim rslt As Boolean = SendDeactivation(obs, reply)
-		Return rslt
+		Return SendDeactivation(obs, reply)
 	End Function
 	Public Function GetAntennaMaster(ByVal Aisle As String, ByRef Reply As AntennaMaster) As Boolean
 		Reply = Nothing
@@ -1184,7 +1183,7 @@ Public Class CoreClientControl
 										Case ErrorCode.InvalidActivationKey
 											slpinterval = ReconnectTimeMsInvalidActivationKey
 										Case ErrorCode.NotAuthorized
-											slpinterval = ReconnectTimeMsInvalidStationNumber
+											slpinterval = ReconnectTimeMsNotAuthorized
 										Case ErrorCode.DatabaseError
 											slpinterval = DefaultDatabaseFaultReconnectTimeMs
 										Case ErrorCode.ServerFault
@@ -1270,14 +1269,14 @@ Public Class CoreClientControl
 						End If
 						' The first wait uses 5000 ms (DefaultDatabaseFaultReconnectTimeMs). Once
 						' a connected pass completes, later waits use 15000 ms.
-						Sleepms = FailedAuthenicationSleepTimeMs
+						Sleepms = ConnectedSleepTimeMs
 					End If
 
-					' WaitAny returns WaitHandle.WaitTimeout (258) when no handle is signalled
+					' WaitAny returns WaitHandle.WaitTimeout when no handle is signalled
 					' within Sleepms. Only then, and only while connected, is the status resent as
 					' a periodic refresh. A signalled handle ends the wait early. A manual-reset
 					' event keeps ending it until it is reset.
-					If System.Threading.WaitHandle.WaitAny(Events, Sleepms, False) = 258 AndAlso IsConnected Then
+					If System.Threading.WaitHandle.WaitAny(Events, Sleepms, False) = System.Threading.WaitHandle.WaitTimeout AndAlso IsConnected Then
 						SetCurrentStationStatus()
 					End If
 				End If
