@@ -36,7 +36,6 @@ Module Globals
     ''' </summary>
     ''' <returns></returns>
     Friend Function GetGT_CnxString() As String
-        Dim sSqlBuilder As New SqlConnectionStringBuilder
         ' This throws NullReferenceException if App.Configuration is Nothing, which happens when
         ' the license check failed.
         Return AssembleSqlConnectionString(App.Configuration.SQLGalaxyTRACKLocalDataSource, App.Configuration.SQLGalaxyTRACKLocalInitialCatalog, App.Configuration.SQLGalaxyTRACKLocalIntegratedSecurity, App.Configuration.SQLGalaxyTRACKLocalUser, App.Configuration.SQLGalaxyTRACKLocalPassword)

@@ -61,7 +61,7 @@ Partial Public Class clsSystemManager
                 Handle_mCoreCtrlAuthenticationChange(mCoreAuthenticated)
             Case SysEventCode.CoreConnectionChanged
                 ' A lost connection is a lost sign-in: no response counts as not authenticated.
-                If Not W3I0cHknI3 Then _CoreAuthenticationChanged(Me, Nothing)
+                If Not mCoreConnected Then _CoreAuthenticationChanged(Me, Nothing)
             Case SysEventCode.Reader1_RFIDConnectionStatusChanged
                 Handle_mRFIDCtrl1ReaderConnectionStatusChanged_secondary(mRFIDCtrl1_isConnected)
             Case SysEventCode.Reader2_RFIDConnectionStatusChanged
@@ -91,8 +91,8 @@ Partial Public Class clsSystemManager
     ''' True when no product-present sensor reports product.
     ''' </summary>
     Private Function mIOCtrl_AllProdAbsent() As Boolean
-        Return Not (T540ggnUCa Or wRI0NjUAPO Or MeE0jvMToS Or u9a0b9jURW Or KCy0lNGJLZ Or
-                    oJF0pXjbBV Or HSL0rBl0JO Or I2R0xLMg0A Or lDr0RsHD9h Or Xm80wn8TdA)
+        Return Not (mProductPresent0 Or mProductPresent1 Or mProductPresent2 Or mProductPresent3 Or mProductPresent4 Or
+                    mProductPresent5 Or mProductPresent6 Or mProductPresent7 Or mProductPresent8 Or mProductPresent9)
     End Function
 
     ''' <summary>

@@ -14,8 +14,8 @@ Partial Public Class clsSystemManager
 
 
 
-    Private hDZ00yDaET As Boolean
-    Private W3I0cHknI3 As Boolean
+    Private mStartupCompleted As Boolean
+    Private mCoreConnected As Boolean
 
 #Region "Controls"
 
@@ -293,7 +293,7 @@ Partial Public Class clsSystemManager
             ' handler are required. Readers 2 and 3 do not hold back start-up. And does not
             ' short-circuit, so all three operands are read.
             If mCoreAuthenticated And mRFIDCtrl1_isConnected And mIOCtrl_isConnected Then
-                hDZ00yDaET = True
+                mStartupCompleted = True
                 mSystemReady = True
                 Handle_ChangeState(SysState.Idle)
 
@@ -333,12 +333,12 @@ Partial Public Class clsSystemManager
         Try
 
             Handle_StateEnded()
-            mNewState = mSysState
+            mOldState = mSysState
 
             mSysState = c
             Handle_StateStarted()
 
-            RaiseEvent StateChanged(Me, mNewState, mSysState)
+            RaiseEvent StateChanged(Me, mOldState, mSysState)
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Exception, "Exception in Handle_ChangeState:\n%0", ex)
         End Try
@@ -497,7 +497,7 @@ Partial Public Class clsSystemManager
     Private Sub Handle_Event_Failed(ByVal c As SysEvent)
 
         Handle_Error(My.Resources.ErrorCodeEventFailed, c)
-        If mFailureEvent Is Nothing = False Then
+        If mFailureEvent IsNot Nothing Then
             RaiseEvent EventFailed(Me, mSysState, c, mFailureEvent.Msg)
         End If
 
@@ -545,10 +545,9 @@ Partial Public Class clsSystemManager
             AppLogger.LogMsg(LogLevel.Information, "Core connection status changed to %0", e.ToString)
             ' The flag is set on the calling thread right away. The event is queued for
             ' Handle_State, which ignores CoreConnectionChanged during Startup.
-            W3I0cHknI3 = e
+            mCoreConnected = e
 
-            Dim EventData As Object = e
-            EnqueueEvent(SysEventCode.CoreConnectionChanged, EventData)
+            EnqueueEvent(SysEventCode.CoreConnectionChanged, e)
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Exception, "Exception in mCoreCtrl_ConnectionStatusChanged:\n%0", ex)
         End Try

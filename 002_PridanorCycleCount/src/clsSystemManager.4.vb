@@ -71,7 +71,7 @@ Partial Public Class clsSystemManager
     End Sub
 
     Private Sub _ProcessLicensePlateData(ByVal c As LicensePlateData)
-        Dim mCountDtl As CycleCountDtl = Nothing
+        Dim countDtl As CycleCountDtl = Nothing
         Dim msg As String = String.Empty
         ' 1901-01-01 marks a row as never seen. FirstSeen is set only while it still holds this
         ' value, and new rows store it as their create date.
@@ -85,7 +85,7 @@ Partial Public Class clsSystemManager
             End If
 
 
-            If _CycleCountDtl_GetByLicensePlate(c.LPTag.LicensePlateFull, mCountDtl, msg) Then
+            If _CycleCountDtl_GetByLicensePlate(c.LPTag.LicensePlateFull, countDtl, msg) Then
 
                 Dim curAisl As String = Me.mCurrLocation.Aisle
                 ' Drops the side text appended in _ProcessBayLocationChanged so the stored
@@ -96,24 +96,24 @@ Partial Public Class clsSystemManager
                     curAisl = Me.mCurrLocation.Aisle
                 End If
 
-                If mCountDtl IsNot Nothing Then
+                If countDtl IsNot Nothing Then
                     ' Only a stronger read overwrites the stored row, so the row keeps the level
                     ' seen at peak signal. A weaker read re-reports the pallet with the stored
                     ' level and RSSI, but only when the stored row is in the current aisle and
                     ' bay.
-                    If c.RSSI > mCountDtl.RSSI Then
-                        mCountDtl.RSSI = c.RSSI
-                        mCountDtl.LastSeen = Now
-                        mCountDtl.Status = "Seen"
-                        If mCountDtl.FirstSeen = HJ_CreateDate Then
-                            mCountDtl.FirstSeen = mCountDtl.LastSeen
+                    If c.RSSI > countDtl.RSSI Then
+                        countDtl.RSSI = c.RSSI
+                        countDtl.LastSeen = Now
+                        countDtl.Status = "Seen"
+                        If countDtl.FirstSeen = HJ_CreateDate Then
+                            countDtl.FirstSeen = countDtl.LastSeen
                         End If
                         ' Throws if the tag is not an EPCEncoding. The read is then logged as a
                         ' warning and not stored.
-                        mCountDtl.TagId = DirectCast(c.LPTag, RenleTro.RFID.EPCglobal.TDS.EPCEncoding).GetHexString()
-                        mCountDtl.GT_Location = curAisl & Me.mCurrLocation.Bay & c.Level
+                        countDtl.TagId = DirectCast(c.LPTag, RenleTro.RFID.EPCglobal.TDS.EPCEncoding).GetHexString()
+                        countDtl.GT_Location = curAisl & Me.mCurrLocation.Bay & c.Level
 
-                        If _CycleCountDtl_UpdateByLicensePlate(mCountDtl, msg) Then
+                        If _CycleCountDtl_UpdateByLicensePlate(countDtl, msg) Then
                             RaiseEvent PalletRead(Me, c)
                         End If
                     Else
@@ -125,9 +125,9 @@ Partial Public Class clsSystemManager
                         ' current aisle and bay, and "B" is taken as the level. A stored location
                         ' shorter than 6 characters throws here, and the read is only logged as a
                         ' warning.
-                        If curAisl & Me.mCurrLocation.Bay = mCountDtl.GT_Location.Substring(0, 5) Then
-                            tmp.Level = mCountDtl.GT_Location.Substring(5, 1)
-                            tmp.RSSI = mCountDtl.RSSI
+                        If curAisl & Me.mCurrLocation.Bay = countDtl.GT_Location.Substring(0, 5) Then
+                            tmp.Level = countDtl.GT_Location.Substring(5, 1)
+                            tmp.RSSI = countDtl.RSSI
                             RaiseEvent PalletRead(Me, tmp)
                         End If
                     End If
@@ -145,7 +145,7 @@ Partial Public Class clsSystemManager
                     tmpCountDet.TagId = DirectCast(c.LPTag, RenleTro.RFID.EPCglobal.TDS.EPCEncoding).GetHexString()
                     tmpCountDet.GT_Location = curAisl & Me.mCurrLocation.Bay & c.Level
                     ' New plates have no expected location and start with status Unknown.
-                    tmpCountDet.ExpectedLocation = CStr(0)
+                    tmpCountDet.ExpectedLocation = "0"
                     tmpCountDet.Status = "Unknown"
                     tmpCountDet.TimeStamp = Now
 

@@ -52,7 +52,7 @@ Partial Public Class clsSystemManager
 
                     ' SetLocation becomes True only here, when a valid antenna master was
                     ' returned. Every other path ends in the SysEventFailed event at the bottom.
-                    If Not CType(antennaMaster, CoreMessage).IsError Then
+                    If Not antennaMaster.IsError Then
 
                         Set_AntennaSet_From_Config()
                         SetLocation = True
@@ -125,7 +125,7 @@ Partial Public Class clsSystemManager
 
             If (mCoreCtrl.CycleCountDtl_GetbyCCMstrKey_Aisle(mCCMstrKey, adjAntennaLoc, cycleCountDtlList)) Then
 
-                If Not (CType(cycleCountDtlList, CoreMessage)).IsError Then
+                If Not cycleCountDtlList.IsError Then
 
                     If cycleCountDtlList.CycleCountDtlList.Count > 0 Then
 
@@ -135,7 +135,7 @@ Partial Public Class clsSystemManager
                     End If
                 Else
                     SetLocation = False
-                    strMsg = CDbl("1454") & CType(cycleCountDtlList, CoreMessage).ErrMsg
+                    strMsg = CDbl("1454") & cycleCountDtlList.ErrMsg
                 End If
             Else
                 ' A failed detail lookup overrides a good antenna result and raises the failure
@@ -160,12 +160,12 @@ Partial Public Class clsSystemManager
     ''' (caught below) all return the default "5359".
     ''' </summary>
     Function OddorEven(ByVal Aisle As String, ByVal Bay As String) As String
-        Dim isEven As Integer = 0
+        Dim remainder As Integer = 0
         Dim retEvenOdd As String = "5359"
         Try
             If IsNumeric(Bay.Trim) Then
-                Math.DivRem(CInt(Bay.Trim), 2, isEven)
-                If isEven > 0 Then
+                Math.DivRem(CInt(Bay.Trim), 2, remainder)
+                If remainder > 0 Then
                     retEvenOdd = "7838"
                 Else
                     retEvenOdd = "5359"
@@ -216,7 +216,6 @@ Partial Public Class clsSystemManager
                                         ' out here and the last 20 go out after the loop.
                                         MasterCountTotal = MasterCountTotal + 1
                                         CheckCount = CheckCount + 1
-                                        Dim lastCount As Integer = cycleCntDtlList.Count - MasterCountTotal
                                         UpdateList.Add(cycleCountDtl)
 
                                         ' A batch that fails is kept, with CheckCount not reset.
@@ -226,8 +225,8 @@ Partial Public Class clsSystemManager
 
                                             bSuccess = mCoreCtrl.CycleCountDtl_Upsert(UpdateList, resp)
                                             AppLogger.LogMsg(LogLevel.Debug, "8104", bSuccess.ToString, UpdateList.Count.ToString, MasterCountTotal.ToString)
-                                            If bSuccess And Not CType(resp, CoreMessage).IsError Then
-                                                Dim Counter As Boolean = False
+                                            If bSuccess And Not resp.IsError Then
+                                                Dim rowUpdated As Boolean = False
                                                 For Each upindtl As CycleCountDtl In UpdateList
                                                     ' Rows are marked Sent locally only after the
                                                     ' central upsert and its response both succeed, so
@@ -235,9 +234,9 @@ Partial Public Class clsSystemManager
                                                     ' delivered.
                                                     upindtl.Status = "Sent"
 
-                                                    Counter = DBManagerLocal._CycleCountDtl_UpdateByLicensePlate(tagDtlMaxtime_sql, upindtl, strMsg)
-                                                    If Not Counter Then
-                                                        bSuccess = Counter
+                                                    rowUpdated = DBManagerLocal._CycleCountDtl_UpdateByLicensePlate(tagDtlMaxtime_sql, upindtl, strMsg)
+                                                    If Not rowUpdated Then
+                                                        bSuccess = rowUpdated
                                                     End If
                                                 Next
 
@@ -247,14 +246,14 @@ Partial Public Class clsSystemManager
                                                 ' attempt also fails.
                                                 bSuccess = mCoreCtrl.CycleCountDtl_Upsert(UpdateList, resp)
                                                 AppLogger.LogMsg(LogLevel.Debug, "8310", bSuccess.ToString, UpdateList.Count.ToString, MasterCountTotal.ToString)
-                                                If bSuccess And Not CType(resp, CoreMessage).IsError Then
-                                                    Dim Counter As Boolean = False
+                                                If bSuccess And Not resp.IsError Then
+                                                    Dim rowUpdated As Boolean = False
                                                     For Each upindtl As CycleCountDtl In UpdateList
                                                         upindtl.Status = "Sent"
 
-                                                        Counter = DBManagerLocal._CycleCountDtl_UpdateByLicensePlate(tagDtlMaxtime_sql, upindtl, strMsg)
-                                                        If Not Counter Then
-                                                            bSuccess = Counter
+                                                        rowUpdated = DBManagerLocal._CycleCountDtl_UpdateByLicensePlate(tagDtlMaxtime_sql, upindtl, strMsg)
+                                                        If Not rowUpdated Then
+                                                            bSuccess = rowUpdated
                                                         End If
                                                     Next
 
@@ -278,13 +277,13 @@ Partial Public Class clsSystemManager
                                     If bSuccess And UpdateList.Count > 0 And UpdateList.Count < App.Configuration.PacketsToSend Then
                                         bSuccess = mCoreCtrl.CycleCountDtl_Upsert(UpdateList, resp)
                                         AppLogger.LogMsg(LogLevel.Debug, "8564", bSuccess.ToString, UpdateList.Count.ToString, MasterCountTotal.ToString)
-                                        If bSuccess And Not CType(resp, CoreMessage).IsError Then
-                                            Dim Counter As Boolean = False
+                                        If bSuccess And Not resp.IsError Then
+                                            Dim rowUpdated As Boolean = False
                                             For Each upindtl As CycleCountDtl In UpdateList
                                                 upindtl.Status = "Sent"
-                                                Counter = DBManagerLocal._CycleCountDtl_UpdateByLicensePlate(tagDtlMaxtime_sql, upindtl, strMsg)
-                                                If Not Counter Then
-                                                    bSuccess = Counter
+                                                rowUpdated = DBManagerLocal._CycleCountDtl_UpdateByLicensePlate(tagDtlMaxtime_sql, upindtl, strMsg)
+                                                If Not rowUpdated Then
+                                                    bSuccess = rowUpdated
                                                 End If
                                             Next
 
@@ -336,7 +335,7 @@ Partial Public Class clsSystemManager
                             ' Completion is signalled only when the warehouse update returned a
                             ' response without an error.
                             If resp1 IsNot Nothing Then
-                                If Not CType(resp1, CoreMessage).IsError Then
+                                If Not resp1.IsError Then
                                     EnqueueEvent(New SysEvent(SysEventCode.Finished, "Task Completed"))
                                 End If
                             End If
@@ -390,14 +389,14 @@ Partial Public Class clsSystemManager
 
 
 									bSuccess = mCoreCtrl.CycleCountDtl_Upsert(cycleCntDtlList, resp)
-									If bSuccess And Not CType(resp, CoreMessage).IsError Then
-										Dim Counter As Boolean = False
+									If bSuccess And Not resp.IsError Then
+										Dim rowUpdated As Boolean = False
 										For Each cycleCountDtl In cycleCntDtlList
 											cycleCountDtl.Status = "Sent"
 
-											Counter = DBManagerLocal._CycleCountDtl_UpdateByLicensePlate(tagDtlMaxtime_sql, cycleCountDtl, strMsg)
-											If Not Counter Then
-												bSuccess = Counter
+											rowUpdated = DBManagerLocal._CycleCountDtl_UpdateByLicensePlate(tagDtlMaxtime_sql, cycleCountDtl, strMsg)
+											If Not rowUpdated Then
+												bSuccess = rowUpdated
 											End If
 										Next
 
@@ -414,7 +413,7 @@ Partial Public Class clsSystemManager
 							bSuccess = mCoreCtrl.CycleCount_UpdateHighJump("Sync", resp1)
 						End If
 						If resp1 IsNot Nothing Then
-							If Not (CType(resp1, CoreMessage)).IsError Then
+							If Not resp1.IsError Then
 
 								RaiseEvent EventProcessed(Me, mSysState, New SysEvent(SysEventCode.ProcessManualSync, "Manual Sync Triggered"))
 							End If
@@ -447,7 +446,7 @@ Partial Public Class clsSystemManager
                 mCycleCountMstr.CloseDate = Now
                 Dim bSuccess As Boolean = mCoreCtrl.CycleCountMstr_Update(mCycleCountMstr, resp)
                 If bSuccess Then
-                    If Not CType(resp, CoreMessage).IsError Then
+                    If Not resp.IsError Then
 
                         Using Dbclean_sql As SqlConnection = New SqlConnection(Globals.GalaxyTrackConn)
                             If DBManagerLocal.DBConnect_GalaxyTrack(Dbclean_sql, "") Then

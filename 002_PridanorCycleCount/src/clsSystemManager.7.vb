@@ -11,10 +11,6 @@ Imports Westwind.Utilities
 Partial Public Class clsSystemManager
     Inherits RenleTro.Threading.ThreadManager
 
-#Region "Private Constants"
-    Private Const pL7dA86kui As Integer = 100
-#End Region
-
 #Region "Protected Variables"
 
     'The Device that will handle the RFID from Reader 2. This will be the UMC or the UMD.
@@ -211,14 +207,14 @@ Partial Public Class clsSystemManager
 
             ' The mode is set and the handlers are attached before Start, so the first status and
             ' tag events reach this class. The startup timer created next has a 45000 ms due time
-            ' and a period of -1, so it fires once, 45 s later, unless Change(-1, -1) stops it
+            ' and an infinite period, so it fires once, 45 s later, unless Change stops it
             ' first. cb_ReaderStartupExpire2 must already be set: a Nothing callback makes the
             ' Timer constructor throw ArgumentNullException, which the catch below logs after
             ' Start has already run.
             mRFIDCtrl2.Start()
 
             'begin the startup timer.
-            mReaderStartupTimer2 = New System.Threading.Timer(cb_ReaderStartupExpire2, Nothing, 45000, -1)
+            mReaderStartupTimer2 = New System.Threading.Timer(cb_ReaderStartupExpire2, Nothing, 45000, System.Threading.Timeout.Infinite)
 
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.ApplicationError, "Failed to Setup RFID Control2. Exception Msg=[{0}].", New Object() {ex.Message + vbCrLf + ex.ToString})
@@ -243,10 +239,10 @@ Partial Public Class clsSystemManager
             AppLogger.LogMsg(LogLevel.ApplicationTrace, "mRFIDCtrl2_ConnectionStatusChanged() -> isConnected=[{0}].", New Object() {mRFIDCtrl2_isConnected.ToString})
 
             If isConnected Then
-                ' -1 is Timeout.Infinite for both due time and period, so the pending startup
-                ' expiry is cancelled. If setup failed before the timer was created, this call
+                ' Timeout.Infinite for both due time and period cancels the pending startup
+                ' expiry. If setup failed before the timer was created, this call
                 ' throws and the catch logs it.
-                mReaderStartupTimer2.Change(-1, -1)
+                mReaderStartupTimer2.Change(System.Threading.Timeout.Infinite, System.Threading.Timeout.Infinite)
                 ' Set only on connect, so a disconnect before the first connection skips the
                 ' branch below.
                 Handle_mRFIDCtrl2ReaderConnectionStatusChangedWasConnected = True

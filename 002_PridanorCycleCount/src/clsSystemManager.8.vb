@@ -13,16 +13,16 @@ Partial Public Class clsSystemManager
 
 #Region "Private Members"
 
-	Private T540ggnUCa As Boolean
-	Private wRI0NjUAPO As Boolean
-	Private MeE0jvMToS As Boolean
-	Private u9a0b9jURW As Boolean
-	Private KCy0lNGJLZ As Boolean
-	Private oJF0pXjbBV As Boolean
-	Private HSL0rBl0JO As Boolean
-	Private I2R0xLMg0A As Boolean
-	Private lDr0RsHD9h As Boolean
-	Private Xm80wn8TdA As Boolean
+	Private mProductPresent0 As Boolean
+	Private mProductPresent1 As Boolean
+	Private mProductPresent2 As Boolean
+	Private mProductPresent3 As Boolean
+	Private mProductPresent4 As Boolean
+	Private mProductPresent5 As Boolean
+	Private mProductPresent6 As Boolean
+	Private mProductPresent7 As Boolean
+	Private mProductPresent8 As Boolean
+	Private mProductPresent9 As Boolean
 
 #End Region
 
@@ -499,72 +499,72 @@ Partial Public Class clsSystemManager
 			Select Case aSensorIndex
 				Case 0
 					If aState = 0 Then
-						T540ggnUCa = True
+						mProductPresent0 = True
 					Else
-						T540ggnUCa = False
+						mProductPresent0 = False
 					End If
 
 				Case 1
 					If aState = 0 Then
-						wRI0NjUAPO = True
+						mProductPresent1 = True
 					Else
-						wRI0NjUAPO = False
+						mProductPresent1 = False
 					End If
 
 				Case 2
 					If aState = 0 Then
-						MeE0jvMToS = True
+						mProductPresent2 = True
 					Else
-						MeE0jvMToS = False
+						mProductPresent2 = False
 					End If
 
 				Case 3
 					If aState = 0 Then
-						u9a0b9jURW = True
+						mProductPresent3 = True
 					Else
-						u9a0b9jURW = False
+						mProductPresent3 = False
 					End If
 
 				Case 4
 					If aState = 0 Then
-						KCy0lNGJLZ = True
+						mProductPresent4 = True
 					Else
-						KCy0lNGJLZ = False
+						mProductPresent4 = False
 					End If
 
 				Case 5
 					If aState = 0 Then
-						oJF0pXjbBV = True
+						mProductPresent5 = True
 					Else
-						oJF0pXjbBV = False
+						mProductPresent5 = False
 					End If
 
 				Case 6
 					If aState = 0 Then
-						HSL0rBl0JO = True
+						mProductPresent6 = True
 					Else
-						HSL0rBl0JO = False
+						mProductPresent6 = False
 					End If
 
 				Case 7
 					If aState = 0 Then
-						I2R0xLMg0A = True
+						mProductPresent7 = True
 					Else
-						I2R0xLMg0A = False
+						mProductPresent7 = False
 					End If
 
 				Case 8
 					If aState = 0 Then
-						lDr0RsHD9h = True
+						mProductPresent8 = True
 					Else
-						lDr0RsHD9h = False
+						mProductPresent8 = False
 					End If
 
 				Case 9
 					If aState = 0 Then
-						Xm80wn8TdA = True
+						mProductPresent9 = True
 					Else
-						Xm80wn8TdA = False
+						mProductPresent9 = False
 					End If
 
 			End Select

@@ -181,7 +181,7 @@ Partial Public Class clsSystemManager
             ' split into one call per bit only while a debugger is attached. For example,
             ' InputRegister = 5 gives bits 0 and 2 as 1 and bits 1 and 3 to 9 as 0.
             If c.Index = Byte.MaxValue AndAlso c.State = Byte.MaxValue Then
-                Dim BitState As Byte = Nothing
+                Dim BitState As Byte
                 For ci As Int32 = 0 To 9
 
                     BitState = CByte((c.InputRegister >> ci) And 1)

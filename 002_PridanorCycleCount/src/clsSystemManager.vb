@@ -38,7 +38,7 @@ Partial Public Class clsSystemManager : Inherits RenleTro.Threading.ThreadManage
 
 #Region "PRIVATE"
     Private mCurrState As SysState
-    Private mNewState As SysState
+    Private mOldState As SysState
     Private mRequestState As StateChangeRequest
     Private mFailureEvent As EventError
     Private mDoStart As Boolean
