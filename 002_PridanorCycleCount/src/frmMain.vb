@@ -96,8 +96,8 @@ Public Class frmMain
 
             StartSystemManager()
 
-        Catch e1 As Exception
-            AppLogger.LogMsg(LogLevel.Fault, "{0} Form Load: {1}", {MyBase.Text, e1.Message & "  " & e1.ToString})
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Fault, "{0} Form Load: {1}", {MyBase.Text, ex.Message & "  " & ex.ToString})
         End Try
     End Sub
 
@@ -230,7 +230,7 @@ Public Class frmMain
         If App.Configuration.UseSensors Then
             ' Sensor numbers start at 0, so sensor 0 maps to picInput01 and sensor 9 to
             ' picInput10. Only sensors 0 through 9 map to a picture box.
-            Dim sensorNbr As String = "picInput" & CShort(aProdPresentState.Sensor + 1).ToString.PadLeft(2, "0"c)
+            Dim sensorNbr As String = "picInput" & (aProdPresentState.Sensor + 1).ToString.PadLeft(2, "0"c)
 
             Dim ctl As PictureBox = Nothing
             Select Case sensorNbr
@@ -286,10 +286,10 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub SysMgr_RFID1_StatusChange(ByVal scope As Object, ByVal newState As CtrlState)
+    Private Sub SysMgr_RFID1_StatusChange(ByVal sender As Object, ByVal newState As CtrlState)
 
         If Me.InvokeRequired Then
-            Me.BeginInvoke(New clsSystemManager.SysMgr_RFID1_StatusChangeDelegate(AddressOf SysMgr_RFID1_StatusChange), {scope, newState})
+            Me.BeginInvoke(New clsSystemManager.SysMgr_RFID1_StatusChangeDelegate(AddressOf SysMgr_RFID1_StatusChange), {sender, newState})
         Else
             ' Any status change from a reader is taken as proof it is connected, whatever newState
             ' holds. It also stops the flash timer. The status light is not updated here.
@@ -313,10 +313,10 @@ Public Class frmMain
         End If
 
     End Sub
-    Private Sub SysMgr_RFID2_StatusChange(ByVal scope As Object, ByVal newState As CtrlState)
+    Private Sub SysMgr_RFID2_StatusChange(ByVal sender As Object, ByVal newState As CtrlState)
 
         If Me.InvokeRequired Then
-            Me.BeginInvoke(New clsSystemManager.SysMgr_RFID2_StatusChangeDelegate(AddressOf SysMgr_RFID2_StatusChange), {scope, newState})
+            Me.BeginInvoke(New clsSystemManager.SysMgr_RFID2_StatusChangeDelegate(AddressOf SysMgr_RFID2_StatusChange), {sender, newState})
         Else
             mRFIDCtrl2ConnStatus = True
             Me.tmrFlash.Enabled = False
@@ -339,10 +339,10 @@ Public Class frmMain
         End If
 
     End Sub
-    Private Sub SysMgr_RFID3_StatusChange(ByVal scope As Object, ByVal newState As CtrlState)
+    Private Sub SysMgr_RFID3_StatusChange(ByVal sender As Object, ByVal newState As CtrlState)
 
         If Me.InvokeRequired Then
-            Me.BeginInvoke(New clsSystemManager.SysMgr_RFID3_StatusChangeDelegate(AddressOf SysMgr_RFID3_StatusChange), {scope, newState})
+            Me.BeginInvoke(New clsSystemManager.SysMgr_RFID3_StatusChangeDelegate(AddressOf SysMgr_RFID3_StatusChange), {sender, newState})
         Else
             mRFIDCtrl3ConnStatus = True
             Me.tmrFlash.Enabled = False
@@ -522,23 +522,23 @@ Public Class frmMain
     ''' text is refreshed in place. If it sits in another level's list, it is removed and then added
     ''' again to the right list below.
     ''' </summary>
-    Private Sub SysMgr_PalletRead(ByVal sender As Object, ByVal drd As LicensePlateData)
+    Private Sub SysMgr_PalletRead(ByVal sender As Object, ByVal palletData As LicensePlateData)
 
         If Me.InvokeRequired Then
-            Me.BeginInvoke(New clsSystemManager.SysMgr_PalletReadDelegate(AddressOf SysMgr_PalletRead), {sender, drd})
+            Me.BeginInvoke(New clsSystemManager.SysMgr_PalletReadDelegate(AddressOf SysMgr_PalletRead), {sender, palletData})
             Exit Sub
         End If
 
         '** If a good read - Must check level to see what list to put it in
-        If Not drd Is Nothing Then
+        If Not palletData Is Nothing Then
 
             ' The item text begins with the full plate, so the StartsWith searches below can find
             ' it again. For example, plate ABC123 read at RSSI -52 shows as "ABC123 - -52  ".
-            Dim tmpTag As String = drd.LPTag.LicensePlateFull.Trim & " - " & drd.RSSI.ToString.Trim & "  "
+            Dim itemText As String = palletData.LPTag.LicensePlateFull.Trim & " - " & palletData.RSSI.ToString.Trim & "  "
 
             '***check to see if we need to move it or add it
 
-            Dim LvI As New ListViewItem(tmpTag, 0)
+            Dim LvI As New ListViewItem(itemText, 0)
             ' bMoved means the plate was found in its own level's list and updated there. It stays
             ' False after a removal, so the later lists are still searched and the plate is then
             ' added.
@@ -546,16 +546,16 @@ Public Class frmMain
 
             For Each itm As ListViewItem In lvwL1.Items
 
-                If itm.Text.StartsWith(drd.LPTag.LicensePlateFull) Then
+                If itm.Text.StartsWith(palletData.LPTag.LicensePlateFull) Then
 
                     ' move it to the appropriate level listview
-                    If drd.Level <> "A" Then
+                    If palletData.Level <> "A" Then
                         ' Exit For must follow the Remove at once, because changing Items during a
                         ' For Each over it would break the loop.
                         lvwL1.Items.Remove(itm)
                         Exit For
                     Else
-                        itm.Text = tmpTag : bMoved = True
+                        itm.Text = itemText : bMoved = True
                         Exit For
                     End If
 
@@ -566,14 +566,14 @@ Public Class frmMain
             If Not bMoved Then
                 For Each itm As ListViewItem In lvwL2.Items
 
-                    If itm.Text.StartsWith(drd.LPTag.LicensePlateFull) Then
+                    If itm.Text.StartsWith(palletData.LPTag.LicensePlateFull) Then
 
                         ' move it to the appropriate level listview
-                        If drd.Level <> "B" Then
+                        If palletData.Level <> "B" Then
                             lvwL2.Items.Remove(itm)
                             Exit For
                         Else
-                            itm.Text = tmpTag : bMoved = True
+                            itm.Text = itemText : bMoved = True
                             Exit For
                         End If
 
@@ -584,14 +584,14 @@ Public Class frmMain
             If Not bMoved Then
                 For Each itm As ListViewItem In lvwL3.Items
 
-                    If itm.Text.StartsWith(drd.LPTag.LicensePlateFull) Then
+                    If itm.Text.StartsWith(palletData.LPTag.LicensePlateFull) Then
 
                         ' move it to the appropriate level listview
-                        If drd.Level <> "C" Then
+                        If palletData.Level <> "C" Then
                             lvwL3.Items.Remove(itm)
                             Exit For
                         Else
-                            itm.Text = tmpTag : bMoved = True
+                            itm.Text = itemText : bMoved = True
                             Exit For
                         End If
 
@@ -602,14 +602,14 @@ Public Class frmMain
             If Not bMoved Then
                 For Each itm As ListViewItem In lvwL4.Items
 
-                    If itm.Text.StartsWith(drd.LPTag.LicensePlateFull) Then
+                    If itm.Text.StartsWith(palletData.LPTag.LicensePlateFull) Then
 
                         ' move it to the appropriate level listview
-                        If drd.Level <> "D" Then
+                        If palletData.Level <> "D" Then
                             lvwL4.Items.Remove(itm)
                             Exit For
                         Else
-                            itm.Text = tmpTag : bMoved = True
+                            itm.Text = itemText : bMoved = True
                             Exit For
                         End If
 
@@ -620,14 +620,14 @@ Public Class frmMain
             If Not bMoved Then
                 For Each itm As ListViewItem In lvwL5.Items
 
-                    If itm.Text.StartsWith(drd.LPTag.LicensePlateFull) Then
+                    If itm.Text.StartsWith(palletData.LPTag.LicensePlateFull) Then
 
                         ' move it to the appropriate level listview
-                        If drd.Level <> "E" Then
+                        If palletData.Level <> "E" Then
                             lvwL5.Items.Remove(itm)
                             Exit For
                         Else
-                            itm.Text = tmpTag : bMoved = True
+                            itm.Text = itemText : bMoved = True
                             Exit For
                         End If
 
@@ -638,7 +638,7 @@ Public Class frmMain
             ' A level other than A to E adds the plate to no list. Any earlier entry for it in
             ' another level's list has already been removed.
             If Not bMoved Then
-                Select Case drd.Level
+                Select Case palletData.Level
                     Case "A" : lvwL1.Items.Add(LvI)
                     Case "B" : lvwL2.Items.Add(LvI)
                     Case "C" : lvwL3.Items.Add(LvI)
@@ -753,20 +753,16 @@ Public Class frmMain
 
     Private Sub mnuOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuOptions.Click
         Try
-            Dim c As Boolean = False
+            Dim cancelled As Boolean = False
             ' The stored value passed in is the hash of the valid password.
-            Dim p As Boolean = CheckPasswordEntry(App.Configuration.InstalledResourceCode, c)
+            Dim passwordOk As Boolean = CheckPasswordEntry(App.Configuration.InstalledResourceCode, cancelled)
 
-            If p Then
+            If passwordOk Then
                 '** open options form
 
-                Dim canSelect As Boolean = Not p
-                ' Reaching this point means p is True, so frmOptions always receives False here.
-                Using frm As New frmOptions(canSelect)
-
-                    Dim addr1 As String = App.Configuration.Impinj_Reader_Address1
-                    Dim addr2 As String = App.Configuration.Impinj_Reader_Address2
-                    Dim addr3 As String = App.Configuration.Impinj_Reader_Address3
+                Dim viewOnly As Boolean = Not passwordOk
+                ' Reaching this point means passwordOk is True, so frmOptions always receives False here.
+                Using frm As New frmOptions(viewOnly)
 
                     frm.ShowDialog()
 
@@ -775,8 +771,8 @@ Public Class frmMain
                 '** Show an error
                 BigMessageBox.Show("You do not have the correct level of security to modify options", Nothing, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
             End If
-        Catch e3 As Exception
-            AppLogger.LogMsg(LogLevel.Fault, "{0} Options Form Show: {1}", {MyBase.Text, e3.Message & "  " & e3.ToString})
+        Catch ex As Exception
+            AppLogger.LogMsg(LogLevel.Fault, "{0} Options Form Show: {1}", {MyBase.Text, ex.Message & "  " & ex.ToString})
         End Try
     End Sub
 
@@ -787,8 +783,7 @@ Public Class frmMain
 
             Using frm As New frmEnterPassword
                 '** get the p/w from the user
-                Dim x = frm.ShowDialog
-                If x = System.Windows.Forms.DialogResult.OK Then
+                If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                     '** if entered
                     If Security.EncryptStringHMACSHA256(frm.Password, Security.PasswordHashKey) = EncryptedValidPassword Then
                         compare = True
