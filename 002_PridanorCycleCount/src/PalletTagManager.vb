@@ -33,7 +33,7 @@ Public Class PalletTagManager
 
     ' Used to hold the tag reads.
     Private tPalletTagCache As Hashtable
-    Private Const NotUsed As Integer = 300
+    Private Const CACHE_CAPACITY As Integer = 300
     Private Const NO_SHIFT As Integer = 0
     Private Const TAG_TIMEOUT As Integer = 20000 'milliseconds
     Private Const DEFAULT_DUP_REPORT_TIME As Integer = 20000
@@ -53,7 +53,7 @@ Public Class PalletTagManager
 
     Public Sub New(ByVal ProductionCount As UInteger)
         MyBase.New()
-        Me.tPalletTagCache = New Hashtable(NotUsed)
+        Me.tPalletTagCache = New Hashtable(CACHE_CAPACITY)
         Me.Remove_TimeOut = TAG_TIMEOUT
         Me.Dup_Report_Time = DEFAULT_DUP_REPORT_TIME
         Me.WakeupInterval = WAKEUP_INTERVAL
@@ -61,7 +61,7 @@ Public Class PalletTagManager
 
     Public Sub New(ByVal RemoveTO As Integer, ByVal DupRptTime As Integer, ByVal Wakeup As Integer)
         MyBase.New()
-        Me.tPalletTagCache = New Hashtable(NotUsed)
+        Me.tPalletTagCache = New Hashtable(CACHE_CAPACITY)
         Me.Remove_TimeOut = RemoveTO
         Me.Dup_Report_Time = DupRptTime
         ' Same quarter rule as TagManager: Wakeup 20000 gives a 5000 ms sweep.
@@ -79,7 +79,7 @@ Public Class PalletTagManager
     Protected Overrides Sub ThreadMain()
         Dim WaitList As WaitHandle() = New WaitHandle() {Me.ShutdownEvent}
         Dim shutdownEventSignaled As Boolean = False
-        Dim start As Integer = -1
+        Dim waitResult As Integer = -1
         Dim nowTime As DateTime
         Dim removeItems As ArrayList
 
@@ -87,9 +87,9 @@ Public Class PalletTagManager
 
         Do Until shutdownEventSignaled
             Try
-                start = WaitHandle.WaitAny(WaitList, WakeupInterval, False)
+                waitResult = WaitHandle.WaitAny(WaitList, WakeupInterval, False)
 
-                Select Case start
+                Select Case waitResult
                     Case 0
                         shutdownEventSignaled = True
                     Case WaitHandle.WaitTimeout
@@ -97,10 +97,10 @@ Public Class PalletTagManager
                         nowTime = DateTime.Now
                         removeItems.Clear()
                         SyncLock Me.tPalletTagCache
-                            Dim EnrtEnumer As IDictionaryEnumerator = Me.tPalletTagCache.GetEnumerator()
+                            Dim EntryEnumerator As IDictionaryEnumerator = Me.tPalletTagCache.GetEnumerator()
 
-                            Do While EnrtEnumer.MoveNext()
-                                Dim Entry As DictionaryEntry = CType(EnrtEnumer.Current, DictionaryEntry)
+                            Do While EntryEnumerator.MoveNext()
+                                Dim Entry As DictionaryEntry = CType(EntryEnumerator.Current, DictionaryEntry)
                                 Dim TagSt As PalletTagManager.TagData = CType(Entry.Value, PalletTagManager.TagData)
                                 ' Every AddTag moves Timestamp, so a pallet is dropped only after
                                 ' Remove_TimeOut passes with no reads at all.

@@ -37,7 +37,7 @@ Public Class TagManager
 
     Private mProductionCount As UInteger
 
-    Private Const NotUsed As Integer = 300
+    Private Const CACHE_CAPACITY As Integer = 300
     Private Const NO_SHIFT As Integer = 0
     Private Const TAG_TIMEOUT As Integer = 20000 'milliseconds
     Private Const DEFAULT_DUP_REPORT_TIME As Integer = 20000
@@ -56,8 +56,8 @@ Public Class TagManager
     Public Sub New(ByVal ProductionCount As UInteger)
         MyBase.New()
         mProductionCount = ProductionCount
-        ' NotUsed is only the initial capacity; the table grows past 300 entries as needed.
-        Me.tTagCache = New Hashtable(NotUsed)
+        ' CACHE_CAPACITY is only the initial capacity; the table grows past 300 entries as needed.
+        Me.tTagCache = New Hashtable(CACHE_CAPACITY)
         Me.Remove_TimeOut = TAG_TIMEOUT
         Me.Dup_Report_Time = DEFAULT_DUP_REPORT_TIME
         Me.WakeupInterval = WAKEUP_INTERVAL
@@ -67,7 +67,7 @@ Public Class TagManager
     Public Sub New(ByVal ProductionCount As UInteger, ByVal RemoveTO As Integer, ByVal DupRptTime As Integer, ByVal Wakeup As Integer)
         MyBase.New()
         mProductionCount = ProductionCount
-        Me.tTagCache = New Hashtable(NotUsed)
+        Me.tTagCache = New Hashtable(CACHE_CAPACITY)
         Me.Remove_TimeOut = RemoveTO
         Me.Dup_Report_Time = DupRptTime
         ' Uses a quarter of the given interval, so Wakeup 20000 gives a 5000 ms sweep. CInt rounds
@@ -86,7 +86,7 @@ Public Class TagManager
     Protected Overrides Sub ThreadMain()
         Dim WaitList As WaitHandle() = New WaitHandle() {Me.ShutdownEvent}
         Dim shutdownEventSignaled As Boolean = False
-        Dim start As Integer = -1
+        Dim waitResult As Integer = -1
         Dim nowTime As DateTime
         Dim removeItems As ArrayList
 
@@ -95,9 +95,9 @@ Public Class TagManager
         Do Until shutdownEventSignaled
             Try
                 ' Index 0 is the shutdown event; a timeout means it is time to sweep.
-                start = WaitHandle.WaitAny(WaitList, WakeupInterval, False)
+                waitResult = WaitHandle.WaitAny(WaitList, WakeupInterval, False)
 
-                Select Case start
+                Select Case waitResult
                     Case 0
                         shutdownEventSignaled = True
                     Case WaitHandle.WaitTimeout
@@ -105,10 +105,10 @@ Public Class TagManager
                         nowTime = DateTime.Now
                         removeItems.Clear()
                         SyncLock Me.tTagCache
-                            Dim EnrtEnumer As IDictionaryEnumerator = Me.tTagCache.GetEnumerator()
+                            Dim EntryEnumerator As IDictionaryEnumerator = Me.tTagCache.GetEnumerator()
 
-                            Do While EnrtEnumer.MoveNext()
-                                Dim Entry As DictionaryEntry = CType(EnrtEnumer.Current, DictionaryEntry)
+                            Do While EntryEnumerator.MoveNext()
+                                Dim Entry As DictionaryEntry = CType(EntryEnumerator.Current, DictionaryEntry)
                                 Dim TagSt As TagManager.TagData = CType(Entry.Value, TagManager.TagData)
                                 ' An entry can outlive Remove_TimeOut by up to one WakeupInterval,
                                 ' e.g. 20000 + 5000 = 25000 ms with the defaults.

@@ -58,10 +58,10 @@ Public Class clsProductPresent
     End Sub
 
     ''' <summary>
-    ''' In a DeBUG build this returns at once and the timers are left as they are.
+    ''' In a DEBUG build this returns at once and the timers are left as they are.
     ''' </summary>
     Public Sub Shutdown()
-#If DeBUG = True Then
+#If DEBUG Then
         Return
 #End If
         tmrProductPresent00.Enabled = False
@@ -101,17 +101,17 @@ Public Class clsProductPresent
     End Property
 
     ''' <summary>
-    ''' In a DeBUG build this returns at once, so presence is never updated or reported there.
+    ''' In a DEBUG build this returns at once, so presence is never updated or reported there.
     ''' </summary>
     Public Sub SetTempProdPresent(Ant As Integer, IsPresent As Boolean)
-#If DeBUG = True Then
+#If DEBUG Then
         Return
 #End If
         Try
             AppLogger.LogMsg(LogLevel.Debug, "SetTempProdPresent() : ", {Ant.ToString(), IsPresent.ToString()})
             ' An Ant of 10 or more is ignored. A negative Ant passes this test, matches no Case
             ' and then throws on the array index; the exception is caught and logged.
-            If Ant < 10 Then
+            If Ant < cAntCount Then
                 Select Case Ant
                     Case 0 : tmrProductPresent00.Enabled = IsPresent
                     Case 1 : tmrProductPresent01.Enabled = IsPresent
@@ -172,7 +172,7 @@ Public Class clsProductPresent
         End Select
     End Sub
 
-    Public Sub DisableTime(Ant As Integer)
+    Public Sub DisableTimer(Ant As Integer)
         Select Case Ant
             Case 0 : tmrProductPresent00.Enabled = False
             Case 1 : tmrProductPresent01.Enabled = False
