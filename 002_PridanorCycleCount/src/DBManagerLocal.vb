@@ -955,9 +955,9 @@ Partial Public Class DBManagerLocal
     Public Shared Function _CountStats(ByRef Stats As LocationCountStats) As Boolean
         Dim DefaultDate As DateTime = New Date(1901, 1, 1)
         Dim Results As Boolean
-        Dim Aisles As Integer = 0
+        Dim countedBayCnt As Integer = 0
         Dim AislesCounted As Integer = 0
-        Dim TotBayCnt As Integer = 0
+        Dim BaysCounted As Integer = 0
 
         Try
             Using oConn As SqlClient.SqlConnection = New SqlClient.SqlConnection(GetConnString())
@@ -971,9 +971,9 @@ Partial Public Class DBManagerLocal
                             Do While dr.Read()
                                 ' A NULL in either count column reads as 0.
                                 Dim bayCnt As Integer = GetIntegerValue(dr(FLD_CYCLCNTLOCS_BAYCNT), 0)
-                                Aisles = GetIntegerValue(dr(FLD_CYCLCNTLOCS_AISLECOUNT), 0)
-                                TotBayCnt += Aisles
-                                If bayCnt = Aisles Then
+                                countedBayCnt = GetIntegerValue(dr(FLD_CYCLCNTLOCS_AISLECOUNT), 0)
+                                BaysCounted += countedBayCnt
+                                If bayCnt = countedBayCnt Then
                                     AislesCounted += 1
                                 End If
                             Loop
@@ -991,7 +991,7 @@ Partial Public Class DBManagerLocal
             ' whatever the caller's object held.
             If Stats Is Nothing Then Stats = New DBManagerLocal.LocationCountStats
             Stats.AislesCounted = AislesCounted
-            Stats.BaysCounted = TotBayCnt
+            Stats.BaysCounted = BaysCounted
         Catch ex As Exception
             Results = False
             AppLogger.LogMsg(LogLevel.Error, "DBManager: _CycleCountLocations_Insert ERROR", ex.Message + vbCrLf + ex.ToString())
