@@ -22,9 +22,9 @@ Partial Public Class dsGalaxyTrack
     
     Private tableCCntMstr As CCntMstrDataTable
     
-    Private relationCycleCountMstrBLOCycleCount As Global.System.Data.DataRelation
+    Private relationFK_AisleAntennaConfig_AntennaConfig As Global.System.Data.DataRelation
     
-    Private relationCycleCountDetlCycleCount As Global.System.Data.DataRelation
+    Private relationCycleCountMstr_CycleCountDetl As Global.System.Data.DataRelation
     
     Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -253,8 +253,8 @@ Partial Public Class dsGalaxyTrack
                 Me.tableCCntMstr.InitVars
             End If
         End If
-        Me.relationCycleCountMstrBLOCycleCount = Me.Relations("FK_AisleAntennaConfig_AntennaConfig")
-        Me.relationCycleCountDetlCycleCount = Me.Relations("CycleCountMstr_CycleCountDetl")
+        Me.relationFK_AisleAntennaConfig_AntennaConfig = Me.Relations("FK_AisleAntennaConfig_AntennaConfig")
+        Me.relationCycleCountMstr_CycleCountDetl = Me.Relations("CycleCountMstr_CycleCountDetl")
     End Sub
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -277,10 +277,10 @@ Partial Public Class dsGalaxyTrack
         MyBase.Tables.Add(Me.tableAntennaConfig)
         Me.tableCCntMstr = New CCntMstrDataTable()
         MyBase.Tables.Add(Me.tableCCntMstr)
-        Me.relationCycleCountMstrBLOCycleCount = New Global.System.Data.DataRelation("FK_AisleAntennaConfig_AntennaConfig", New Global.System.Data.DataColumn() {Me.tableAisleAntennaConfig.AntennaConfigColumn}, New Global.System.Data.DataColumn() {Me.tableAntennaConfig.AntennaConfigurationColumn}, false)
-        Me.Relations.Add(Me.relationCycleCountMstrBLOCycleCount)
-        Me.relationCycleCountDetlCycleCount = New Global.System.Data.DataRelation("CycleCountMstr_CycleCountDetl", New Global.System.Data.DataColumn() {Me.tableCycleCountMstr.RecIdColumn}, New Global.System.Data.DataColumn() {Me.tableCycleCountDetl.CyclCntMstrIdColumn}, false)
-        Me.Relations.Add(Me.relationCycleCountDetlCycleCount)
+        Me.relationFK_AisleAntennaConfig_AntennaConfig = New Global.System.Data.DataRelation("FK_AisleAntennaConfig_AntennaConfig", New Global.System.Data.DataColumn() {Me.tableAisleAntennaConfig.AntennaConfigColumn}, New Global.System.Data.DataColumn() {Me.tableAntennaConfig.AntennaConfigurationColumn}, false)
+        Me.Relations.Add(Me.relationFK_AisleAntennaConfig_AntennaConfig)
+        Me.relationCycleCountMstr_CycleCountDetl = New Global.System.Data.DataRelation("CycleCountMstr_CycleCountDetl", New Global.System.Data.DataColumn() {Me.tableCycleCountMstr.RecIdColumn}, New Global.System.Data.DataColumn() {Me.tableCycleCountDetl.CyclCntMstrIdColumn}, false)
+        Me.Relations.Add(Me.relationCycleCountMstr_CycleCountDetl)
     End Sub
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
