@@ -1,5 +1,5 @@
 ' Stand-in for the outside digital I/O driver G400_IO (Gantner G400 I/O controller; global namespace,
-' so both clsSystemManager.vb and .2.vb see it). A plain device stand-in: it connects over TCP to
+' so every piece of clsSystemManager sees it). A plain device stand-in: it connects over TCP to
 ' ip:port (own background thread via LineLink, reconnecting every second while down; Connected = TCP
 ' connection up), turns each `IN <index> <0|1>` line into an InputChanged event and sends
 ' `OUT <name> <0|1>` for each output the program sets (names: SystemReady, SLGreen, SLAmber, SLRed,

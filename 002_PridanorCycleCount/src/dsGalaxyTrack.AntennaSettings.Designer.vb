@@ -79,7 +79,7 @@ Partial Public Class dsGalaxyTrack
         Private columnEnablePowerRamping As Global.System.Data.DataColumn
         
         ' Set-up of another table of this name (antenna settings keyed by AntennaName); the dataset's
-        ' AntennaConfig table (AntennaConfiguration + Reader*) is set up by InitVars/InitClass in piece 5.
+        ' AntennaConfig table (AntennaConfiguration + Reader*) is set up by InitVars/InitClass in dsGalaxyTrack.AntennaConfigDataTable.Designer.vb.
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
         Friend Sub InitAntennaSettingsVars()
